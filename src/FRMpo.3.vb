@@ -523,7 +523,7 @@ Partial Public Class FRMpo
 
     Private Sub cboPrepBy_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         dt = New DataTable
-        dt = getUsers(cboPrepBy.Text)
+        dt = Tools.getUsers(cboPrepBy.Text)
         ' This needs at least one row from getUsers; an empty result throws here. The department
         ' is shown in upper case as the signatory's position.
         txtPrepBy.Text = dt.Rows(0).Item("dept").ToString.ToUpper
@@ -531,14 +531,14 @@ Partial Public Class FRMpo
 
     Private Sub cboNotedBy_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         dt = New DataTable
-        dt = getUsers(cboNotedBy.Text)
+        dt = Tools.getUsers(cboNotedBy.Text)
         ' Same rule as for the preparer: the first row's department becomes the position.
         txtNotedBy.Text = dt.Rows(0).Item("dept").ToString.ToUpper
     End Sub
 
     Private Sub cboNotedBy1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         dt = New DataTable
-        dt = getUsers(cboNotedBy1.Text)
+        dt = Tools.getUsers(cboNotedBy1.Text)
         ' Same rule: at least one row is required, and its department is shown in upper case.
         txtNotedBy1.Text = dt.Rows(0).Item("dept").ToString.ToUpper
     End Sub
@@ -546,9 +546,11 @@ Partial Public Class FRMpo
 
     Private Sub cboApprovedBy_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         dt = New DataTable
-        dt = getUsers(cboApprovedBy.Text)
+        dt = Tools.getUsers(cboApprovedBy.Text)
         ' Same rule: at least one row is required, and its department is shown in upper case.
         txtApprovedBy.Text = dt.Rows(0).Item("dept").ToString.ToUpper
+    End Sub
+    Private Sub InitialLoad()
     End Sub
 End Class
 End Namespace

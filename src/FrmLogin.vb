@@ -98,7 +98,7 @@ Public Class FrmLogin
     End Sub
 
     Private Sub FrmLogin_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
-        If e.Button = Windows.Forms.MouseButtons.Left Then
+        If e.Button = System.Windows.Forms.MouseButtons.Left Then
             ' Continuing the example, cursor 520,310 moves the form to 420,260.
             newpoint = MousePosition
             newpoint.X -= Me.x

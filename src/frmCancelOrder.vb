@@ -1,0 +1,4 @@
+Namespace InventorySystem
+Public Class frmCancelOrder
+End Class
+End Namespace

@@ -1,0 +1,4 @@
+Namespace InventorySystem
+Public Class frmConsignmentLiquidation
+End Class
+End Namespace

@@ -1,0 +1,4 @@
+Namespace InventorySystem
+Public Class frmDivisionMaintenance
+End Class
+End Namespace

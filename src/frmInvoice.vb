@@ -1,0 +1,4 @@
+Namespace InventorySystem
+Public Class frmInvoice
+End Class
+End Namespace

@@ -1,0 +1,4 @@
+Namespace InventorySystem
+Public Class frmOrderType
+End Class
+End Namespace

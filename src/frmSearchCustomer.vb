@@ -1,0 +1,4 @@
+Namespace InventorySystem
+Public Class frmSearchCustomer
+End Class
+End Namespace

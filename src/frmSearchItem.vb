@@ -1,0 +1,5 @@
+Namespace InventorySystem
+Public Class frmSearchItem
+    Public _class As String = ""
+End Class
+End Namespace

@@ -1,0 +1,4 @@
+Namespace InventorySystem
+Public Class frmSelectHist
+End Class
+End Namespace

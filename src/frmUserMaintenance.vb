@@ -1,0 +1,4 @@
+Namespace InventorySystem
+Public Class frmUserMaintenance
+End Class
+End Namespace

@@ -1,0 +1,4 @@
+Namespace InventorySystem
+Public Class frmViewBrand
+End Class
+End Namespace

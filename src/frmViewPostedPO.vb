@@ -1,0 +1,5 @@
+Namespace InventorySystem
+Public Class frmViewPostedPO
+    Public frmName As String = ""
+End Class
+End Namespace
