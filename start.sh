@@ -8,6 +8,6 @@ mkdir -p data
 python3 stubs/sqlserver/sqlserver.py --port 14330 --db data/bellatix.db > data/server.log 2>&1 &
 server=$!
 trap 'kill $server 2>/dev/null' EXIT
-for _ in $(seq 100); do grep -q listening data/server.log && break; sleep 0.2; done
+for _ in $(seq 100); do grep -qs listening data/server.log && break; sleep 0.2; done
 cd src/bin/Debug/net48
 MONO_IOMAP=all mono App.exe

@@ -76,12 +76,14 @@ Public Class FrmLogin
                 'set user credential
                 empName = dr("empname")
                 empId = dr("empid")
-                empAccessLevel = "uType"
-
+                empAccessLevel = dr("uType")
+                vUname = dr("empname")
+                UserAccountModule.UserID = dr("empid")
+                UserAccountModule.UserName = dr("empname")
 
                 ModUser.EmployeeName = dr("empname")
                 ModUser.EmployeeID = dr("empid")
-                ModUser.EmployeeAccessLevel = "uType"
+                ModUser.EmployeeAccessLevel = dr("uType")
                 ' The form is hidden rather than closed, and ShowDialog blocks until the main
                 ' screen closes.
                 Me.Hide()

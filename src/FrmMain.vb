@@ -41,10 +41,10 @@ Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Disposes the dashboard before showing the sign-in form. Show returns at once, unlike the
-    ''' ShowDialog used by Logout.
+    ''' Closes the dashboard before showing the sign-in form, as Logout does.
     ''' </summary>
     Private Sub pbclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbclose.Click
+        Me.Close()
         Me.Dispose()
         FrmLogin.Show()
     End Sub
@@ -157,9 +157,9 @@ Public Class FrmMain
     End Sub
 
     Private Sub LogoutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogoutToolStripMenuItem.Click
-        ' ShowDialog blocks this handler until the sign-in form closes.
+        Me.Close()
         Me.Dispose()
-        FrmLogin.ShowDialog()
+        FrmLogin.Show()
     End Sub
 
     Private Sub SalesInvoiceToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalesInvoiceToolStripMenuItem1.Click
@@ -179,7 +179,7 @@ Public Class FrmMain
     End Sub
 
     Private Sub TransactionHistoryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransactionHistoryToolStripMenuItem.Click
-
+        frmSelectHist.ShowDialog()
     End Sub
 
     Private Sub MenuStrip1_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles MenuStrip1.ItemClicked

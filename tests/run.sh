@@ -13,11 +13,11 @@ tmp=$(mktemp -d)
 python3 stubs/sqlserver/sqlserver.py --port "$port" --db "$tmp/test.db" > "$tmp/server.log" 2>&1 &
 server=$!
 trap 'kill $server 2>/dev/null; rm -rf "$tmp"' EXIT
-for _ in $(seq 100); do grep -q listening "$tmp/server.log" && break; sleep 0.2; done
+for _ in $(seq 100); do grep -qs listening "$tmp/server.log" && break; sleep 0.2; done
 runner=$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3" -path '*net48*' -name xunit.console.exe | head -1)
 export MONO_IOMAP=all
 status=0
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" $out/Tests.dll -noshadow -noappdomain "$@" | tee "$tmp/run.log" || status=$?
+xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" $out/Tests.dll -noshadow "$@" | tee "$tmp/run.log" || status=$?
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$tmp/run.log" | tail -1 |
   while read -r total errors failed skipped; do echo "$((total - failed - skipped)) passed, $((failed + errors)) failed, $skipped skipped"; done
 exit $status
