@@ -171,6 +171,11 @@ BEGIN
         SELECT stockClassification, stockClassCode FROM StockClassification ORDER BY id
         RETURN
     END
+    IF @function = 'getDeliveryDestination'
+    BEGIN
+        SELECT DestinationDesc FROM DeliveryDestination WHERE IsActive = 1 ORDER BY DestinationDesc
+        RETURN
+    END
     IF @function = 'getBrand'
     BEGIN
         SELECT DISTINCT brand FROM Brand ORDER BY brand
