@@ -9,6 +9,7 @@ Partial Public Class FRMpo
     Private cmd As New SqlCommand
     Private docEntry As String = ""
     Public po As String = ""
+    Public itemCost As Double = 0
     Dim dt As New DataTable
     Private Tools As New ToolsDAL
 

@@ -240,9 +240,9 @@ Partial Public Class FRMpo
                 cmd.Parameters.AddWithValue("@itemName", Convert.ToString(d1.Item("itemname", i).Value))
                 cmd.Parameters.AddWithValue("@openQty", CStr(CInt(d1.Item("U_qty", i).Value)))
                 cmd.Parameters.AddWithValue("@u_Qty", CStr(CInt(d1.Item("U_qty", i).Value)))
-                cmd.Parameters.AddWithValue("@U_price", CStr(CInt(d1.Item("uPrice", i).Value)))
+                cmd.Parameters.AddWithValue("@U_price", CStr(CDbl(d1.Item("uPrice", i).Value)))
                 cmd.Parameters.AddWithValue("@Quantity", CStr(CInt(d1.Item("U_qty", i).Value)))
-                cmd.Parameters.AddWithValue("@lineTotal", CStr(CInt(d1.Item("tPrice", i).Value)))
+                cmd.Parameters.AddWithValue("@lineTotal", CStr(CDbl(d1.Item("tPrice", i).Value)))
                 cmd.Parameters.AddWithValue("@remarks", Convert.ToString(d1.Item("remarks", i).Value))
                 cmd.ExecuteNonQuery()
                 str = ""
@@ -256,7 +256,8 @@ Partial Public Class FRMpo
             cmd.ExecuteNonQuery()
 
 
-            MsgBox("PO successfully posted.", vbInformation)
+            txtdocEntry.Text = PoNo
+            MsgBox("PO successfully posted. PO number: " & PoNo, vbInformation)
             MsgBox("Printing is not yet available due to machine compatibility.", vbInformation)
             ' The form is cleared only after a successful commit. On failure the entries stay on
             ' screen so the post can be retried.
@@ -292,6 +293,7 @@ Partial Public Class FRMpo
             For y As Integer = 0 To d1.Rows.Count - 1
                 d1.Item("Ln1", y).Value = y + 1
             Next
+            computeTotal()
         End If
     End Sub
 
@@ -425,7 +427,7 @@ Partial Public Class FRMpo
         txtQty1.Text = ""
         d1.Rows.Clear()
         txtGross.Text = ""
-        txtDiscount.Text = ""
+        txtDiscount.Text = "0"
         txtNet.Text = ""
         cboStockClass.Text = ""
 
@@ -473,9 +475,9 @@ Partial Public Class FRMpo
 
     Private Sub txtDiscount_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDiscount.LostFocus
         Try
-            ' CInt rounds both values before comparing. Empty or non-numeric gross or discount
-            ' text throws into the catch, which resets the discount to 0.
-            If CInt(txtDiscount.Text) > CInt(txtGross.Text) Then
+            ' Empty or non-numeric gross or discount text throws into the catch, which resets the
+            ' discount to 0.
+            If CDbl(txtDiscount.Text) > CDbl(txtGross.Text) Then
                 MsgBox("You cannot input discount higher than the gross amount.", vbInformation)
                 ' With the discount reset, net equals gross.
                 txtDiscount.Text = 0
@@ -521,7 +523,8 @@ Partial Public Class FRMpo
 
 
 
-    Private Sub cboPrepBy_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboPrepBy_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPrepBy.SelectedIndexChanged
+        If cboPrepBy.SelectedIndex = -1 Then Exit Sub
         dt = New DataTable
         dt = Tools.getUsers(cboPrepBy.Text)
         ' This needs at least one row from getUsers; an empty result throws here. The department
@@ -529,14 +532,16 @@ Partial Public Class FRMpo
         txtPrepBy.Text = dt.Rows(0).Item("dept").ToString.ToUpper
     End Sub
 
-    Private Sub cboNotedBy_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboNotedBy_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboNotedBy.SelectedIndexChanged
+        If cboNotedBy.SelectedIndex = -1 Then Exit Sub
         dt = New DataTable
         dt = Tools.getUsers(cboNotedBy.Text)
         ' Same rule as for the preparer: the first row's department becomes the position.
         txtNotedBy.Text = dt.Rows(0).Item("dept").ToString.ToUpper
     End Sub
 
-    Private Sub cboNotedBy1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboNotedBy1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboNotedBy1.SelectedIndexChanged
+        If cboNotedBy1.SelectedIndex = -1 Then Exit Sub
         dt = New DataTable
         dt = Tools.getUsers(cboNotedBy1.Text)
         ' Same rule: at least one row is required, and its department is shown in upper case.
@@ -544,13 +549,85 @@ Partial Public Class FRMpo
     End Sub
 
 
-    Private Sub cboApprovedBy_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboApprovedBy_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboApprovedBy.SelectedIndexChanged
+        If cboApprovedBy.SelectedIndex = -1 Then Exit Sub
         dt = New DataTable
         dt = Tools.getUsers(cboApprovedBy.Text)
         ' Same rule: at least one row is required, and its department is shown in upper case.
         txtApprovedBy.Text = dt.Rows(0).Item("dept").ToString.ToUpper
     End Sub
     Private Sub InitialLoad()
+        cboBrand.Items.Clear()
+        cboDeliver.Items.Clear()
+        dt = Tools.getDeliveryTo
+        If dt IsNot Nothing Then
+            For i = 0 To dt.Rows.Count - 1
+                cboDeliver.Items.Add(dt.Rows(i)("DestinationDesc"))
+            Next
+        End If
+        cboStockClass.Items.Clear()
+        dt = Tools.getStockClassification
+        If dt IsNot Nothing Then
+            For i = 0 To dt.Rows.Count - 1
+                cboStockClass.Items.Add(dt.Rows(i)("stockClassification"))
+            Next
+        End If
+        cboPrepBy.Items.Clear()
+        cboNotedBy.Items.Clear()
+        cboNotedBy1.Items.Clear()
+        cboApprovedBy.Items.Clear()
+        dt = Tools.getUsers("")
+        If dt IsNot Nothing Then
+            For i = 0 To dt.Rows.Count - 1
+                cboPrepBy.Items.Add(dt.Rows(i)("empname"))
+                cboNotedBy.Items.Add(dt.Rows(i)("empname"))
+                cboNotedBy1.Items.Add(dt.Rows(i)("empname"))
+                cboApprovedBy.Items.Add(dt.Rows(i)("empname"))
+            Next
+        End If
+    End Sub
+
+    Private Sub FRMpo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        InitialLoad()
+    End Sub
+
+    Private Sub txtVenName_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtVenName.KeyDown
+        If e.KeyCode = Keys.F5 Then
+            FrmName = "FRMpo"
+            frmViewVendor.ShowDialog()
+            ' Loads the chosen vendor's brands, as leaving the vendor box does.
+            txtVenName_LostFocus(sender, e)
+        End If
+    End Sub
+
+    Private Sub txtQty1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtQty1.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            e.SuppressKeyPress = True
+            If txtItemCode1.Text = "" Then
+                MsgBox("Please select item.", vbInformation)
+                Exit Sub
+            ElseIf Val(txtQty1.Text) <= 0 Then
+                MsgBox("Please input quantity.", vbInformation)
+                Exit Sub
+            End If
+            d1.Rows.Add()
+            i = d1.Rows.Count - 1
+            d1.Item("Ln1", i).Value = i + 1
+            d1.Item("Itemcode", i).Value = txtItemCode1.Text
+            d1.Item("itemname", i).Value = txtItemName1.Text
+            d1.Item("skuCode", i).Value = txtSkuCode.Text
+            d1.Item("U_qty", i).Value = CInt(txtQty1.Text)
+            d1.Item("uPrice", i).Value = FormatNumber(itemCost, 2)
+            d1.Item("tPrice", i).Value = FormatNumber(CInt(txtQty1.Text) * itemCost, 2)
+            computeTotal()
+            ClearFields()
+            txtItemName1.Focus()
+        End If
+    End Sub
+
+    Private Sub computeTotal()
+        txtGross.Text = FormatNumber(New Tool().getTotal(d1, 6), 2)
+        txtNet.Text = FormatNumber(CDbl(txtGross.Text) - Val(Replace(txtDiscount.Text, ",", "")), 2)
     End Sub
 End Class
 End Namespace

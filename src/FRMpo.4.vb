@@ -3,7 +3,7 @@ Partial Public Class FRMpo
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub btnCancel_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCancel_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         If MsgBox("Are you sure you want to cancel this PO?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         Using cn As New SqlClient.SqlConnection(cnStrLive)
             If cn.State = ConnectionState.Closed Then cn.Open()
@@ -22,7 +22,7 @@ Partial Public Class FRMpo
         End Using
     End Sub
 
-    Private Sub btnDuplicate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDuplicate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDuplicate.Click
         If MsgBox("Are you sure you want to duplicate this PO?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
 
         Using cn As New SqlClient.SqlConnection(cnStrLive)

@@ -503,7 +503,7 @@ Public Class FrmItemMaintenance
                         d.Item("itemcode", i).Value = dr("itemcode")
                         d.Item("itemName", i).Value = dr("itemname")
                         d.Item("skuCode", i).Value = dr("SKUCODE")
-                        d.Item("skuCode1", i).Value = dr("SKUCODE1")
+                        d.Item("skucode1", i).Value = dr("SKUCODE1")
                         d.Item("MYOBCode", i).Value = dr("MYOBCode")
 
                         d.Item("status", i).Value = dr("stockStatus")

@@ -115,8 +115,9 @@ Public Class Tool
         Return col
     End Function
     ''' <summary>
-    ''' Copies a column only to a public property whose name matches exactly. Unmatched columns are
-    ''' ignored. A value the property type can't accept, DBNull included, makes SetValue throw.
+    ''' Copies a column only to a public property whose name matches, ignoring case. Unmatched
+    ''' columns are ignored. A value the property type can't accept, DBNull included, makes SetValue
+    ''' throw.
     ''' </summary>
     Private Shared Function GetItem(Of T)(ByVal dr As DataRow) As T
         Dim temp As Type = GetType(T)
@@ -124,7 +125,7 @@ Public Class Tool
 
         For Each column As DataColumn In dr.Table.Columns
             For Each pro As PropertyInfo In temp.GetProperties()
-                If pro.Name = column.ColumnName Then
+                If String.Equals(pro.Name, column.ColumnName, StringComparison.OrdinalIgnoreCase) Then
                     pro.SetValue(obj, dr(column.ColumnName), Nothing)
                 Else
                     Continue For
@@ -143,7 +144,7 @@ Public Class Tool
 
         For Each column As DataColumn In dr.Table.Columns
             For Each pro As PropertyInfo In temp.GetProperties()
-                If pro.Name = column.ColumnName Then
+                If String.Equals(pro.Name, column.ColumnName, StringComparison.OrdinalIgnoreCase) Then
                     pro.SetValue(obj, dr(column.ColumnName), Nothing)
                 Else
                     Continue For

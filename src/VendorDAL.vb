@@ -69,7 +69,7 @@ Public Class VendorDAL
                 Dim lastID As String = sql.ExecScalar(SPVendorUpdateInsert, New SqlParameter("param", If(Vendor.VendorCode = 0, "insert-vendor", "update-vendor")),
                                                       New SqlParameter("VendorCode", Vendor.VendorCode),
                                                       New SqlParameter("VendorName", Vendor.VendorName),
-                                                      New SqlParameter("Stat", Vendor.Stat), New SqlParameter("CreatedBy", "Me"))
+                                                      New SqlParameter("Stat", Vendor.Stat), New SqlParameter("CreatedBy", Vendor.EnBy))
 
                 ' A result of 0 means the vendor already exists. No address has been written yet,
                 ' so the rollback only undoes the vendor step.

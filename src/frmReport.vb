@@ -18,12 +18,15 @@ Public Class frmReport
             Dim filePath As String = Application.StartupPath & "\Report\rptPO.rpt"
             report.Load(filePath)
             report.SetDatabaseLogon("sapdb", "YOUR_DB_PASSWORD")
-            param.ParameterFieldName = "@function "
-            param.ParameterFieldName = "@docEntry"
-
+            param.ParameterFieldName = "@function"
             paramDiv.Value = "printPO"
-            paramDiv.Value = docEntry
+            param.CurrentValues.Add(paramDiv)
+            params.Add(param)
 
+            param = New ParameterField
+            paramDiv = New ParameterDiscreteValue
+            param.ParameterFieldName = "@docEntry"
+            paramDiv.Value = docEntry
             param.CurrentValues.Add(paramDiv)
             params.Add(param)
             CrystalReportViewer1.ParameterFieldInfo = params

@@ -3,8 +3,8 @@ Public Class frmVendorMaintenance
     Private ReadOnly _IVedor As IVendor
     Private Sub frmVendorMaintenance_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call LoadVendor()
-        ' Clicking New resets the editor to a blank vendor with Status checked.
-        btnNew.PerformClick()
+        ' Resets the editor to a blank vendor with Status checked.
+        Call setDefault()
     End Sub
     Public Sub setDefault()
         txtVenCode.Text = ""
@@ -31,7 +31,7 @@ Public Class frmVendorMaintenance
         vMaint.VendorCode = If(String.IsNullOrEmpty(txtVenCode.Text), 0, txtVenCode.Text)
         vMaint.VendorName = txtVenName.Text
         vMaint.Stat = If(chkStat.Checked, 1, 0)
-        vMaint.EnBy = "me"
+        vMaint.EnBy = empName
         Dim res As Boolean
         For i = 0 To dDet.Rows.Count - 1
             ' Rows whose address is empty are not saved. Under VB's loose comparison a Nothing
@@ -47,7 +47,7 @@ Public Class frmVendorMaintenance
                 ' Nothing into 0.
                 addObj.DocEntry = Convert.ToInt32(dDet("Docentry", i).Value)
                 addObj.Addrss = Convert.ToString(dDet("Addrss", i).Value)
-                addObj.ContP = user.id
+                addObj.ContP = If(user Is Nothing, 0, user.id)
                 addObj.ContN = Convert.ToString(dDet("ContN", i).Value)
                 addObj.Email = Convert.ToString(dDet("Email", i).Value)
                 addObj.Brand = Convert.ToString(dDet("cboBrand", i).Value)
@@ -76,6 +76,7 @@ Public Class frmVendorMaintenance
     End Sub
 
     Private Sub pbclose_Click(sender As Object, e As EventArgs) Handles pbclose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 
@@ -101,7 +102,7 @@ Public Class frmVendorMaintenance
             d2.Rows.Add()
             i = d2.Rows.Count - 1
             d2("VendorCode", i).Value = row("VendorCode")
-            d2("Vendorname", i).Value = row("Vendorname")
+            d2("VendorName", i).Value = row("Vendorname")
             ' Any Stat above 0 shows as Active. For example, 1 shows Active and 0 shows
             ' Deactivated.
             d2("Status", i).Value = If(Convert.ToInt32(row("Stat")) > 0, "Active", "Deactivated")
@@ -150,9 +151,9 @@ Public Class frmVendorMaintenance
                 Exit Sub
             End If
             Dim vDAL As New VendorBL(New VendorDAL)
-            ' The row leaves the grid only when the removal reports success. Unsaved rows send
-            ' Docentry 0.
-            Dim res As Boolean = vDAL.RemoveVendorAddressByDocentry(Convert.ToInt32(dDet("Docentry", e.RowIndex).Value))
+            ' A saved row leaves the grid only when the removal reports success. An unsaved row
+            ' (Docentry 0) has nothing to delete and leaves at once.
+            Dim res As Boolean = Convert.ToInt32(dDet("Docentry", e.RowIndex).Value) = 0 OrElse vDAL.RemoveVendorAddressByDocentry(Convert.ToInt32(dDet("Docentry", e.RowIndex).Value))
             If res Then
                 dDet.Rows.RemoveAt(e.RowIndex)
             End If

@@ -18,7 +18,7 @@ Public Class frmViewVendor
         str = "EXEC spTools @function ='loadVendor',@cardname =@cardname "
         cmd = New SqlCommand(str, cn)
         ' Apostrophes are stripped before binding, so O'Neil is searched as ONeil.
-        cmd.Parameters.AddWithValue("@cardname", Replace(txtVenName.Text, "'", ""))
+        cmd.Parameters.AddWithValue("@cardname", If(Replace(txtVenName.Text, "'", ""), ""))
         ' Zero means no timeout; the search waits as long as the procedure runs.
         cmd.CommandTimeout = 0
         Dim dr As SqlDataReader = cmd.ExecuteReader
@@ -51,6 +51,7 @@ Public Class frmViewVendor
     ''' The form has no title bar, so this picture is its close control.
     ''' </summary>
     Private Sub pbclose_Click(sender As Object, e As EventArgs) Handles pbclose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 
@@ -59,7 +60,7 @@ Public Class frmViewVendor
         If cn.State = ConnectionState.Closed Then cn.Open()
         str = "EXEC spTools @function ='loadVendor',@cardname =@cardname "
         cmd = New SqlCommand(str, cn)
-        cmd.Parameters.AddWithValue("@cardname", Replace(txtVenName.Text, "'", ""))
+        cmd.Parameters.AddWithValue("@cardname", If(Replace(txtVenName.Text, "'", ""), ""))
         cmd.CommandTimeout = 0
         Dim dr As SqlDataReader = cmd.ExecuteReader
         i = 0
@@ -106,6 +107,7 @@ Public Class frmViewVendor
             FRMpo.txtVenConPerson.Text = d.Item("person", d.CurrentRow.Index).Value
             FRMpo.VenConNum.Text = d.Item("number", d.CurrentRow.Index).Value
 
+            Me.Close()
             Me.Dispose()
         End If
 

@@ -103,6 +103,10 @@ BEGIN
     DECLARE @base INT
     DECLARE @bc VARCHAR(3)
     DECLARE @cc VARCHAR(3)
+    SET @itemcode = ISNULL(@itemcode, '')
+    SET @SKUCODE = ISNULL(@SKUCODE, '')
+    SET @MYOBCode = ISNULL(@MYOBCode, '')
+    SET @brand = ISNULL(@brand, '')
     IF ISNULL(@SRP, '') = '' SET @SRP = '0'
     IF ISNULL(@poCost, '') = '' SET @poCost = '0'
     IF ISNULL(@unitCost, '') = '' SET @unitCost = '0'
