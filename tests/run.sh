@@ -14,6 +14,7 @@ python3 stubs/sqlserver/sqlserver.py --port "$port" --db "$tmp/test.db" > "$tmp/
 server=$!
 trap 'kill $server 2>/dev/null; rm -rf "$tmp"' EXIT
 for _ in $(seq 100); do grep -qs listening "$tmp/server.log" && break; sleep 0.2; done
+grep -qs listening "$tmp/server.log" || { cat "$tmp/server.log"; exit 1; }
 runner=$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3" -path '*net48*' -name xunit.console.exe | head -1)
 export MONO_IOMAP=all
 status=0
