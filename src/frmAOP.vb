@@ -68,15 +68,14 @@ Public Class frmAOP
                         "Left join [Grpcode] t2 (nolock) on t1.Groupcode = t2.Groupcode Where t1.docentry in (" & vInList & ") "
 
         Dim ocmd As New SqlClient.SqlCommand(strpara, icn)
-        AddCustIDParams(ocmd, vIds)
         ocmd.CommandTimeout = 0
-        ocmd.ExecuteNonQuery()
 
         ' The union adds one row per customer tagged 1, with a null SalesID and its invoice totals
         ' summed from #tmp. "order by 4,1" sorts by CustomerCode and then by the tag, so each
         ' customer row comes just before its invoices. Both selects must keep the same 8 columns
-        ' in the same order.
-        strpara = "Select * From #tmp union all " & _
+        ' in the same order. A parameterised command runs in its own scope, so #tmp is made and
+        ' read in the same command.
+        strpara = strpara & "Select * From #tmp union all " & _
                        "Select 1,null,null,t1.DocEntry,t1.Customername,isnull((Select Sum(TotalAmt) From #tmp a where a.customercode = t1.Docentry),0),null,        t2.GroupName " & _
                        "From [CustMasterHdr] t1 (nolock) Left join [Grpcode] t2 (nolock) on t1.Groupcode = t2.Groupcode Where t1.docentry in (" & vInList & ") order by 4,1"
         ocmd = New SqlClient.SqlCommand(strpara, icn)
@@ -151,6 +150,7 @@ Public Class frmAOP
 
         Dim r As Integer
         r = 0
+        d.Rows.Clear()
         If odr.HasRows = True Then
             While odr.Read
                 d.Rows.Add()
@@ -230,6 +230,8 @@ Public Class frmAOP
                 Dim vTmpCurr As Double
                 vTmpCurr = CDbl(txtBal.Text)
 
+                d.Item("CheckNumber", d.CurrentRow.Index).Value = txtCheckNumber.Text
+                d.Item("BankCode", d.CurrentRow.Index).Value = cboBank.Text
                 d.Item("Amount", d.CurrentRow.Index).Value = IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value < vTmpCurr, FormatNumber(CDbl(d.Item("TotalAmt", d.CurrentRow.Index).Value), 2), FormatNumber(vTmpCurr, 2))
                 d.Item("Balance", d.CurrentRow.Index).Value = IIf(vTmpCurr < 0, FormatNumber(0, 2), FormatNumber(vTmpCurr - (CDbl(d.Item("Amount", d.CurrentRow.Index).Value) + CDbl(d.Item("EWTAmt", d.CurrentRow.Index).Value)), 2))
 
@@ -335,9 +337,7 @@ Public Class frmAOP
     End Function
 
     Public Function ComputetotalBal()
-        ' The total is held as an Integer, so each step rounds to whole units. Adding 1,500.75
-        ' gives 1,501.
-        Dim TotalAllocated As Integer = 0
+        Dim TotalAllocated As Double = 0
         For i = 0 To d.Rows.Count - 1
             If d.Item("chk", i).Value = True Then
                 If d.Item("CustomerName", i).Value = "" Then
@@ -351,7 +351,7 @@ Public Class frmAOP
     End Function
 
     Public Function ComputeAppBal()
-        Dim TotalAllocated As Integer = 0
+        Dim TotalAllocated As Double = 0
         For i = 0 To d.Rows.Count - 1
             If d.Item("chk", i).Value = True Then
                 If d.Item("CustomerName", i).Value = "" Then
@@ -508,7 +508,7 @@ Public Class frmAOP
             ' This stores the position of the selected currency as text, for example "0" for the
             ' first list entry, not the currency code. When nothing is selected it stores "-1".
             ocmd.Parameters.AddWithValue("@Curr", CStr(cboCurr.SelectedIndex))
-            ocmd.Parameters.AddWithValue("@PostedBy", vUname & "")
+            ocmd.Parameters.AddWithValue("@PostedBy", UserAccountModule.UserName & "")
             ocmd.ExecuteNonQuery()
 
             ' The new header key is read back inside the same transaction as the largest DocEntry.
@@ -521,12 +521,13 @@ Public Class frmAOP
 
             Dim LNum As Integer
             LNum = 1
-            ' Every grid row writes a cheque line with TransType 1, whether or not it is ticked. A
-            ' row with a non-zero EWT writes an extra TransType 0 line first, and both lines share
-            ' the same LineNum.
+            ' Every ticked invoice row writes a cheque line with TransType 1. A row with a non-zero
+            ' EWT writes a TransType 0 line first, and both lines share the same LineNum. Customer
+            ' rows carry no SalesID and write nothing.
             For i = 0 To d.Rows.Count - 1
+                If d.Item("SalesID", i).Value & "" = "" Then Continue For
                 'transactiontype = 0 (Ewt),1(cheque)
-                If d.Item("EWTAmt", i).Value <> FormatNumber(0, -1) Then
+                If CDbl(d.Item("EWTAmt", i).Value) <> 0 Then
                     strpara = "Insert into AOP_Dtl(Docentry,Linenum,BaseEntry,TransType,ChNo,BankCode,AppAmt) values(@DocEntry,@LineNum,@BaseEntry,'0',null,null,@AppAmt)"
                     ocmd.CommandTimeout = 0
                     ocmd = New SqlClient.SqlCommand(strpara, icn)
@@ -537,18 +538,18 @@ Public Class frmAOP
                     ocmd.ExecuteNonQuery()
                 End If
 
-                strpara = "Insert into AOP_Dtl(Docentry,Linenum,BaseEntry,TransType,ChNo,BankCode,AppAmt) values(@DocEntry,@LineNum,@BaseEntry,'1',@ChNo,@BankCode,@AppAmt)"
-                ocmd.CommandTimeout = 0
-                ocmd = New SqlClient.SqlCommand(strpara, icn)
-                ocmd.Parameters.AddWithValue("@DocEntry", vDocEntry)
-                ocmd.Parameters.AddWithValue("@LineNum", CStr(LNum))
-                ocmd.Parameters.AddWithValue("@BaseEntry", d.Item("SalesID", i).Value & "")
-                ocmd.Parameters.AddWithValue("@ChNo", d.Item("CheckNumber", i).Value & "")
-                ocmd.Parameters.AddWithValue("@BankCode", d.Item("BankCode", i).Value & "")
-                ' A row whose Amount is blank, such as one never allocated or one unticked, makes
-                ' CDbl throw. Control then goes to the rollback.
-                ocmd.Parameters.AddWithValue("@AppAmt", CDbl(FormatNumber(CDbl(d.Item("Amount", i).Value), 2)))
-                ocmd.ExecuteNonQuery()
+                If d.Item("Chk", i).Value = True Then
+                    strpara = "Insert into AOP_Dtl(Docentry,Linenum,BaseEntry,TransType,ChNo,BankCode,AppAmt) values(@DocEntry,@LineNum,@BaseEntry,'1',@ChNo,@BankCode,@AppAmt)"
+                    ocmd.CommandTimeout = 0
+                    ocmd = New SqlClient.SqlCommand(strpara, icn)
+                    ocmd.Parameters.AddWithValue("@DocEntry", vDocEntry)
+                    ocmd.Parameters.AddWithValue("@LineNum", CStr(LNum))
+                    ocmd.Parameters.AddWithValue("@BaseEntry", d.Item("SalesID", i).Value & "")
+                    ocmd.Parameters.AddWithValue("@ChNo", d.Item("CheckNumber", i).Value & "")
+                    ocmd.Parameters.AddWithValue("@BankCode", d.Item("BankCode", i).Value & "")
+                    ocmd.Parameters.AddWithValue("@AppAmt", CDbl(FormatNumber(CDbl(d.Item("Amount", i).Value), 2)))
+                    ocmd.ExecuteNonQuery()
+                End If
 
                 LNum = LNum + 1
             Next
@@ -569,11 +570,9 @@ Public Class frmAOP
     End Sub
 
     Public Function TotalAppAmt()
-        ' Integer accumulation rounds each step, so 1,500.75 plus 2,000.75 gives 1,501 and then
-        ' 3,502. This is the value posted as the header AppAmt.
-        Dim TotalAllocated As Integer = 0
+        Dim TotalAllocated As Double = 0
         For i = 0 To d.Rows.Count - 1
-            If d.Item("chk", i).Value = True Then
+            If d.Item("chk", i).Value = True And d.Item("SalesID", i).Value & "" <> "" Then
                 TotalAllocated = TotalAllocated + (CDbl(d.Item("Amount", i).Value) + CDbl(d.Item("EWTAmt", i).Value))
             End If
         Next

@@ -5,9 +5,6 @@ Public Class frmSalesApproval
     Public Const DEFAULT_NUM_VALUE As String = "0.00"
     Private Sub frmSalesOrder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' UserID is sent as @EncoderID when the header is saved.
-        UserID = "001"
-        UserName = "Alex Rivera(Admin)"
         ' Button states follow the status text. CREATED allows post and cancel, CONFIRMED allows
         ' only picking, and any other status disables all three.
         Select Case txtStatus.Text
@@ -49,13 +46,14 @@ Public Class frmSalesApproval
         cboMonth.Items.Clear()
         For _month As Integer = 1 To 12
             ' Month names come from the current culture, so they follow the user's locale.
-            cboMonth.Items.Add(Globalization.CultureInfo.CurrentCulture.DateTimeFormat.MonthNames(_month))
+            cboMonth.Items.Add(Globalization.CultureInfo.CurrentCulture.DateTimeFormat.MonthNames(_month - 1))
         Next
-        cboMonth.Text = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.MonthNames(Now.Month)
+        cboMonth.Text = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.MonthNames(Now.Month - 1)
     End Sub
 
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnaddItem.Click
+        vFind = Me.Name
         frmSearchItem.ShowDialog()
     End Sub
 
@@ -73,14 +71,13 @@ Public Class frmSalesApproval
             d.Item("no", y).Value = y + 1
             d.Item("itemcode", y).Value = itemcode
             d.Item("itemname", y).Value = itemname
-            d.Item("itemGrp", y).Value = itemgrp
-            d.Item("color", y).Value = color
-            d.Item("UnitPrice", y).Value = UnitPrice
-            d.Item("UOM", y).Value = UOM
-            d.Item("Conv", y).Value = Conv
+            d.Item("SKUCode", y).Value = SKU_code
+            d.Item("SRP", y).Value = UnitPrice
             d.Item("Qty", y).Value = Qty
+            d.Item("AppQty", y).Value = Qty
             d.Item("linetotal", y).Value = UnitPrice * Qty
-            CompTotal()
+            d.Item("Action", y).Value = "Delete"
+            getTotal()
         End With
     End Sub
 
@@ -99,11 +96,11 @@ Public Class frmSalesApproval
                 Exit Sub
             End If
 
-            ' The database call runs only when the order number is numeric. It passes only @param
-            ' and @SONo.
+            ' The database call runs only when the order number is numeric. The line is found by
+            ' its item code.
             If IsNumeric(txtSOR.Text) Then
                 Dim obj As New sqlHelper
-                obj.ExecNonQry("spsalesorder", New SqlParameter("@param", "delete-line"), New SqlParameter("@SONo", txtSOR.Text))
+                obj.ExecNonQry("spsalesorder", New SqlParameter("@param", "delete-line"), New SqlParameter("@SONo", txtSOR.Text), New SqlParameter("@Itemcode", d.Item("ItemCode", e.RowIndex).Value))
             End If
 
             ' The row is removed before getTotal so the row count and total exclude it.
@@ -129,7 +126,8 @@ Public Class frmSalesApproval
         ' Each row's AppQty is saved before the header is marked CONFIRMED. Convert.ToInt32 throws
         ' if txtSOR does not hold a whole number.
         For Each itm As DataGridViewRow In d.Rows
-            obj.ExecNonQry("spSalesOrder", New SqlParameter("@param", "Approve-dtl"), New SqlParameter("@AppQty", itm.Cells("AppQty").Value), New SqlParameter("SONo", Convert.ToInt32(txtSOR.Text)))
+            obj.ExecNonQry("spSalesOrder", New SqlParameter("@param", "Approve-dtl"), New SqlParameter("@AppQty", itm.Cells("AppQty").Value), New SqlParameter("SONo", Convert.ToInt32(txtSOR.Text)),
+                           New SqlParameter("@Itemcode", itm.Cells("ItemCode").Value), New SqlParameter("@SKUCode", itm.Cells("SKUCode").Value), New SqlParameter("@SRP", itm.Cells("SRP").Value), New SqlParameter("@Qty", itm.Cells("Qty").Value))
         Next
 
         obj.ExecNonQry("spSalesOrder", New SqlParameter("@param", "Approve-hdr"), New SqlParameter("@Status", "CONFIRMED"), New SqlParameter("SONo", Convert.ToInt32(txtSOR.Text)))
@@ -146,6 +144,7 @@ Public Class frmSalesApproval
     End Sub
 
     Private Sub btnFindCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFindCustomer.Click
+        vFind = Me.Name
         frmSearchCustomer.ShowDialog()
     End Sub
 
@@ -289,9 +288,10 @@ Public Class frmSalesApproval
         txtTotalCount.Text = x
         ' FormatNumber uses two decimals and group separators, so 1234.5 becomes "1,234.50".
         lblTotal.Text = FormatNumber(total, 2)
+        txtTotalPrice.Text = lblTotal.Text
     End Sub
 
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
 
         ' Cancelling needs an order number and a status other than CANCELLED. The order must also
         ' return at least one row from the select procedure.
@@ -316,7 +316,11 @@ Public Class frmSalesApproval
         With frmCancelOrder
             .txtSONo.Text = txtSOR.Text
             .txtCustomer.Text = txtCustomerName.Text
-            .ShowDialog()
+            If .ShowDialog() = DialogResult.OK Then
+                txtStatus.Text = "CANCELLED"
+                btnPost.Enabled = False
+                btnCancel.Enabled = False
+            End If
         End With
     End Sub
 

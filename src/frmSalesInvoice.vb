@@ -12,7 +12,6 @@ Public Class frmSalesInvoice
     End Sub
 
     Private Sub frmSalesInvoice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        UserID = ""
     End Sub
 
     Private Sub btnfindSOR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnfindSOR.Click

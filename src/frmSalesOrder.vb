@@ -13,9 +13,6 @@ Public Class frmSalesOrder
 
         bindMonth()
         bindYr()
-        ' Has to run after Reset. Reset blanks every TextBox placed directly on the form, and
-        ' txtPreparedBy is one of them.
-        txtPreparedBy.Text = ModUser.EmployeeName
 
         dt = New DataTable
         dt = Tools.getStockClassification
@@ -46,10 +43,10 @@ Public Class frmSalesOrder
         cboMonth.Items.Clear()
 
         For ix As Integer = 1 To 12 Step 1
-            cboMonth.Items.Add(CultureInfo.CurrentCulture.DateTimeFormat.MonthNames(ix))
+            cboMonth.Items.Add(CultureInfo.CurrentCulture.DateTimeFormat.MonthNames(ix - 1))
         Next
 
-        cboMonth.Text = CultureInfo.CurrentCulture.DateTimeFormat.MonthNames(Now.Month)
+        cboMonth.Text = CultureInfo.CurrentCulture.DateTimeFormat.MonthNames(Now.Month - 1)
     End Sub
     Private Sub Reset()
         d.Rows.Clear()
@@ -64,21 +61,25 @@ Public Class frmSalesOrder
         btnCancelCreation.Visible = False
         btnPost.Visible = False
 
-        ' Me.Controls holds only direct children. Text boxes inside the group boxes and the panel
-        ' keep their text, and RichTextBoxes are not TextBox, so they keep theirs too.
+        ' Text boxes and rich text boxes on the form and inside its group boxes are blanked.
         For Each c As Control In Me.Controls
-            If TypeOf c Is TextBox Then
+            If TypeOf c Is TextBoxBase Then
                 c.Text = String.Empty
             End If
+            For Each g As Control In c.Controls
+                If TypeOf g Is TextBoxBase Then g.Text = String.Empty
+            Next
         Next
         ' The guard is needed because setting SelectedIndex to 0 on an empty list throws.
         If cboClassification.Items.Count > 0 Then cboClassification.SelectedIndex = 0
         txtEncodeDate.Text = Date.Now.ToShortDateString
+        txtPreparedBy.Text = ModUser.EmployeeName
 
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnaddItem.Click
         ' The item search is limited to the classification currently chosen on this form.
+        vFind = Me.Name
         frmSearchItem._class = Me.cboClassification.Text
         frmSearchItem.BringToFront()
         frmSearchItem.Show()
@@ -112,7 +113,8 @@ Public Class frmSalesOrder
             If IsNumeric(txtSOR.Text) Then
                 Dim _sql As New sqlHelper
                 _sql.ExecNonQry("spsalesorder", New SqlClient.SqlParameter("@param", "delete-line") _
-                                , New SqlClient.SqlParameter("@SONo", txtSOR.Text))
+                                , New SqlClient.SqlParameter("@SONo", txtSOR.Text) _
+                                , New SqlClient.SqlParameter("@Itemcode", d("ItemCode", e.RowIndex).Value))
             End If
 
             ' The row is removed before getTotal so the count and amount no longer include it.
@@ -151,6 +153,7 @@ Public Class frmSalesOrder
         d.Columns("Qty").ReadOnly = False
     End Sub
     Private Sub btnFindCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFindCustomer.Click
+        vFind = Me.Name
         frmSearchCustomer.ShowDialog()
     End Sub
     Private Sub txtCustomerName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCustomerName.TextChanged
@@ -172,7 +175,7 @@ Public Class frmSalesOrder
             Exit Sub
         End If
 
-        If txtTotalPrice.Text = "" Or txtTotalPrice.Text = "0" Then
+        If txtTotalPrice.Text = "" Or txtTotalPrice.Text = DEFAULT_NUM_VALUE Then
             MsgBox("Unable to post due to zero value in total")
             Exit Sub
         End If
@@ -334,7 +337,7 @@ Public Class frmSalesOrder
         With frmCancelOrder
             .txtSONo.Text = txtSOR.Text
             .txtCustomer.Text = txtCustomerName.Text
-            .ShowDialog()
+            If .ShowDialog() = Windows.Forms.DialogResult.OK Then txtStatus.Text = "CANCELLED"
         End With
 
     End Sub
@@ -353,7 +356,8 @@ Public Class frmSalesOrder
         Dim dr = MessageBox.Show("Duplicate record?", "Duplicate", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If dr = Windows.Forms.DialogResult.No Then Exit Sub
         txtStatus.Text = ""
-        txtSOR.Text = "(NEW)"
+        txtSOR.Text = "(New)"
+        btnPost.Text = "&Post (F8)"
         txtEncodeDate.Text = DateTime.Now.ToShortDateString
 
     End Sub
@@ -371,6 +375,8 @@ Public Class frmSalesOrder
             btnDuplicate.PerformClick()
         ElseIf e.KeyCode = Keys.F4 Then
             btnPrint.PerformClick()
+        ElseIf e.KeyCode = Keys.F5 Then
+            btnFindSOR.PerformClick()
         ElseIf e.KeyCode = Keys.F7 Then
             btnCancelCreation.PerformClick()
         ElseIf e.KeyCode = Keys.F8 Then

@@ -129,7 +129,7 @@ Public Class frmSalesViewTransaction
                             .txtPreparedBy.Text = dt.Rows(0).Item("PreparedBy")
                             .cboNotedBy.Text = dt.Rows(0).Item("NotedBy")
                             .txtTotalPrice.Text = FormatNumber(dt.Rows(0).Item("Doctotal"), 2)
-                            .cboMonth.Text = "December"
+                            .cboMonth.Text = If(dt.Rows(0).Item("Monthofsale") = 0, "", Globalization.CultureInfo.CurrentCulture.DateTimeFormat.MonthNames(CInt(dt.Rows(0).Item("Monthofsale")) - 1))
 
                             .d.Rows.Clear()
                             For Each r As DataRow In dt.Rows
@@ -245,7 +245,7 @@ Public Class frmSalesViewTransaction
                 ' approved quantity, not the ordered Qty.
                 With frmSalesInvoice
                     .txtBranch.Text = dt.Rows(0).Item("Branch")
-                    .txtCustomerCode.Text = dt.Rows(0).Item("CustomerCode")
+                    .txtCustomerCode.Text = dt.Rows(0).Item("CustomerID")
                     .txtCustomerName.Text = dt.Rows(0).Item("CustomerName")
                     .txtAddress.Text = dt.Rows(0).Item("Address")
                     .txtDivision.Text = dt.Rows(0).Item("Division")
@@ -264,6 +264,7 @@ Public Class frmSalesViewTransaction
                         .d.Item("SRP", cnt).Value = r.Item("SRP")
                         .d.Item("LineTotal", cnt).Value = r.Item("LineTotal")
                         .d.Item("Qty", cnt).Value = r.Item("AppQty")
+                        .d.Item("NetAmt", cnt).Value = r.Item("LineTotal")
                     Next
 
                     .getTotal()

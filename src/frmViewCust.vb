@@ -4,6 +4,8 @@ Namespace InventorySystem
 Public Class frmViewCust
 
     Private Sub btnLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoad.Click
+        d.Rows.Clear()
+        Loadcust()
     End Sub
 
     Sub Loadcust()
@@ -98,6 +100,7 @@ Public Class frmViewCust
                     vcust = vcust & "'" & d.Item("customerID", Ix).Value & "',"
                 End If
             Next
+            If vcust = "" Then Exit Sub
 
             Call frmAOP.LoadTblMulti(vcust)
             Me.Dispose()
