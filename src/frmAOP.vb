@@ -219,7 +219,7 @@ Public Class frmAOP
             txtBal.Text = CDbl(txtAmount.Text) - CDbl(txtTotalAmt.Text)
         Else    'customer name
             Dim vCust As String
-            vCust = d.Item("customerCode", d.CurrentRow.Index).Value
+            vCust = d.Item("CustomerCode", d.CurrentRow.Index).Value
 
             Dim vCurrBal As String
             vCurrBal = txtBal.Text
@@ -243,7 +243,7 @@ Public Class frmAOP
                 If d.Item("Chk", d.CurrentRow.Index).Value = True Then
                     Dim x As Integer
                     For x = 0 To d.Rows.Count - 1
-                        If d.Item("GroupCode", x).Value = vCust And d.Item("CustomerName", x).Value = "" Then
+                        If d.Item("Groupcode", x).Value = vCust And d.Item("CustomerName", x).Value = "" Then
                             d.Item("Chk", x).Value = True
                             d.Item("CheckNumber", x).Value = txtCheckNumber.Text
                             d.Item("BankCode", x).Value = cboBank.Text
@@ -255,7 +255,7 @@ Public Class frmAOP
                             d.Item("Balance", x).Value = IIf(vTmpCurr < 0, FormatNumber(0, 2), FormatNumber(vTmpCurr - (CDbl(d.Item("Amount", x).Value) + CDbl(d.Item("EWTAmt", x).Value)), 2))
 
                             txtBal.Text = FormatNumber(CDbl(d.Item("Balance", x).Value), 2)
-                        ElseIf d.Item("customercode", x).Value = vCust And d.Item("CustomerName", x).Value <> "" Then
+                        ElseIf d.Item("CustomerCode", x).Value = vCust And d.Item("CustomerName", x).Value <> "" Then
                             d.Item("Amount", x).Value = FormatNumber(txtBal.Text, 2)
                             If CDbl(FormatNumber(CDbl(d.Item("Amount", x).Value - d.Item("TotalAmt", x).Value), 2)) > 0 Then
                                 d.Item("Balance", x).Value = FormatNumber(CDbl(d.Item("Amount", x).Value - d.Item("TotalAmt", x).Value), 2)
@@ -270,7 +270,7 @@ Public Class frmAOP
                     ' totals from the rows still ticked.
                     Dim x As Integer
                     For x = 0 To d.Rows.Count - 1
-                        If d.Item("groupcode", x).Value = vCust Then
+                        If d.Item("Groupcode", x).Value = vCust Then
                             d.Item("Chk", x).Value = False
                             d.Item("CheckNumber", x).Value = ""
                             d.Item("BankCode", x).Value = ""
@@ -324,7 +324,7 @@ Public Class frmAOP
     Public Function comp()
         Dim TotalAllocated As Double = 0
         For i = 0 To d.Rows.Count - 1
-            If d.Item("chk", i).Value = True And d.Item("CustomerName", i).Value = "" Then
+            If d.Item("Chk", i).Value = True And d.Item("CustomerName", i).Value = "" Then
                 If IsDBNull(d.Item("Balance", i).Value) = True Or d.Item("Balance", i).Value = "" Then
                     d.Item("Balance", i).Value = 0
                 End If
@@ -339,7 +339,7 @@ Public Class frmAOP
     Public Function ComputetotalBal()
         Dim TotalAllocated As Double = 0
         For i = 0 To d.Rows.Count - 1
-            If d.Item("chk", i).Value = True Then
+            If d.Item("Chk", i).Value = True Then
                 If d.Item("CustomerName", i).Value = "" Then
                     If IsDBNull(d.Item("TotalAmt", i).Value) = False And d.Item("CheckNumber", i).Value <> "" Then
                         TotalAllocated = TotalAllocated + (d.Item("TotalAmt", i).Value - d.Item("EWTAmt", i).Value)
@@ -353,7 +353,7 @@ Public Class frmAOP
     Public Function ComputeAppBal()
         Dim TotalAllocated As Double = 0
         For i = 0 To d.Rows.Count - 1
-            If d.Item("chk", i).Value = True Then
+            If d.Item("Chk", i).Value = True Then
                 If d.Item("CustomerName", i).Value = "" Then
                     If IsDBNull(d.Item("Amount", i).Value) = False Then
                         ' A non-numeric Amount, including a blank one, counts as 0.
@@ -382,7 +382,7 @@ Public Class frmAOP
 
             ' After hiding everything, only the customer rows are shown again.
             For X1 = 0 To d.Rows.Count - 1
-                If d.Item("customername", X1).Value <> "" Then
+                If d.Item("CustomerName", X1).Value <> "" Then
                     d.Rows(X1).Visible = True
                 End If
             Next
@@ -572,7 +572,7 @@ Public Class frmAOP
     Public Function TotalAppAmt()
         Dim TotalAllocated As Double = 0
         For i = 0 To d.Rows.Count - 1
-            If d.Item("chk", i).Value = True And d.Item("SalesID", i).Value & "" <> "" Then
+            If d.Item("Chk", i).Value = True And d.Item("SalesID", i).Value & "" <> "" Then
                 TotalAllocated = TotalAllocated + (CDbl(d.Item("Amount", i).Value) + CDbl(d.Item("EWTAmt", i).Value))
             End If
         Next

@@ -68,14 +68,14 @@ Public Class frmSalesApproval
         With d
             d.Rows.Add()
             Dim y As Integer = d.RowCount - 1
-            d.Item("no", y).Value = y + 1
-            d.Item("itemcode", y).Value = itemcode
-            d.Item("itemname", y).Value = itemname
+            d.Item("No", y).Value = y + 1
+            d.Item("ItemCode", y).Value = itemcode
+            d.Item("ItemName", y).Value = itemname
             d.Item("SKUCode", y).Value = SKU_code
             d.Item("SRP", y).Value = UnitPrice
             d.Item("Qty", y).Value = Qty
             d.Item("AppQty", y).Value = Qty
-            d.Item("linetotal", y).Value = UnitPrice * Qty
+            d.Item("LineTotal", y).Value = UnitPrice * Qty
             d.Item("Action", y).Value = "Delete"
             getTotal()
         End With
@@ -240,7 +240,7 @@ Public Class frmSalesApproval
         If result = DialogResult.No Then
             Exit Sub
         End If
-        ' Dispose closes the form without raising FormClosing.
+        Me.Close()
         Me.Dispose()
     End Sub
 

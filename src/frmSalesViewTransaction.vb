@@ -37,7 +37,7 @@ Public Class frmSalesViewTransaction
             ' runs 1, 2, 3 from the cleared grid.
             cnt = d.RowCount - 1
             d.Item("No", cnt).Value = cnt + 1
-            d.Item("SONO", cnt).Value = row.Item("SONO")
+            d.Item("SONo", cnt).Value = row.Item("SONO")
             d.Item("Customer", cnt).Value = row.Item("CustomerName")
             d.Item("EncodeBy", cnt).Value = row.Item("EncodeBy")
             ' Convert.ToDateTime throws on DBNull, so every row needs an EncodeDate.
@@ -77,7 +77,7 @@ Public Class frmSalesViewTransaction
                 While dr.Read
                     d.Rows.Add()
                     d.Item("No", i).Value = i + 1
-                    d.Item("SONO", i).Value = dr.Item("SONo")
+                    d.Item("SONo", i).Value = dr.Item("SONo")
                     d.Item("Customer", i).Value = dr.Item("CustomerName")
                     d.Item("EncodeBy", i).Value = dr.Item("EncodeBy")
                     ' Unlike the Find list, the date is shown as the reader returns it, without
@@ -108,7 +108,7 @@ Public Class frmSalesViewTransaction
                                           New SqlParameter("@SONo", d.Item("SONo", e.RowIndex).Value))
             ' Only exact status text matches; FOR PICKING and any other status fall to the
             ' transfer branch.
-            If d.Item("dstatus", e.RowIndex).Value = "CREATED" Then
+            If d.Item("dStatus", e.RowIndex).Value = "CREATED" Then
                 ' Only the CREATED branch checks for an empty result. In the other branches an
                 ' empty result makes Rows(0) raise an error, which the Catch shows as a message.
                 If dt.Rows.Count > 0 Then
@@ -135,10 +135,10 @@ Public Class frmSalesViewTransaction
                             For Each r As DataRow In dt.Rows
                                 .d.Rows.Add()
                                 Dim cnt As Integer = .d.RowCount - 1
-                                .d.Item("no", cnt).Value = cnt + 1
-                                .d.Item("itemcode", cnt).Value = r.Item("Itemcode")
-                                .d.Item("itemname", cnt).Value = r.Item("Itemname")
-                                .d.Item("SKUCODe", cnt).Value = r.Item("SKUCODe")
+                                .d.Item("No", cnt).Value = cnt + 1
+                                .d.Item("ItemCode", cnt).Value = r.Item("Itemcode")
+                                .d.Item("ItemName", cnt).Value = r.Item("Itemname")
+                                .d.Item("SKUCode", cnt).Value = r.Item("SKUCODe")
                                 .d.Item("SRP", cnt).Value = r.Item("SRP")
                                 .d.Item("LineTotal", cnt).Value = r.Item("LineTotal")
                                 .d.Item("Qty", cnt).Value = r.Item("Qty")
@@ -183,10 +183,10 @@ Public Class frmSalesViewTransaction
                             For Each r As DataRow In dt.Rows
                                 .d.Rows.Add()
                                 Dim cnt As Integer = .d.RowCount - 1
-                                .d.Item("no", cnt).Value = cnt + 1
-                                .d.Item("itemcode", cnt).Value = r.Item("Itemcode")
-                                .d.Item("itemname", cnt).Value = r.Item("Itemname")
-                                .d.Item("SKUCODe", cnt).Value = r.Item("SKUCODe")
+                                .d.Item("No", cnt).Value = cnt + 1
+                                .d.Item("ItemCode", cnt).Value = r.Item("Itemcode")
+                                .d.Item("ItemName", cnt).Value = r.Item("Itemname")
+                                .d.Item("SKUCode", cnt).Value = r.Item("SKUCODe")
                                 .d.Item("SRP", cnt).Value = r.Item("SRP")
                                 .d.Item("LineTotal", cnt).Value = r.Item("LineTotal")
                                 .d.Item("Qty", cnt).Value = r.Item("Qty")
@@ -199,11 +199,12 @@ Public Class frmSalesViewTransaction
                             .getTotal()
                             ' frmSalesOrder is filled but not shown from here. This list disposes
                             ' itself, so the order screen must already be open to be seen.
+                            Me.Close()
                             Me.Dispose()
                         End With
                     End If
                 End If
-            ElseIf d.Item("dstatus", e.RowIndex).Value = "CONFIRMED" Then
+            ElseIf d.Item("dStatus", e.RowIndex).Value = "CONFIRMED" Then
                 With frmSalesApproval
                     .txtSOR.Text = dt.Rows(0).Item("SONO")
                     .txtbranch.Text = dt.Rows(0).Item("Branch")
@@ -225,10 +226,10 @@ Public Class frmSalesViewTransaction
                     For Each r As DataRow In dt.Rows
                         .d.Rows.Add()
                         Dim cnt As Integer = .d.RowCount - 1
-                        .d.Item("no", cnt).Value = cnt + 1
-                        .d.Item("itemcode", cnt).Value = r.Item("Itemcode")
-                        .d.Item("itemname", cnt).Value = r.Item("Itemname")
-                        .d.Item("SKUCODe", cnt).Value = r.Item("SKUCODe")
+                        .d.Item("No", cnt).Value = cnt + 1
+                        .d.Item("ItemCode", cnt).Value = r.Item("Itemcode")
+                        .d.Item("ItemName", cnt).Value = r.Item("Itemname")
+                        .d.Item("SKUCode", cnt).Value = r.Item("SKUCODe")
                         .d.Item("SRP", cnt).Value = r.Item("SRP")
                         .d.Item("LineTotal", cnt).Value = r.Item("LineTotal")
                         .d.Item("Qty", cnt).Value = r.Item("Qty")
@@ -240,7 +241,7 @@ Public Class frmSalesViewTransaction
                     .getTotal()
                     .ShowDialog()
                 End With
-            ElseIf d.Item("dstatus", e.RowIndex).Value = "COMPLETED" Then
+            ElseIf d.Item("dStatus", e.RowIndex).Value = "COMPLETED" Then
                 ' A completed order goes to the invoice screen. Its line quantity is AppQty, the
                 ' approved quantity, not the ordered Qty.
                 With frmSalesInvoice
@@ -256,10 +257,10 @@ Public Class frmSalesViewTransaction
                     For Each r As DataRow In dt.Rows
                         .d.Rows.Add()
                         Dim cnt As Integer = .d.RowCount - 1
-                        .d.Item("no", cnt).Value = cnt + 1
+                        .d.Item("No", cnt).Value = cnt + 1
                         .d.Item("SORNumber", cnt).Value = dt.Rows(0).Item("SONO")
-                        .d.Item("itemcode", cnt).Value = r.Item("Itemcode")
-                        .d.Item("itemname", cnt).Value = r.Item("Itemname")
+                        .d.Item("ItemCode", cnt).Value = r.Item("Itemcode")
+                        .d.Item("ItemName", cnt).Value = r.Item("Itemname")
                         .d.Item("SKUCode", cnt).Value = r.Item("SKUCode")
                         .d.Item("SRP", cnt).Value = r.Item("SRP")
                         .d.Item("LineTotal", cnt).Value = r.Item("LineTotal")
@@ -268,6 +269,7 @@ Public Class frmSalesViewTransaction
                     Next
 
                     .getTotal()
+                    Me.Close()
                     Me.Dispose()
                 End With
             Else
@@ -275,6 +277,7 @@ Public Class frmSalesViewTransaction
                     ' Full-row selection makes the double-clicked row the current row.
                     frmTransfer.SONo = d.Item("SONo", d.CurrentRow.Index).Value
                     frmTransfer.Status = d.Item("dStatus", d.CurrentRow.Index).Value
+                    Me.Close()
                     Me.Dispose()
                 End If
             End If

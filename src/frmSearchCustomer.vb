@@ -87,10 +87,12 @@ Public Class frmSearchCustomer
             End With
         End If
 
+        Me.Close()
         Me.Dispose()
     End Sub
 
     Private Sub pbclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbclose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 End Class

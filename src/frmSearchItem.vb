@@ -89,10 +89,12 @@ Public Class frmSearchItem
             frmSalesApproval.AddtoCart(d.Item("ItemCode", r).Value, d.Item("ItemName", r).Value, d.Item("SKUCode", r).Value, "", "", CDbl(d.Item("SRP", r).Value), "", 1, qty)
         End If
 
+        Me.Close()
         Me.Dispose()
     End Sub
 
     Private Sub pbclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbclose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 End Class

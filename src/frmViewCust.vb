@@ -37,7 +37,7 @@ Public Class frmViewCust
                 ' when this runs from Load.
                 d.Rows.Add()
                 d.Item("CustomerID", icount).Value = DRead.Item("CustomerID")
-                d.Item("Customername", icount).Value = DRead.Item("Customername")
+                d.Item("CustomerName", icount).Value = DRead.Item("Customername")
 
                 icount = icount + 1
             End While
@@ -68,6 +68,7 @@ Public Class frmViewCust
     End Sub
 
     Private Sub pbclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbclose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 
@@ -85,9 +86,10 @@ Public Class frmViewCust
 
         If vFind = "frmAOP" Then
 
-            frmAOP.txtCustID.Text = d.Item("customerID", d.CurrentRow.Index).Value
-            frmAOP.txtCustName.Text = d.Item("customerName", d.CurrentRow.Index).Value
+            frmAOP.txtCustID.Text = d.Item("CustomerID", d.CurrentRow.Index).Value
+            frmAOP.txtCustName.Text = d.Item("CustomerName", d.CurrentRow.Index).Value
             frmAOP.LoadTbl()
+            Me.Close()
             Me.Dispose()
 
         ElseIf vFind = "frmAOP_Multi" Then
@@ -97,12 +99,13 @@ Public Class frmViewCust
                 If d.Item("chk", Ix).Value = True Then
                     ' For ticked IDs 5 and 7 this gives "'5','7'," with a trailing comma, and an
                     ' empty string when nothing is ticked.
-                    vcust = vcust & "'" & d.Item("customerID", Ix).Value & "',"
+                    vcust = vcust & "'" & d.Item("CustomerID", Ix).Value & "',"
                 End If
             Next
             If vcust = "" Then Exit Sub
 
             Call frmAOP.LoadTblMulti(vcust)
+            Me.Close()
             Me.Dispose()
 
         End If

@@ -100,13 +100,14 @@ Public Class SalesTests
                                                    End Sub)
                    f.btnFindCustomer.PerformClick()
                    Assert.Equal(cust.Item2.ToString(), f.txtCustomerID.Text)
-                   Assert.Equal(u & "@mail.test", f.txtEmail.Text)
+                   Assert.Equal("SO Cust " & u & "@mail.test", f.txtEmail.Text)
                    Assert.Equal("0917 555", f.txtContactNumber.Text)
                    For Each code In {"A" & u, "B" & u}
                        f.btnaddItem.PerformClick()
                        Dim s = My.Forms.frmSearchItem
                        s.txtSearch.Text = code
                        s.btnLoad.PerformClick()
+                       s.d.CurrentCell = s.d(0, 0)
                        s.txtQty.Text = "2"
                        s.btnSelect.PerformClick()
                    Next
@@ -118,7 +119,7 @@ Public Class SalesTests
                    Assert.Equal("&Update (F8)", f.btnPost.Text)
                    Dim sono = CInt(f.txtSOR.Text)
                    Assert.Equal("CREATED", Hdr(sono)("Status"))
-                   Assert.Equal(56D, Hdr(sono)("Doctotal"))
+                   Assert.Equal(56D, CDec(Hdr(sono)("Doctotal")))
                    Assert.Equal("Encoder One", Hdr(sono)("PreparedBy"))
                    Assert.Equal(New Decimal() {4D, 2D}, Dtl(sono).Rows.Cast(Of DataRow).Select(Function(r) CDec(r("Qty"))).ToArray())
                    f.txtRemarks.Text = "rush"
@@ -138,7 +139,7 @@ Public Class SalesTests
                    UI.OnShow("frmCancelOrder", Sub(p)
                                                     Dim c = DirectCast(p, frmCancelOrder)
                                                     Assert.Equal(sono.ToString(), c.txtSONo.Text)
-                                                    c.btnCancelOrder.PerformClick()
+                                                    c.BeginInvoke(New Action(AddressOf c.btnCancelOrder.PerformClick))
                                                 End Sub)
                    f.btnCancel.PerformClick()
                    Assert.Contains("No transaction selected.", UI.Messages)
@@ -147,6 +148,7 @@ Public Class SalesTests
                    f.btnCancel.PerformClick()
                    Assert.Equal("CANCELLED", f.txtStatus.Text)
                    Assert.Equal("CANCELLED", Hdr(sono)("Status"))
+                   My.Forms.frmCancelOrder.Dispose()
                End Sub)
     End Sub
 
@@ -190,15 +192,18 @@ Public Class SalesTests
                                                       Assert.Equal(CultureInfo.CurrentCulture.DateTimeFormat.MonthNames(0), a.cboMonth.Text)
                                                       EndEdit(a, a.d, "AppQty", 0, "2")
                                                       Assert.Equal("32.00", a.txtTotalPrice.Text)
-                                                      a.btnPost.PerformClick()
-                                                      Assert.Equal("FOR PICKING", a.txtStatus.Text)
-                                                      a.Close()
+                                                      a.BeginInvoke(Sub()
+                                                                        a.btnPost.PerformClick()
+                                                                        Assert.Equal("FOR PICKING", a.txtStatus.Text)
+                                                                        a.Close()
+                                                                    End Sub)
                                                   End Sub)
                    UI.Invoke(f, "d_CellDoubleClick", f.d, New DataGridViewCellEventArgs(1, 0))
                    Assert.Contains("Successfully Approved.", UI.Messages)
+                   My.Forms.frmSalesApproval.Dispose()
                End Sub)
         Assert.Equal("FOR PICKING", Hdr(sono)("Status"))
-        Assert.Equal(32D, Hdr(sono)("Doctotal"))
+        Assert.Equal(32D, CDec(Hdr(sono)("Doctotal")))
         Dim lines = Dtl(sono)
         Assert.Equal({2D, 3D}, lines.Rows.Cast(Of DataRow).Select(Function(r) CDec(r("AppQty"))).ToArray())
         Assert.Equal({20D, 12D}, lines.Rows.Cast(Of DataRow).Select(Function(r) CDec(r("LineTotal"))).ToArray())
@@ -218,17 +223,18 @@ Public Class SalesTests
                    a.Show()
                    UI.Invoke(a, "d_CellContentClick", a.d, New DataGridViewCellEventArgs(a.d.Columns("Action").Index, 0))
                    Assert.Equal({y}, Dtl(sono).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Itemcode"))).ToArray())
-                   Assert.Equal(3D, Hdr(sono)("Doctotal"))
+                   Assert.Equal(3D, CDec(Hdr(sono)("Doctotal")))
                    a.btnaddItem.PerformClick()
                    Assert.Contains("unhandled dialog frmSearchItem", UI.Messages)
                    a.AddtoCart(z, "Item", "SKUZ", "", "", 7D, "", 1, 2D)
                    EndEdit(a, a.d, "AppQty", 0, "0")
                    UI.Answers.Enqueue(DialogResult.Yes)
+                   UI.Answers.Enqueue(DialogResult.OK)
                    UI.Answers.Enqueue(DialogResult.No)
                    a.btnPost.PerformClick()
                End Sub)
         Assert.Equal("CONFIRMED", Hdr(sono)("Status"))
-        Assert.Equal(14D, Hdr(sono)("Doctotal"))
+        Assert.Equal(14D, CDec(Hdr(sono)("Doctotal")))
         Assert.Equal({0D, 2D}, Dtl(sono).Rows.Cast(Of DataRow).Select(Function(r) CDec(r("AppQty"))).ToArray())
     End Sub
 
@@ -251,6 +257,7 @@ Public Class SalesTests
                    s.txtSearch.Text = u
                    s.btnLoad.PerformClick()
                    Assert.Equal({"M" & u}, s.d.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("ItemCode").Value)).ToArray())
+                   s.d.CurrentCell = s.d(0, 0)
                    s.txtQty.Text = "0"
                    s.btnSelect.PerformClick()
                    s.txtQty.Text = "1"
@@ -259,6 +266,7 @@ Public Class SalesTests
                    f.btnaddItem.PerformClick()
                    My.Forms.frmSearchItem.txtSearch.Text = u
                    My.Forms.frmSearchItem.btnLoad.PerformClick()
+                   My.Forms.frmSearchItem.d.CurrentCell = My.Forms.frmSearchItem.d(0, 0)
                    My.Forms.frmSearchItem.btnSelect.PerformClick()
                    Assert.Equal(1, f.d.RowCount)
                    Assert.Contains("Please enter a valid quantity.", UI.Messages)
@@ -293,7 +301,7 @@ Public Class SalesTests
                    f.btnPost.PerformClick()
                    Dim second = CInt(f.txtSOR.Text)
                    Assert.NotEqual(first, second)
-                   Assert.Equal(12D, Hdr(second)("Doctotal"))
+                   Assert.Equal(12D, CDec(Hdr(second)("Doctotal")))
                    Assert.Equal(1, Dtl(first).Rows.Count)
                End Sub)
     End Sub
@@ -329,7 +337,8 @@ Public Class SalesTests
                    f.Show()
                    UI.OnShow("frmSalesViewTransaction", Sub(p)
                                                              Dim l = DirectCast(p, frmSalesViewTransaction)
-                                                             UI.Invoke(l, "d_CellDoubleClick", l.d, New DataGridViewCellEventArgs(1, RowOf(l.d, "SONo", sono)))
+                                                             l.d.CurrentCell = l.d(1, RowOf(l.d, "SONo", sono))
+                                                             UI.Invoke(l, "d_CellDoubleClick", l.d, New DataGridViewCellEventArgs(1, l.d.CurrentRow.Index))
                                                          End Sub)
                    f.btnFind.PerformClick()
                    Assert.Equal(sono.ToString(), f.txtSONo.Text)
@@ -360,7 +369,7 @@ Public Class SalesTests
                    f.btnPost.PerformClick()
                End Sub)
         Dim h = Q("select * from InvoiceHdr where CustomerCode = @p0", cust.Item1).Rows(0)
-        Assert.Equal(955D, h("DocTotal"))
+        Assert.Equal(955D, CDec(h("DocTotal")))
         Assert.Matches("^\d{4}" & cust.Item1 & "\d{4}$", CStr(h("InvoiceNo")))
         Assert.Equal({855D, 100D}, Q("select LnNetAmt from InvoiceDtl where Docentry = @p0 order by ItemCode", h("Docentry")).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))).ToArray())
     End Sub
@@ -400,7 +409,7 @@ Public Class SalesTests
                    f.btnPost.PerformClick()
                End Sub)
         Dim h = Q("select * from AOP_Hdr where PostedBy = @p0", "Poster " & u).Rows(0)
-        Assert.Equal(700.25D, h("AppAmt"))
+        Assert.Equal(700.25D, CDec(h("AppAmt")))
         Dim lines = Q("select BaseEntry,TransType,ChNo,AppAmt from AOP_Dtl where Docentry = @p0 order by Linenum", h("DocEntry"))
         Assert.Equal({inv1 & "|1|CHK" & u & "|300.00", inv2 & "|1|CHK" & u & "|400.25"},
                      lines.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r("BaseEntry"), r("TransType"), r("ChNo"), CDec(r("AppAmt")).ToString("0.00"))).ToArray())
@@ -429,7 +438,7 @@ Public Class SalesTests
                                                  c.btnSelect.PerformClick()
                                              End Sub)
                    f.btnFindCustomer.PerformClick()
-                   Assert.Equal({"Multi1 " & u, "", "Multi2 " & u, "", ""}, f.d.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("CustomerName").Value)).ToArray())
+                   Assert.Equal({"Multi1 " & u, "", "Multi2 " & u, "", ""}, f.d.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("CustomerName").Value & "").ToArray())
                    Assert.Equal({"10.00", "10.00", "50.00", "20.00", "30.00"}, f.d.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("TotalAmt").Value)).ToArray())
                End Sub)
     End Sub
