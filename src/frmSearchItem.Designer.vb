@@ -78,7 +78,7 @@ Partial Class frmSearchItem
         '
         Me.Label2.AutoSize = True
         Me.Label2.Font = New System.Drawing.Font("Verdana", 20.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.ForeColor = System.Drawing.Color.Transparent
+        Me.Label2.ForeColor = System.Drawing.Color.White
         Me.Label2.Location = New System.Drawing.Point(121, 9)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(168, 32)
@@ -90,7 +90,7 @@ Partial Class frmSearchItem
         Me.btnLoad.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnLoad.BackColor = System.Drawing.Color.FromArgb(CType(CType(53, Byte), Integer), CType(CType(152, Byte), Integer), CType(CType(220, Byte), Integer))
         Me.btnLoad.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnLoad.ForeColor = System.Drawing.Color.Transparent
+        Me.btnLoad.ForeColor = System.Drawing.Color.White
         Me.btnLoad.Location = New System.Drawing.Point(539, 93)
         Me.btnLoad.Name = "btnLoad"
         Me.btnLoad.Size = New System.Drawing.Size(70, 24)
@@ -169,7 +169,7 @@ Partial Class frmSearchItem
         Me.btnSelect.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnSelect.BackColor = System.Drawing.Color.FromArgb(CType(CType(53, Byte), Integer), CType(CType(152, Byte), Integer), CType(CType(220, Byte), Integer))
         Me.btnSelect.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnSelect.ForeColor = System.Drawing.Color.Transparent
+        Me.btnSelect.ForeColor = System.Drawing.Color.White
         Me.btnSelect.Location = New System.Drawing.Point(539, 444)
         Me.btnSelect.Name = "btnSelect"
         Me.btnSelect.Size = New System.Drawing.Size(70, 24)
