@@ -130,7 +130,7 @@ Public Class SalesTests
     End Sub
 
     <Fact>
-    Public Sub CancelRequestCancelsTheOrder()
+    Public Sub FindSORLoadsAnOrderAndCancelRequestCancelsIt()
         Dim u = Unique()
         Dim sono = MakeOrder(MakeCustomer("Cancel " & u).Item2, "CREATED", Line(MakeItem("C" & u, 5D), 5D, 1D))
         UI.Run(Sub()
@@ -143,8 +143,13 @@ Public Class SalesTests
                                                 End Sub)
                    f.btnCancel.PerformClick()
                    Assert.Contains("No transaction selected.", UI.Messages)
-                   f.txtSOR.Text = sono.ToString()
-                   f.txtStatus.Text = "CREATED"
+                   UI.Invoke(f, "frmSalesOrder_KeyUp", f, New KeyEventArgs(Keys.F5))
+                   Dim l = My.Forms.frmSalesViewTransaction
+                   l.txtCustomer.Text = "Cancel " & u
+                   l.btnFind.PerformClick()
+                   l.d.CurrentCell = l.d(1, 0)
+                   UI.Invoke(l, "d_CellDoubleClick", l.d, New DataGridViewCellEventArgs(1, 0))
+                   Assert.Equal({sono.ToString(), "CREATED", "1"}, {f.txtSOR.Text, f.txtStatus.Text, f.txtTotalCount.Text})
                    f.btnCancel.PerformClick()
                    Assert.Equal("CANCELLED", f.txtStatus.Text)
                    Assert.Equal("CANCELLED", Hdr(sono)("Status"))
@@ -181,6 +186,7 @@ Public Class SalesTests
     Public Sub ApprovalConfirmsChangedQuantityAndTagsForPicking()
         Dim u = Unique()
         Dim sono = MakeOrder(MakeCustomer("Appr " & u).Item2, "CREATED", Line(MakeItem("P" & u, 10D), 10D, 5D), Line(MakeItem("Q" & u, 4D), 4D, 3D))
+        UserAccountModule.UserID = "E7"
         UI.Run(Sub()
                    Dim f = My.Forms.frmSalesViewTransaction
                    f.Show()
@@ -203,6 +209,7 @@ Public Class SalesTests
                    My.Forms.frmSalesApproval.Dispose()
                End Sub)
         Assert.Equal("FOR PICKING", Hdr(sono)("Status"))
+        Assert.Equal("E7", UserAccountModule.UserID)
         Assert.Equal(32D, CDec(Hdr(sono)("Doctotal")))
         Dim lines = Dtl(sono)
         Assert.Equal({2D, 3D}, lines.Rows.Cast(Of DataRow).Select(Function(r) CDec(r("AppQty"))).ToArray())
