@@ -69,9 +69,9 @@ Public Class CustomerDAL
             Try
                 sqlConn.Open()
                 Dim id As String
-                ' Insert or update is decided by customer name, not by Docentry.
-                Using cmd As New SqlCommand("Select top 1 1 from CustMasterHdr where CustomerName = @CustomerName", sqlConn)
-                    cmd.Parameters.AddWithValue("@CustomerName", ParamValue(custmasterhdr.CustomerName))
+                ' Insert or update is decided by Docentry: 0 or an unknown entry inserts.
+                Using cmd As New SqlCommand("Select top 1 1 from CustMasterHdr where Docentry = @Docentry", sqlConn)
+                    cmd.Parameters.AddWithValue("@Docentry", ParamValue(custmasterhdr.Docentry))
                     ' With no matching row ExecuteScalar returns Nothing, which Convert.ToString
                     ' turns into an empty string, so the insert path is taken.
                     id = Convert.ToString(cmd.ExecuteScalar())
@@ -79,11 +79,10 @@ Public Class CustomerDAL
                 Dim query As String
                 If String.IsNullOrEmpty(id) Then
                     ' The new Docentry is one above the current highest. For example, if the
-                    ' highest is 41 the new row gets 42.
-                    query = "insert into [CustMasterHdr](Docentry,CustomerName,isActive,GroupCode) values((Select Max(Docentry)+1 From [CustMasterHdr]),@CustomerName,@isActive,@GroupCode)"
+                    ' highest is 41 the new row gets 42; the first customer gets 1. The new entry
+                    ' is read back onto the object.
+                    query = "insert into [CustMasterHdr](Docentry,CustomerName,isActive,GroupCode) values((Select isnull(Max(Docentry),0)+1 From [CustMasterHdr]),@CustomerName,@isActive,@GroupCode) Select Max(Docentry) From [CustMasterHdr]"
                 Else
-                    ' The name check picks this path, but the row changed is the one whose
-                    ' Docentry is on the object.
                     query = "update [CustMasterHdr] set Customername = @CustomerName, isActive = @isActive,GroupCode = @GroupCode where  Docentry = @Docentry "
                 End If
                 Using cmd As New SqlCommand(query, sqlConn)
@@ -92,7 +91,11 @@ Public Class CustomerDAL
                     cmd.Parameters.AddWithValue("@GroupCode", ParamValue(custmasterhdr.GroupCode))
                     ' Both statements receive every parameter. The insert does not use @Docentry.
                     cmd.Parameters.AddWithValue("@Docentry", ParamValue(custmasterhdr.Docentry))
-                    cmd.ExecuteNonQuery()
+                    If String.IsNullOrEmpty(id) Then
+                        custmasterhdr.Docentry = cmd.ExecuteScalar()
+                    Else
+                        cmd.ExecuteNonQuery()
+                    End If
                 End Using
             Catch ex As Exception
                 MsgBox("Failed to save! Error: " & ex.Message)
@@ -113,7 +116,7 @@ Public Class CustomerDAL
         ' that code.
         If custmasterdtl.CustomerCode = 0 Then
             ' The new CustomerCode is one above the highest in the whole table, not within the
-            ' header.
+            ' header; the first address gets 1.
             str = "Insert into [dbo].[CustMasterDtl](CustomerCode,BaseEntry,Branch, 	" &
                 "Address,TraderName,Owner,PayerCode, 	" &
                 "PayerDescription,Division, 	" &
@@ -121,7 +124,7 @@ Public Class CustomerDAL
                 "Telephone,EmailAddress,OrderType, 	" &
                 "Terms,CreditLimit,CheckLimit,ReqSL, 	" &
                 "SL,Remarks,CreateBy,CreateDate,	" &
-                "isActive) values((Select max(CustomerCode)+1 From [CustMasterDtl]),@BaseEntry,@Branch,	" &
+                "isActive) values((Select isnull(max(CustomerCode),0)+1 From [CustMasterDtl]),@BaseEntry,@Branch,	" &
                 "@Address,@TraderName,@Owner,@PayerCode,	" &
                 "@PayerDescription,@Division,	" &
                     "@SalesPerson,@SalesPosition,@Mobile,	" &

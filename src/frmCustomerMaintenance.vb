@@ -43,6 +43,7 @@ Public Class frmCustomerMaintenance
         txtSL.Text = ""
         txttelNo.Text = ""
         txtTradename.Text = ""
+        chkAddStat.Checked = True
         cboDivision.Text = ""
         If cboDivision.Items.Count > 0 Then
             cboDivision.SelectedValue = 0
@@ -232,6 +233,7 @@ Public Class frmCustomerMaintenance
             txtReqSL.Text = drBin.Item("ReqSL")
             txtSL.Text = drBin.Item("SL")
             txtRemarks.Text = drBin.Item("Remarks")
+            chkAddStat.Checked = drBin.Item("isActive") = 1
         End If
 
         cmdBin.Dispose()
@@ -265,6 +267,7 @@ Public Class frmCustomerMaintenance
 
         If bln = True Then
             MsgBox("Successfully Saved!")
+            txtCUSTID.Text = c.Docentry
             LoadFlds()
         End If
     End Sub
@@ -452,7 +455,7 @@ Public Class frmCustomerMaintenance
 
         Dim cmdBin As New SqlClient.SqlCommand(sqlbin, cn)
         Dim drBin As SqlClient.SqlDataReader
-        cboPayerName.Items.Clear()
+        cboPayerName.DataSource = Nothing
 
         Dim dbin As New Dictionary(Of String, String)
 
@@ -615,7 +618,7 @@ Public Class frmCustomerMaintenance
         cmd.TraderName = txtTradename.Text
         cmd.Owner = txtOwner.Text
         cmd.PayerCode = cboPayerName.SelectedValue
-        cmd.PayerDescription = cboPayerName.SelectedText
+        cmd.PayerDescription = cboPayerName.Text
         cmd.Division = cboDivision.SelectedValue
         cmd.SalesPerson = cboSalesPerson.SelectedValue
         cmd.SalesPosition = txtPosName.Text

@@ -34,6 +34,7 @@ Partial Class frmGroupCodeMaint
         Me.d = New System.Windows.Forms.DataGridView()
         Me.GrpCode = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GrpName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Stat = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.btnSave = New System.Windows.Forms.Button()
         Me.txtSearch = New System.Windows.Forms.TextBox()
         Me.Label5 = New System.Windows.Forms.Label()
@@ -126,7 +127,7 @@ Partial Class frmGroupCodeMaint
         Me.d.AllowUserToAddRows = False
         Me.d.BackgroundColor = System.Drawing.Color.White
         Me.d.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.d.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.GrpCode, Me.GrpName})
+        Me.d.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.GrpCode, Me.GrpName, Me.Stat})
         Me.d.Location = New System.Drawing.Point(315, 80)
         Me.d.Name = "d"
         Me.d.RowHeadersVisible = False
@@ -144,6 +145,12 @@ Partial Class frmGroupCodeMaint
         Me.GrpName.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
         Me.GrpName.HeaderText = "GrandFather Name"
         Me.GrpName.Name = "GrpName"
+        '
+        'Stat
+        '
+        Me.Stat.HeaderText = "Stat"
+        Me.Stat.Name = "Stat"
+        Me.Stat.Visible = False
         '
         'btnSave
         '
@@ -227,6 +234,7 @@ Partial Class frmGroupCodeMaint
     Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents GrpCode As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GrpName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Stat As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents txtSearch As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button

@@ -32,6 +32,7 @@ Public Class frmGroupCodeMaint
                 ' Rows are appended after Clear, so cnt is the index of the row just added.
                 d.Item("GrpCode", cnt).Value = dr("GrpCode")
                 d.Item("Grpname", cnt).Value = dr("Grpname")
+                d.Item("Stat", cnt).Value = dr("Stat")
                 cnt = cnt + 1
             End While
         End If
@@ -91,6 +92,7 @@ Public Class frmGroupCodeMaint
     Sub clrflds()
         txtGRpCode.Text = ""
         txtGrpName.Text = ""
+        chkStat.Checked = True
     End Sub
 
     Private Sub d_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles d.CellContentClick
@@ -101,6 +103,7 @@ Public Class frmGroupCodeMaint
         If d.CurrentRow Is Nothing Then Exit Sub
         txtGRpCode.Text = d.Item("GrpCode", d.CurrentRow.Index).Value
         txtGrpName.Text = d.Item("Grpname", d.CurrentRow.Index).Value
+        chkStat.Checked = d.Item("Stat", d.CurrentRow.Index).Value = 1
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click

@@ -60,6 +60,8 @@ Partial Class frmPayersMaintenance
         'chkStat
         '
         Me.chkStat.AutoSize = True
+        Me.chkStat.Checked = True
+        Me.chkStat.CheckState = System.Windows.Forms.CheckState.Checked
         Me.chkStat.Location = New System.Drawing.Point(40, 80)
         Me.chkStat.Name = "chkStat"
         Me.chkStat.RightToLeft = System.Windows.Forms.RightToLeft.Yes

@@ -6,6 +6,10 @@ Public Class frmPayersMaintenance
         Me.Dispose()
     End Sub
 
+    Private Sub frmPayersMaintenance_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        Loadtable()
+    End Sub
+
     Private Sub btnNew_Click(sender As System.Object, e As System.EventArgs) Handles btnNew.Click
     End Sub
 
@@ -50,7 +54,14 @@ Public Class frmPayersMaintenance
     Sub Clrflds()
         txtPayerscode.Text = ""
         txtPayersDesc.Text = ""
+        chkStat.Checked = True
+    End Sub
 
+    Private Sub d_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles d.MouseDoubleClick
+        If d.CurrentRow Is Nothing Then Exit Sub
+        txtPayerscode.Text = d.Item("code", d.CurrentRow.Index).Value
+        txtPayersDesc.Text = d.Item("desc", d.CurrentRow.Index).Value
+        chkStat.Checked = d.Item("stat", d.CurrentRow.Index).Value = 1
     End Sub
     Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click
 

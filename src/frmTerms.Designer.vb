@@ -116,7 +116,6 @@ Partial Class frmTerms
         '
         'txtNumOfDays
         '
-        Me.txtNumOfDays.Enabled = False
         Me.txtNumOfDays.Location = New System.Drawing.Point(97, 80)
         Me.txtNumOfDays.Name = "txtNumOfDays"
         Me.txtNumOfDays.Size = New System.Drawing.Size(144, 22)
@@ -134,6 +133,8 @@ Partial Class frmTerms
         'chkStat
         '
         Me.chkStat.AutoSize = True
+        Me.chkStat.Checked = True
+        Me.chkStat.CheckState = System.Windows.Forms.CheckState.Checked
         Me.chkStat.Location = New System.Drawing.Point(40, 109)
         Me.chkStat.Name = "chkStat"
         Me.chkStat.RightToLeft = System.Windows.Forms.RightToLeft.Yes
@@ -157,7 +158,6 @@ Partial Class frmTerms
         '
         'txtTermsName
         '
-        Me.txtTermsName.Enabled = False
         Me.txtTermsName.Location = New System.Drawing.Point(97, 52)
         Me.txtTermsName.Name = "txtTermsName"
         Me.txtTermsName.Size = New System.Drawing.Size(144, 22)

@@ -48,6 +48,7 @@ Public Class frmTerms
     End Sub
 
     Private Sub d_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles d.CellContentClick
+        If Me.d.CurrentRow Is Nothing Then Exit Sub
         Me.txtTermsCode.Text = Me.d("Code", Me.d.CurrentRow.Index).Value
         Me.txtTermsName.Text = Me.d("Desc", Me.d.CurrentRow.Index).Value
         Me.txtNumOfDays.Text = Me.d("NumOfDays", Me.d.CurrentRow.Index).Value
@@ -88,7 +89,7 @@ Public Class frmTerms
         cmd.Parameters.AddWithValue("@TermsDesc", Me.txtTermsName.Text)
         cmd.Parameters.AddWithValue("@NumOfDays", Me.txtNumOfDays.Text)
         cmd.Parameters.AddWithValue("@stat", CStr(stat))
-        cmd.Parameters.AddWithValue("@CreateBy", "" & vUname)
+        cmd.Parameters.AddWithValue("@CreateBy", "" & empName)
         ' Both parameters are always added; the insert does not use @DocEntry and the update does
         ' not use @CreateBy.
         cmd.Parameters.AddWithValue("@DocEntry", Me.txtTermsCode.Text)

@@ -88,3 +88,66 @@ CREATE TABLE DeliveryDestination (
     UpdateDate datetime NULL
 )
 GO
+
+CREATE PROCEDURE SPTerms
+    @param varchar(20) = '',
+    @Docentry int = 0,
+    @TermsDesc nvarchar(100) = '',
+    @NumOfDays int = 0,
+    @stat int = 1
+AS
+BEGIN
+    IF @param = 'select'
+    BEGIN
+        SELECT DocEntry, TermsDesc, NumOfDays, stat, CreateBy, CreateDate FROM Terms WHERE stat = 1 ORDER BY TermsDesc
+    END
+    ELSE IF @param = 'insert'
+    BEGIN
+        INSERT INTO Terms (TermsDesc, NumOfDays, stat, CreateDate) VALUES (@TermsDesc, @NumOfDays, @stat, GETDATE())
+        SELECT 1
+    END
+    ELSE IF @param = 'update'
+    BEGIN
+        UPDATE Terms SET TermsDesc = @TermsDesc, NumOfDays = @NumOfDays, stat = @stat WHERE DocEntry = @Docentry
+        SELECT 1
+    END
+    ELSE IF @param = 'delete'
+    BEGIN
+        DELETE FROM Terms WHERE DocEntry = @Docentry
+    END
+END
+GO
+
+CREATE PROCEDURE SPDeliveryDestination
+    @param varchar(20) = '',
+    @DestinationId int = 0,
+    @DestinationDesc nvarchar(200) = '',
+    @IsActive int = NULL,
+    @CreatedBy nvarchar(100) = ''
+AS
+BEGIN
+    IF @param = 'Select'
+    BEGIN
+        SELECT DestinationId, DestinationDesc, CreatedBy, CreatedDate, UpdateBy, UpdateDate, IsActive
+        FROM DeliveryDestination
+        WHERE DestinationDesc LIKE '%' + @DestinationDesc + '%' AND (@IsActive IS NULL OR IsActive = @IsActive)
+        ORDER BY DestinationDesc
+    END
+    ELSE IF @param = 'Insert'
+    BEGIN
+        INSERT INTO DeliveryDestination (DestinationDesc, IsActive, CreatedBy, CreatedDate)
+        VALUES (@DestinationDesc, @IsActive, @CreatedBy, GETDATE())
+    END
+    ELSE IF @param = 'Update'
+    BEGIN
+        UPDATE DeliveryDestination SET DestinationDesc = @DestinationDesc, IsActive = @IsActive,
+            UpdateBy = @CreatedBy, UpdateDate = GETDATE()
+        WHERE DestinationId = @DestinationId
+    END
+    ELSE IF @param = 'check-if-exists'
+    BEGIN
+        SELECT TOP 1 DestinationId FROM DeliveryDestination
+        WHERE DestinationDesc = @DestinationDesc AND DestinationId <> @DestinationId
+    END
+END
+GO
