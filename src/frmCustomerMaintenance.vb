@@ -46,24 +46,24 @@ Public Class frmCustomerMaintenance
         chkAddStat.Checked = True
         cboDivision.Text = ""
         If cboDivision.Items.Count > 0 Then
-            cboDivision.SelectedValue = 0
+            cboDivision.SelectedValue = "0"
         End If
 
         cboOrdType.Text = ""
         If cboOrdType.Items.Count > 0 Then
-            cboOrdType.SelectedValue = 0
+            cboOrdType.SelectedValue = "0"
         End If
         cboPayerName.Text = ""
         If cboPayerName.Items.Count > 0 Then
-            cboPayerName.SelectedValue = 0
+            cboPayerName.SelectedValue = "0"
         End If
         cboSalesPerson.Text = ""
         If cboSalesPerson.Items.Count > 0 Then
-            cboSalesPerson.SelectedValue = 0
+            cboSalesPerson.SelectedValue = "0"
         End If
         cboTerms.Text = ""
         If cboTerms.Items.Count > 0 Then
-            cboTerms.SelectedValue = 0
+            cboTerms.SelectedValue = "0"
         End If
 
     End Sub
@@ -95,7 +95,7 @@ Public Class frmCustomerMaintenance
                 d.Rows.Add()
 
                 d.Item("Code", id).Value = drBin.Item("DocEntry")
-                d.Item("desc", id).Value = drBin.Item("CustomerName")
+                d.Item("Desc", id).Value = drBin.Item("CustomerName")
                 id = id + 1
             End While
         End If
@@ -183,8 +183,8 @@ Public Class frmCustomerMaintenance
         If drbin.HasRows Then
             While drbin.Read
                 dBR.Rows.Add()
-                dBR.Item("DtlCode", id).Value = drbin.Item("customerCode")
-                dBR.Item("addname", id).Value = drbin.Item("TraderName")
+                dBR.Item("Dtlcode", id).Value = drbin.Item("customerCode")
+                dBR.Item("AddName", id).Value = drbin.Item("TraderName")
                 dBR.Item("DtlName", id).Value = drbin.Item("Branch")
                 id = id + 1
             End While
@@ -480,7 +480,7 @@ Public Class frmCustomerMaintenance
         cboPayerName.DisplayMember = "key"
         cboPayerName.ValueMember = "value"
         If cboPayerName.Items.Count > 0 Then
-            cboPayerName.SelectedValue = 0
+            cboPayerName.SelectedValue = "0"
         End If
 
     End Sub
@@ -749,7 +749,7 @@ Public Class frmCustomerMaintenance
             d.Rows.Add()
             Dim rowId As Integer = d.Rows.Count - 1
             d.Item("Code", rowId).Value = dr("DocEntry")
-            d.Item("desc", rowId).Value = dr("CustomerName")
+            d.Item("Desc", rowId).Value = dr("CustomerName")
         Next
     End Sub
 

@@ -3,6 +3,7 @@ Imports System.Data.SqlClient
 Namespace InventorySystem
 Public Class frmDivisionMaintenance
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
     Private Sub frmDivisionMaintenance_Load(sender As Object, e As EventArgs) Handles Me.Load

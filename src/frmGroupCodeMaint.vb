@@ -3,6 +3,7 @@ Imports System.Data.SqlClient
 Namespace InventorySystem
 Public Class frmGroupCodeMaint
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
     Private Sub frmGroupCodeMaint_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -31,7 +32,7 @@ Public Class frmGroupCodeMaint
                 d.Rows.Add()
                 ' Rows are appended after Clear, so cnt is the index of the row just added.
                 d.Item("GrpCode", cnt).Value = dr("GrpCode")
-                d.Item("Grpname", cnt).Value = dr("Grpname")
+                d.Item("GrpName", cnt).Value = dr("Grpname")
                 d.Item("Stat", cnt).Value = dr("Stat")
                 cnt = cnt + 1
             End While
@@ -102,7 +103,7 @@ Public Class frmGroupCodeMaint
     Private Sub d_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles d.MouseDoubleClick
         If d.CurrentRow Is Nothing Then Exit Sub
         txtGRpCode.Text = d.Item("GrpCode", d.CurrentRow.Index).Value
-        txtGrpName.Text = d.Item("Grpname", d.CurrentRow.Index).Value
+        txtGrpName.Text = d.Item("GrpName", d.CurrentRow.Index).Value
         chkStat.Checked = d.Item("Stat", d.CurrentRow.Index).Value = 1
     End Sub
 

@@ -3,6 +3,7 @@ Namespace InventorySystem
 Public Class frmPayersMaintenance
 
     Private Sub btnClose_Click(sender As System.Object, e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 
@@ -32,11 +33,10 @@ Public Class frmPayersMaintenance
         If dr.HasRows Then
             While dr.Read
                 d.Rows.Add()
-                ' Grid column and reader field lookups by name ignore case here, so "code" and
-                ' "DEsc" still find Code, Desc and PayerDesc.
-                d.Item("code", ctr).Value = dr("PayerCode")
-                d.Item("DEsc", ctr).Value = dr("PayerDEsc")
-                d.Item("stat", ctr).Value = dr("stat")
+                ' Reader field lookups by name ignore case, so "PayerDEsc" still finds PayerDesc.
+                d.Item("Code", ctr).Value = dr("PayerCode")
+                d.Item("Desc", ctr).Value = dr("PayerDEsc")
+                d.Item("Stat", ctr).Value = dr("stat")
                 ctr = ctr + 1
             End While
 
@@ -59,9 +59,9 @@ Public Class frmPayersMaintenance
 
     Private Sub d_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles d.MouseDoubleClick
         If d.CurrentRow Is Nothing Then Exit Sub
-        txtPayerscode.Text = d.Item("code", d.CurrentRow.Index).Value
-        txtPayersDesc.Text = d.Item("desc", d.CurrentRow.Index).Value
-        chkStat.Checked = d.Item("stat", d.CurrentRow.Index).Value = 1
+        txtPayerscode.Text = d.Item("Code", d.CurrentRow.Index).Value
+        txtPayersDesc.Text = d.Item("Desc", d.CurrentRow.Index).Value
+        chkStat.Checked = d.Item("Stat", d.CurrentRow.Index).Value = 1
     End Sub
     Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click
 

@@ -3,6 +3,7 @@ Namespace InventorySystem
 Public Class frmTerms
 
     Private Sub btnClose_Click(sender As System.Object, e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
     Private Sub frmTerms_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
@@ -35,7 +36,7 @@ Public Class frmTerms
                 Me.d("Code", i).Value = reader("DocEntry")
                 Me.d("Desc", i).Value = reader("TermsDesc")
                 Me.d("NumOfDays", i).Value = reader("NumOfDays")
-                Me.d("stat", i).Value = reader("Stat")
+                Me.d("Stat", i).Value = reader("Stat")
                 i = i + 1
             Loop
         End If
@@ -54,7 +55,7 @@ Public Class frmTerms
         Me.txtNumOfDays.Text = Me.d("NumOfDays", Me.d.CurrentRow.Index).Value
         Me.chkStat.Checked = False
         ' Only a stored 1 counts as active; any other value leaves the box unchecked.
-        If Me.d("stat", Me.d.CurrentRow.Index).Value = 1 Then
+        If Me.d("Stat", Me.d.CurrentRow.Index).Value = 1 Then
             Me.chkStat.Checked = True
         End If
     End Sub

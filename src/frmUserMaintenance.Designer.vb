@@ -53,8 +53,8 @@ Partial Class frmUserMaintenance
         Me.btnSave = New System.Windows.Forms.Button()
         Me.d = New System.Windows.Forms.DataGridView()
         Me.ID = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.EmpID = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.EmpName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.EmployeeID = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.EmployeeName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.UserName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.UType = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Status = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -321,7 +321,7 @@ Partial Class frmUserMaintenance
         Me.d.AllowUserToAddRows = False
         Me.d.BackgroundColor = System.Drawing.Color.White
         Me.d.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.d.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ID, Me.EmpID, Me.EmpName, Me.UserName, Me.UType, Me.Status})
+        Me.d.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ID, Me.EmployeeID, Me.EmployeeName, Me.UserName, Me.UType, Me.Status})
         Me.d.Location = New System.Drawing.Point(315, 53)
         Me.d.Name = "d"
         Me.d.ReadOnly = True
@@ -336,17 +336,17 @@ Partial Class frmUserMaintenance
         Me.ID.Visible = False
         Me.ID.Width = 60
         '
-        'EmpID
+        'EmployeeID
         '
-        Me.EmpID.HeaderText = "Employee ID"
-        Me.EmpID.Name = "EmpID"
-        Me.EmpID.Width = 90
+        Me.EmployeeID.HeaderText = "Employee ID"
+        Me.EmployeeID.Name = "EmployeeID"
+        Me.EmployeeID.Width = 90
         '
-        'EmpName
+        'EmployeeName
         '
-        Me.EmpName.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
-        Me.EmpName.HeaderText = "Employee Name"
-        Me.EmpName.Name = "EmpName"
+        Me.EmployeeName.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.EmployeeName.HeaderText = "Employee Name"
+        Me.EmployeeName.Name = "EmployeeName"
         '
         'UserName
         '
@@ -440,8 +440,8 @@ Partial Class frmUserMaintenance
     Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents d As System.Windows.Forms.DataGridView
     Friend WithEvents ID As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents EmpID As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents EmpName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EmployeeID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EmployeeName As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents UserName As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents UType As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Status As System.Windows.Forms.DataGridViewTextBoxColumn

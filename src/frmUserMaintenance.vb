@@ -3,6 +3,7 @@ Imports System.Data.SqlClient
 Namespace InventorySystem
 Public Class frmUserMaintenance
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
     Private Sub frmUserMaintenance_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -20,8 +21,8 @@ Public Class frmUserMaintenance
         While dr.Read
             d.Rows.Add()
             d.Item("ID", cnt).Value = dr("id")
-            d.Item("EmpID", cnt).Value = dr("empid")
-            d.Item("EmpName", cnt).Value = dr("empname")
+            d.Item("EmployeeID", cnt).Value = dr("empid")
+            d.Item("EmployeeName", cnt).Value = dr("empname")
             d.Item("UserName", cnt).Value = dr("userName")
             d.Item("UType", cnt).Value = dr("uType")
             d.Item("Status", cnt).Value = dr("status")
