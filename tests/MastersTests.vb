@@ -207,7 +207,7 @@ Public Class MastersTests
                    t.btnAdd.PerformClick()
                End Sub)
         Assert.Equal(1, Q("SELECT 1 FROM PyrMaint WHERE PayerDesc LIKE @p0 AND Stat = 1", "%" & k).Rows.Count)
-        Dim terms = Q("SELECT NumOfDays, CreateBy FROM Terms WHERE TermsDesc = @p0", "T " & k)
+        Dim terms = Q("SELECT NumOfDays FROM Terms WHERE TermsDesc = @p0", "T " & k)
         Assert.Equal(60, CInt(terms.Rows(0)(0)))
         Assert.Equal(1, terms.Rows.Count)
     End Sub
