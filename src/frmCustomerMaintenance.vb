@@ -43,26 +43,27 @@ Public Class frmCustomerMaintenance
         txtSL.Text = ""
         txttelNo.Text = ""
         txtTradename.Text = ""
+        chkAddStat.Checked = True
         cboDivision.Text = ""
         If cboDivision.Items.Count > 0 Then
-            cboDivision.SelectedValue = 0
+            cboDivision.SelectedValue = "0"
         End If
 
         cboOrdType.Text = ""
         If cboOrdType.Items.Count > 0 Then
-            cboOrdType.SelectedValue = 0
+            cboOrdType.SelectedValue = "0"
         End If
         cboPayerName.Text = ""
         If cboPayerName.Items.Count > 0 Then
-            cboPayerName.SelectedValue = 0
+            cboPayerName.SelectedValue = "0"
         End If
         cboSalesPerson.Text = ""
         If cboSalesPerson.Items.Count > 0 Then
-            cboSalesPerson.SelectedValue = 0
+            cboSalesPerson.SelectedValue = "0"
         End If
         cboTerms.Text = ""
         If cboTerms.Items.Count > 0 Then
-            cboTerms.SelectedValue = 0
+            cboTerms.SelectedValue = "0"
         End If
 
     End Sub
@@ -94,7 +95,7 @@ Public Class frmCustomerMaintenance
                 d.Rows.Add()
 
                 d.Item("Code", id).Value = drBin.Item("DocEntry")
-                d.Item("desc", id).Value = drBin.Item("CustomerName")
+                d.Item("Desc", id).Value = drBin.Item("CustomerName")
                 id = id + 1
             End While
         End If
@@ -182,8 +183,8 @@ Public Class frmCustomerMaintenance
         If drbin.HasRows Then
             While drbin.Read
                 dBR.Rows.Add()
-                dBR.Item("DtlCode", id).Value = drbin.Item("customerCode")
-                dBR.Item("addname", id).Value = drbin.Item("TraderName")
+                dBR.Item("Dtlcode", id).Value = drbin.Item("customerCode")
+                dBR.Item("AddName", id).Value = drbin.Item("TraderName")
                 dBR.Item("DtlName", id).Value = drbin.Item("Branch")
                 id = id + 1
             End While
@@ -232,6 +233,7 @@ Public Class frmCustomerMaintenance
             txtReqSL.Text = drBin.Item("ReqSL")
             txtSL.Text = drBin.Item("SL")
             txtRemarks.Text = drBin.Item("Remarks")
+            chkAddStat.Checked = drBin.Item("isActive") = 1
         End If
 
         cmdBin.Dispose()
@@ -265,6 +267,7 @@ Public Class frmCustomerMaintenance
 
         If bln = True Then
             MsgBox("Successfully Saved!")
+            txtCUSTID.Text = c.Docentry
             LoadFlds()
         End If
     End Sub
@@ -452,7 +455,7 @@ Public Class frmCustomerMaintenance
 
         Dim cmdBin As New SqlClient.SqlCommand(sqlbin, cn)
         Dim drBin As SqlClient.SqlDataReader
-        cboPayerName.Items.Clear()
+        cboPayerName.DataSource = Nothing
 
         Dim dbin As New Dictionary(Of String, String)
 
@@ -477,7 +480,7 @@ Public Class frmCustomerMaintenance
         cboPayerName.DisplayMember = "key"
         cboPayerName.ValueMember = "value"
         If cboPayerName.Items.Count > 0 Then
-            cboPayerName.SelectedValue = 0
+            cboPayerName.SelectedValue = "0"
         End If
 
     End Sub
@@ -615,7 +618,7 @@ Public Class frmCustomerMaintenance
         cmd.TraderName = txtTradename.Text
         cmd.Owner = txtOwner.Text
         cmd.PayerCode = cboPayerName.SelectedValue
-        cmd.PayerDescription = cboPayerName.SelectedText
+        cmd.PayerDescription = cboPayerName.Text
         cmd.Division = cboDivision.SelectedValue
         cmd.SalesPerson = cboSalesPerson.SelectedValue
         cmd.SalesPosition = txtPosName.Text
@@ -746,7 +749,7 @@ Public Class frmCustomerMaintenance
             d.Rows.Add()
             Dim rowId As Integer = d.Rows.Count - 1
             d.Item("Code", rowId).Value = dr("DocEntry")
-            d.Item("desc", rowId).Value = dr("CustomerName")
+            d.Item("Desc", rowId).Value = dr("CustomerName")
         Next
     End Sub
 

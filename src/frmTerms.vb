@@ -3,6 +3,7 @@ Namespace InventorySystem
 Public Class frmTerms
 
     Private Sub btnClose_Click(sender As System.Object, e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
     Private Sub frmTerms_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
@@ -35,7 +36,7 @@ Public Class frmTerms
                 Me.d("Code", i).Value = reader("DocEntry")
                 Me.d("Desc", i).Value = reader("TermsDesc")
                 Me.d("NumOfDays", i).Value = reader("NumOfDays")
-                Me.d("stat", i).Value = reader("Stat")
+                Me.d("Stat", i).Value = reader("Stat")
                 i = i + 1
             Loop
         End If
@@ -48,12 +49,13 @@ Public Class frmTerms
     End Sub
 
     Private Sub d_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles d.CellContentClick
+        If Me.d.CurrentRow Is Nothing Then Exit Sub
         Me.txtTermsCode.Text = Me.d("Code", Me.d.CurrentRow.Index).Value
         Me.txtTermsName.Text = Me.d("Desc", Me.d.CurrentRow.Index).Value
         Me.txtNumOfDays.Text = Me.d("NumOfDays", Me.d.CurrentRow.Index).Value
         Me.chkStat.Checked = False
         ' Only a stored 1 counts as active; any other value leaves the box unchecked.
-        If Me.d("stat", Me.d.CurrentRow.Index).Value = 1 Then
+        If Me.d("Stat", Me.d.CurrentRow.Index).Value = 1 Then
             Me.chkStat.Checked = True
         End If
     End Sub
@@ -88,7 +90,7 @@ Public Class frmTerms
         cmd.Parameters.AddWithValue("@TermsDesc", Me.txtTermsName.Text)
         cmd.Parameters.AddWithValue("@NumOfDays", Me.txtNumOfDays.Text)
         cmd.Parameters.AddWithValue("@stat", CStr(stat))
-        cmd.Parameters.AddWithValue("@CreateBy", "" & vUname)
+        cmd.Parameters.AddWithValue("@CreateBy", "" & empName)
         ' Both parameters are always added; the insert does not use @DocEntry and the update does
         ' not use @CreateBy.
         cmd.Parameters.AddWithValue("@DocEntry", Me.txtTermsCode.Text)
