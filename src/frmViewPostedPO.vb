@@ -53,6 +53,10 @@ Public Class frmViewPostedPO
             FRMpo.po = d.Item("po", d.CurrentRow.Index).Value
             Me.Close()
             Me.Dispose()
+        ElseIf frmName = "frmInvoice" Then
+            frmInvoice.po = d.Item("po", d.CurrentRow.Index).Value
+            Me.Close()
+            Me.Dispose()
         End If
     End Sub
 End Class
