@@ -49,7 +49,7 @@ Public Class HistoryTests
     End Function
 
     Private Shared Function Column(ByVal g As DataGridView, ByVal col As String) As List(Of String)
-        Return g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(col).Value)).ToList()
+        Return g.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells(col).Value)).ToList()
     End Function
 
     Private Shared Function LoadPO(ByVal po As String) As frmInvoice
