@@ -101,12 +101,18 @@ Public Class POTests
                    f.Show()
                    Dim po = PostPO(f, brand)
                    LoadPO(f, po)
+                   Dim report = ""
+                   UI.OnShow("frmReport", Sub(r)
+                                              report = CType(r, frmReport).CrystalReportViewer1.Description
+                                              r.Close()
+                                          End Sub)
                    f.btnDuplicate.PerformClick()
                    Assert.Contains("P.O. successfully duplicated.", UI.Messages)
                    Dim copy = CStr(Rows("SELECT po FROM OPOR WHERE cardName = @p0 AND po <> @p1", "Supplier " & brand, po).Rows(0)(0))
                    Dim sql = "SELECT itemCode, u_Qty, openQty, U_price, lineTotal FROM POR1 WHERE docentry = @p0 ORDER BY lineNum"
                    Assert.Equal(Rows(sql, po).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)),
                                 Rows(sql, copy).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+                   Assert.Equal({"Report: " & Application.StartupPath & "\Report\rptPO.rpt", "@function = printPO", "@docEntry = " & copy}, report.Split({Environment.NewLine}, StringSplitOptions.None))
 
                    f.btnCancel.PerformClick()
                    Assert.Contains("P.O. successfully canceled.", UI.Messages)
