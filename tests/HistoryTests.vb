@@ -3,18 +3,6 @@
 ''' </summary>
 Public Class HistoryTests
 
-    Private Shared Function Q(ByVal sql As String, ParamArray args() As Object) As DataTable
-        Using cn As New SqlConnection(cnStrLive)
-            cn.Open()
-            Dim cmd As New SqlCommand(sql, cn)
-            For n = 0 To args.Length - 1
-                cmd.Parameters.AddWithValue("@p" & n, args(n))
-            Next
-            Dim dt As New DataTable
-            dt.Load(cmd.ExecuteReader())
-            Return dt
-        End Using
-    End Function
 
     Private Shared Function Unique() As String
         Return Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
@@ -22,10 +10,10 @@ Public Class HistoryTests
 
     ''' <summary>A PO posted through spPO as FRMpo posts it, one line per quantity; returns its number.</summary>
     Private Shared Function PostPO(ByVal vendor As String, ParamArray qtys() As Integer) As String
-        Dim entry = Q("EXEC spPO @function='inserOPOR', @cardName=@p0, @gross=@p1, @net=@p1", vendor, qtys.Sum() * 10).Rows(0)(0)
-        Dim po = CStr(Q("EXEC spPO @function='updatePONumber', @docentry=@p0", CStr(entry)).Rows(0)(0))
+        Dim entry = Rows("EXEC spPO @function='inserOPOR', @cardName=@p0, @gross=@p1, @net=@p1", vendor, qtys.Sum() * 10).Rows(0)(0)
+        Dim po = CStr(Rows("EXEC spPO @function='updatePONumber', @docentry=@p0", CStr(entry)).Rows(0)(0))
         For Each qty In qtys
-            Q("EXEC spPO @function='insertPOR1', @docentry=@p0, @itemCode=@p1, @itemName=@p1, @openQty=@p2, @u_Qty=@p2, @Quantity=@p2, @U_price=10, @lineTotal=@p3",
+            Rows("EXEC spPO @function='insertPOR1', @docentry=@p0, @itemCode=@p1, @itemName=@p1, @openQty=@p2, @u_Qty=@p2, @Quantity=@p2, @U_price=10, @lineTotal=@p3",
               po, "I" & qty, qty, qty * 10)
         Next
         Return po
@@ -33,19 +21,19 @@ Public Class HistoryTests
 
     ''' <summary>A customer with one address per order type; returns the customer and its address codes.</summary>
     Private Shared Function Customer(ByVal name As String, ParamArray orderTypes() As String) As Integer()
-        Q("INSERT INTO CustMasterHdr (Docentry, CustomerName) VALUES ((SELECT ISNULL(MAX(Docentry), 0) + 1 FROM CustMasterHdr), @p0)", name)
-        Dim codes As New List(Of Integer) From {CInt(Q("SELECT Docentry FROM CustMasterHdr WHERE CustomerName = @p0", name).Rows(0)(0))}
+        Rows("INSERT INTO CustMasterHdr (Docentry, CustomerName) VALUES ((SELECT ISNULL(MAX(Docentry), 0) + 1 FROM CustMasterHdr), @p0)", name)
+        Dim codes As New List(Of Integer) From {CInt(Rows("SELECT Docentry FROM CustMasterHdr WHERE CustomerName = @p0", name).Rows(0)(0))}
         For Each t In orderTypes
-            Q("INSERT INTO CustMasterDtl (CustomerCode, BaseEntry, Branch, OrderType) VALUES ((SELECT ISNULL(MAX(CustomerCode), 0) + 1 FROM CustMasterDtl), @p0, @p1, @p2)", codes(0), name & " " & t, t)
-            codes.Add(CInt(Q("SELECT MAX(CustomerCode) FROM CustMasterDtl").Rows(0)(0)))
+            Rows("INSERT INTO CustMasterDtl (CustomerCode, BaseEntry, Branch, OrderType) VALUES ((SELECT ISNULL(MAX(CustomerCode), 0) + 1 FROM CustMasterDtl), @p0, @p1, @p2)", codes(0), name & " " & t, t)
+            codes.Add(CInt(Rows("SELECT MAX(CustomerCode) FROM CustMasterDtl").Rows(0)(0)))
         Next
         Return codes.ToArray()
     End Function
 
     ''' <summary>An order of one line posted through spSalesOrder as frmSalesOrder posts it; returns its SONo.</summary>
     Private Shared Function Order(ByVal address As Integer, ByVal item As String, ByVal qty As Double, ByVal srp As Double) As Integer
-        Dim entry = Q("EXEC spSalesOrder @param='upsert-hdr', @CustomerCode=@p0, @Doctotal=@p1, @Status='CREATED'", address, qty * srp).Rows(0)(0)
-        Return CInt(Q("EXEC spSalesOrder @param='insert-dtl', @Docentry=@p0, @Itemcode=@p1, @SRP=@p2, @Qty=@p3, @LineTotal=@p4", entry, item, srp, qty, qty * srp).Rows(0)(0))
+        Dim entry = Rows("EXEC spSalesOrder @param='upsert-hdr', @CustomerCode=@p0, @Doctotal=@p1, @Status='CREATED'", address, qty * srp).Rows(0)(0)
+        Return CInt(Rows("EXEC spSalesOrder @param='insert-dtl', @Docentry=@p0, @Itemcode=@p1, @SRP=@p2, @Qty=@p3, @LineTotal=@p4", entry, item, srp, qty, qty * srp).Rows(0)(0))
     End Function
 
     Private Shared Function Column(ByVal g As DataGridView, ByVal col As String) As List(Of String)
@@ -65,11 +53,11 @@ Public Class HistoryTests
     End Function
 
     Private Shared Function OpenQty(ByVal po As String) As Integer()
-        Return Q("SELECT openQty FROM POR1 WHERE docentry = @p0 ORDER BY lineNum", po).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray()
+        Return Rows("SELECT openQty FROM POR1 WHERE docentry = @p0 ORDER BY lineNum", po).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray()
     End Function
 
     Private Shared Function Status(ByVal po As String) As String
-        Return CStr(Q("SELECT status FROM OPOR WHERE po = @p0", po).Rows(0)(0))
+        Return CStr(Rows("SELECT status FROM OPOR WHERE po = @p0", po).Rows(0)(0))
     End Function
 
     <Fact>
@@ -123,8 +111,8 @@ Public Class HistoryTests
     Public Sub LiquidationListsOnlyConsignmentOrdersOfTheCustomerInThePeriod()
         Dim u = Unique()
         Dim consignment = "Consignment " & u, regular = "Regular " & u
-        Q("INSERT INTO OrdrHdr (OrdrName) VALUES (@p0)", consignment)
-        Q("INSERT INTO OrdrHdr (OrdrName) VALUES (@p0)", regular)
+        Rows("INSERT INTO OrdrHdr (OrdrName) VALUES (@p0)", consignment)
+        Rows("INSERT INTO OrdrHdr (OrdrName) VALUES (@p0)", regular)
         Dim a = Customer("Shop A " & u, consignment, regular)
         Dim b = Customer("Shop B " & u, consignment)
         Customer("Shop C " & u, regular)
@@ -132,9 +120,9 @@ Public Class HistoryTests
         Dim regularOrder = Order(a(2), "IT" & u, 1, 1)
         Order(b(1), "IT" & u, 1, 1)
         Dim old = Order(a(1), "IT" & u, 1, 1)
-        Q("UPDATE SalesOrderHdr SET Docdate = DATEADD(DAY, -40, GETDATE()) WHERE SONo = @p0", old)
+        Rows("UPDATE SalesOrderHdr SET Docdate = DATEADD(DAY, -40, GETDATE()) WHERE SONo = @p0", old)
         Dim cancelled = Order(a(1), "IT" & u, 1, 1)
-        Q("EXEC spSalesOrder @param='update-status', @SONo=@p0, @Status='CANCELLED'", cancelled)
+        Rows("EXEC spSalesOrder @param='update-status', @SONo=@p0, @Status='CANCELLED'", cancelled)
 
         UI.Run(Sub()
                    Dim f = My.Forms.frmConsignmentLiquidation
@@ -156,11 +144,11 @@ Public Class HistoryTests
         Dim u = Unique()
         Dim po = PostPO("Vendor " & u, 2)
         Dim oldPo = PostPO("Vendor " & u, 1)
-        Q("UPDATE OPOR SET docdate = DATEADD(DAY, -40, GETDATE()) WHERE po = @p0", oldPo)
+        Rows("UPDATE OPOR SET docdate = DATEADD(DAY, -40, GETDATE()) WHERE po = @p0", oldPo)
         Dim c = Customer("Buyer " & u, "Regular")
         Dim so = Order(c(1), "IT" & u, 3, 7)
-        Q("INSERT INTO InvoiceHdr (CustomerCode, DocTotal, InvoiceNo) VALUES (@p0, 21, @p1)", c(0), "INV" & u)
-        Q("INSERT INTO InvoiceDtl (Docentry, SORNo, ItemCode, Qty, Stat) VALUES ((SELECT Docentry FROM InvoiceHdr WHERE InvoiceNo = @p0), @p1, 'X', 3, 'O')", "INV" & u, so)
+        Rows("INSERT INTO InvoiceHdr (CustomerCode, DocTotal, InvoiceNo) VALUES (@p0, 21, @p1)", c(0), "INV" & u)
+        Rows("INSERT INTO InvoiceDtl (Docentry, SORNo, ItemCode, Qty, Stat) VALUES ((SELECT Docentry FROM InvoiceHdr WHERE InvoiceNo = @p0), @p1, 'X', 3, 'O')", "INV" & u, so)
 
         UI.Run(Sub()
                    Dim f = My.Forms.frmSelectHist

@@ -1,24 +1,9 @@
-Imports System.Configuration
-
 Friend Module ItemsPoDb
     Private n As Integer = 0
 
     Function U() As String
         n += 1
         Return (DateTime.Now.Ticks Mod 100000000).ToString() & n
-    End Function
-
-    Function Rows(ByVal sql As String, ParamArray args() As Object) As DataTable
-        Using cn As New SqlConnection(ConfigurationManager.ConnectionStrings("BELLATIXConnection").ConnectionString)
-            cn.Open()
-            Dim cmd As New SqlCommand(sql, cn)
-            For k = 0 To args.Length - 1
-                cmd.Parameters.AddWithValue("@p" & k, args(k))
-            Next
-            Dim dt As New DataTable
-            dt.Load(cmd.ExecuteReader)
-            Return dt
-        End Using
     End Function
 
     ''' <summary>An item in the four stock classes, as FrmItemMaintenance saves one; returns the item codes.</summary>

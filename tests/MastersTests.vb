@@ -1,5 +1,3 @@
-Imports System.Configuration
-
 Public Class MastersTests
     Private Shared n As Integer = 0
 
@@ -8,18 +6,6 @@ Public Class MastersTests
         Return (DateTime.Now.Ticks Mod 100000000).ToString() & n
     End Function
 
-    Private Shared Function Q(ByVal sql As String, ParamArray args() As Object) As DataTable
-        Using cn As New SqlConnection(ConfigurationManager.ConnectionStrings("BELLATIXConnection").ConnectionString)
-            cn.Open()
-            Dim cmd As New SqlCommand(sql, cn)
-            For k = 0 To args.Length - 1
-                cmd.Parameters.AddWithValue("@p" & k, args(k))
-            Next
-            Dim dt As New DataTable
-            dt.Load(cmd.ExecuteReader)
-            Return dt
-        End Using
-    End Function
 
     ''' <summary>Double-clicks the grid row whose column holds value, as a user picks a row.</summary>
     Private Shared Sub PickRow(ByVal f As Form, ByVal grid As String, ByVal column As String, ByVal value As String)
@@ -71,7 +57,7 @@ Public Class MastersTests
                    f.btnSave.PerformClick()
                    f.Close()
 
-                   Dim saved = Q("SELECT empid, emailAdd, status, uType FROM userMaster WHERE userName = @p0", "u" & k)
+                   Dim saved = Rows("SELECT empid, emailAdd, status, uType FROM userMaster WHERE userName = @p0", "u" & k)
                    Assert.Equal(1, saved.Rows.Count)
                    Assert.Equal({"E" & k, k & "@mail", "ACTIVE", "SALES PERSON"}, saved.Rows(0).ItemArray.Select(Function(v) CStr(v)))
 
@@ -145,7 +131,7 @@ Public Class MastersTests
                                 {g.txtAddrss.Text, g.cboPayerName.Text, g.cboDivision.Text, g.cboOrdType.Text, g.cboTerms.Text,
                                  g.cboSalesPerson.Text, g.txtPosName.Text, g.txtMobile.Text, g.txtCredLimit.Text})
                End Sub)
-        Dim dtl = Q("SELECT d.PayerDescription, d.SalesPerson, h.CustomerName FROM CustMasterDtl d JOIN CustMasterHdr h ON h.Docentry = d.BaseEntry WHERE d.TraderName = @p0", "Trade " & k)
+        Dim dtl = Rows("SELECT d.PayerDescription, d.SalesPerson, h.CustomerName FROM CustMasterDtl d JOIN CustMasterHdr h ON h.Docentry = d.BaseEntry WHERE d.TraderName = @p0", "Trade " & k)
         Assert.Equal({"Payer " & k, "S" & k, "Cust " & k}, dtl.Rows(0).ItemArray.Select(Function(v) CStr(v)))
     End Sub
 
@@ -171,7 +157,7 @@ Public Class MastersTests
                    PickRow(g, "d", "GrpName", "GF2 " & k)
                    Assert.False(g.chkStat.Checked)
                End Sub)
-        Assert.Equal(1, Q("SELECT 1 FROM GrpCode WHERE GroupName LIKE @p0", "%" & k).Rows.Count)
+        Assert.Equal(1, Rows("SELECT 1 FROM GrpCode WHERE GroupName LIKE @p0", "%" & k).Rows.Count)
     End Sub
 
     <Fact>
@@ -206,8 +192,8 @@ Public Class MastersTests
                    t.txtNumOfDays.Text = "60"
                    t.btnAdd.PerformClick()
                End Sub)
-        Assert.Equal(1, Q("SELECT 1 FROM PyrMaint WHERE PayerDesc LIKE @p0 AND Stat = 1", "%" & k).Rows.Count)
-        Dim terms = Q("SELECT NumOfDays FROM Terms WHERE TermsDesc = @p0", "T " & k)
+        Assert.Equal(1, Rows("SELECT 1 FROM PyrMaint WHERE PayerDesc LIKE @p0 AND Stat = 1", "%" & k).Rows.Count)
+        Dim terms = Rows("SELECT NumOfDays FROM Terms WHERE TermsDesc = @p0", "T " & k)
         Assert.Equal(60, CInt(terms.Rows(0)(0)))
         Assert.Equal(1, terms.Rows.Count)
     End Sub
@@ -240,8 +226,8 @@ Public Class MastersTests
                    o.Show()
                    Assert.True(GridHas(o.d, "OrdrName", "O2 " & k))
                End Sub)
-        Assert.Equal(1, Q("SELECT 1 FROM DivHdr WHERE DivName LIKE @p0", "%" & k).Rows.Count)
-        Assert.Equal(1, Q("SELECT 1 FROM OrdrHdr WHERE OrdrName LIKE @p0", "%" & k).Rows.Count)
+        Assert.Equal(1, Rows("SELECT 1 FROM DivHdr WHERE DivName LIKE @p0", "%" & k).Rows.Count)
+        Assert.Equal(1, Rows("SELECT 1 FROM OrdrHdr WHERE OrdrName LIKE @p0", "%" & k).Rows.Count)
     End Sub
 
     <Fact>
@@ -266,7 +252,7 @@ Public Class MastersTests
                    Assert.Equal("Deactivated", f.d.Item("Status", 0).Value)
                End Sub)
         Assert.Equal(New String() {"Successfully saved.", "Successfully saved."}, UI.Messages.Where(Function(m) m.StartsWith("Success")))
-        Assert.Equal(0, CInt(Q("SELECT IsActive FROM DeliveryDestination WHERE DestinationDesc = @p0", "Dest " & k).Rows(0)(0)))
+        Assert.Equal(0, CInt(Rows("SELECT IsActive FROM DeliveryDestination WHERE DestinationDesc = @p0", "Dest " & k).Rows(0)(0)))
     End Sub
 
     <Fact>
@@ -275,7 +261,7 @@ Public Class MastersTests
         Dim first As New clsDeliveryDestinationMaster With {.DestinationDesc = "Dup " & k, .Status = 1}
         UI.Run(Sub()
                    Assert.True(first.isValid() AndAlso first.Save())
-                   Dim id = CInt(Q("SELECT DestinationId FROM DeliveryDestination WHERE DestinationDesc = @p0", "Dup " & k).Rows(0)(0))
+                   Dim id = CInt(Rows("SELECT DestinationId FROM DeliveryDestination WHERE DestinationDesc = @p0", "Dup " & k).Rows(0)(0))
                    Assert.False(New clsDeliveryDestinationMaster With {.DestinationDesc = "Dup " & k, .Status = 1}.isValid())
                    Assert.Contains("Already Exist.", UI.Messages)
                    Assert.True(New clsDeliveryDestinationMaster With {.DestinationId = id, .DestinationDesc = "Dup " & k, .Status = 0}.isValid())
@@ -294,9 +280,9 @@ Public Class MastersTests
         Assert.True(bl.SaveCustomerHeader(c))
         Assert.Equal(entry, c.Docentry)
         Assert.True(bl.SaveCustomerHeader(New CustMasterHdr With {.CustomerName = "Hdr2 " & k, .isActive = 1}))
-        Dim rows = Q("SELECT Docentry FROM CustMasterHdr WHERE CustomerName LIKE @p0 ORDER BY Docentry", "%" & k)
-        Assert.Equal(2, rows.Rows.Count)
-        Assert.Equal(entry, CInt(rows.Rows(0)(0)))
+        Dim found = Rows("SELECT Docentry FROM CustMasterHdr WHERE CustomerName LIKE @p0 ORDER BY Docentry", "%" & k)
+        Assert.Equal(2, found.Rows.Count)
+        Assert.Equal(entry, CInt(found.Rows(0)(0)))
         Assert.Equal("Hdr2 " & k, bl.GetCustomerHeaderByCode(entry).CustomerName)
     End Sub
 
@@ -319,7 +305,7 @@ Public Class MastersTests
                    f.txtRemarks.Text = "again"
                    f.btnAddAdd.PerformClick()
                End Sub)
-        Dim dtl = Q("SELECT isActive, Remarks FROM CustMasterDtl WHERE BaseEntry = @p0", c.Docentry)
+        Dim dtl = Rows("SELECT isActive, Remarks FROM CustMasterDtl WHERE BaseEntry = @p0", c.Docentry)
         Assert.Equal(1, dtl.Rows.Count)
         Assert.Equal({"0", "again"}, dtl.Rows(0).ItemArray.Select(Function(v) CStr(v)))
     End Sub
@@ -327,11 +313,11 @@ Public Class MastersTests
     <Fact>
     Public Sub CustomerListsShowOnlyActiveEntries()
         Dim k = Uniq()
-        Q("INSERT INTO PyrMaint (PayerDesc, Stat) VALUES (@p0, 1), (@p1, 0)", "PyOn" & k, "PyOff" & k)
-        Q("INSERT INTO DivHdr (DivName, stat) VALUES (@p0, 1), (@p1, 0)", "DvOn" & k, "DvOff" & k)
-        Q("INSERT INTO OrdrHdr (OrdrName, stat) VALUES (@p0, 1), (@p1, 0)", "OtOn" & k, "OtOff" & k)
-        Q("INSERT INTO GrpCode (GroupName, stat) VALUES (@p0, 1), (@p1, 0)", "GcOn" & k, "GcOff" & k)
-        Q("INSERT INTO userMaster (empid, empname, userName, userPassword, uType, status) VALUES (@p0, @p0, @p0, 'x', 'SALES PERSON', 'ACTIVE'), (@p1, @p1, @p1, 'x', 'SALES PERSON', 'INACTIVE')", "SpOn" & k, "SpOff" & k)
+        Rows("INSERT INTO PyrMaint (PayerDesc, Stat) VALUES (@p0, 1), (@p1, 0)", "PyOn" & k, "PyOff" & k)
+        Rows("INSERT INTO DivHdr (DivName, stat) VALUES (@p0, 1), (@p1, 0)", "DvOn" & k, "DvOff" & k)
+        Rows("INSERT INTO OrdrHdr (OrdrName, stat) VALUES (@p0, 1), (@p1, 0)", "OtOn" & k, "OtOff" & k)
+        Rows("INSERT INTO GrpCode (GroupName, stat) VALUES (@p0, 1), (@p1, 0)", "GcOn" & k, "GcOff" & k)
+        Rows("INSERT INTO userMaster (empid, empname, userName, userPassword, uType, status) VALUES (@p0, @p0, @p0, 'x', 'SALES PERSON', 'ACTIVE'), (@p1, @p1, @p1, 'x', 'SALES PERSON', 'INACTIVE')", "SpOn" & k, "SpOff" & k)
         Dim tb As New TermBL(New TermsDAL)
         Assert.True(tb.SaveTerms(New Terms With {.TermsDesc = "TmOn" & k, .NumOfDays = 15, .stat = 1}))
         Assert.True(tb.SaveTerms(New Terms With {.TermsDesc = "TmOff" & k, .NumOfDays = 15, .stat = 0}))

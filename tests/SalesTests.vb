@@ -6,18 +6,6 @@ Imports System.Globalization
 ''' </summary>
 Public Class SalesTests
 
-    Private Shared Function Q(ByVal sql As String, ParamArray args() As Object) As DataTable
-        Using cn As New SqlConnection(cnStrLive)
-            cn.Open()
-            Dim cmd As New SqlCommand(sql, cn)
-            For n = 0 To args.Length - 1
-                cmd.Parameters.AddWithValue("@p" & n, args(n))
-            Next
-            Dim dt As New DataTable
-            dt.Load(cmd.ExecuteReader())
-            Return dt
-        End Using
-    End Function
 
     Private Shared Function Unique() As String
         Return Guid.NewGuid().ToString("N").Substring(0, 8)
@@ -25,15 +13,15 @@ Public Class SalesTests
 
     ''' <summary>A customer with one address; returns (customer Docentry, address CustomerCode).</summary>
     Private Shared Function MakeCustomer(ByVal name As String) As Tuple(Of Integer, Integer)
-        Q("insert into CustMasterHdr(Docentry,CustomerName,isActive) values((select isnull(max(Docentry),0)+1 from CustMasterHdr),@p0,1)", name)
-        Dim hdr = CInt(Q("select Docentry from CustMasterHdr where CustomerName = @p0", name).Rows(0)(0))
-        Q("insert into CustMasterDtl(CustomerCode,BaseEntry,Branch,Address,EmailAddress,Mobile,isActive) " &
+        Rows("insert into CustMasterHdr(Docentry,CustomerName,isActive) values((select isnull(max(Docentry),0)+1 from CustMasterHdr),@p0,1)", name)
+        Dim hdr = CInt(Rows("select Docentry from CustMasterHdr where CustomerName = @p0", name).Rows(0)(0))
+        Rows("insert into CustMasterDtl(CustomerCode,BaseEntry,Branch,Address,EmailAddress,Mobile,isActive) " &
           "values((select isnull(max(CustomerCode),0)+1 from CustMasterDtl),@p0,@p1,@p2,@p3,'0917 555',1)", hdr, name & " Main", "1 Rizal St", name & "@mail.test")
-        Return Tuple.Create(hdr, CInt(Q("select CustomerCode from CustMasterDtl where BaseEntry = @p0", hdr).Rows(0)(0)))
+        Return Tuple.Create(hdr, CInt(Rows("select CustomerCode from CustMasterDtl where BaseEntry = @p0", hdr).Rows(0)(0)))
     End Function
 
     Private Shared Function MakeItem(ByVal code As String, ByVal srp As Decimal, Optional ByVal cls As String = "COMMERCIAL") As String
-        Q("insert into ItemMaster(itemcode,itemname,SKUCODE,SRP,stockClassification) values(@p0,@p1,@p2,@p3,@p4)", code, "Item " & code, "SKU" & code, srp, cls)
+        Rows("insert into ItemMaster(itemcode,itemname,SKUCODE,SRP,stockClassification) values(@p0,@p1,@p2,@p3,@p4)", code, "Item " & code, "SKU" & code, srp, cls)
         Return code
     End Function
 
@@ -59,11 +47,11 @@ Public Class SalesTests
     End Function
 
     Private Shared Function Hdr(ByVal sono As Integer) As DataRow
-        Return Q("select * from SalesOrderHdr where SONo = @p0", sono).Rows(0)
+        Return Rows("select * from SalesOrderHdr where SONo = @p0", sono).Rows(0)
     End Function
 
     Private Shared Function Dtl(ByVal sono As Integer) As DataTable
-        Return Q("select d.* from SalesOrderDtl d inner join SalesOrderHdr h on h.Docentry = d.Docentry where h.SONo = @p0 order by d.Itemcode", sono)
+        Return Rows("select d.* from SalesOrderDtl d inner join SalesOrderHdr h on h.Docentry = d.Docentry where h.SONo = @p0 order by d.Itemcode", sono)
     End Function
 
     Private Shared Sub EndEdit(ByVal f As Form, ByVal g As DataGridView, ByVal col As String, ByVal row As Integer, ByVal value As Object)
@@ -320,7 +308,7 @@ Public Class SalesTests
         Dim item = MakeItem("F" & u, 1D)
         Dim recent = MakeOrder(cust, "CREATED", Line(item, 1D, 1D))
         Dim old = MakeOrder(cust, "CREATED", Line(item, 1D, 1D))
-        Q("update SalesOrderHdr set Docdate = @p0, EncoderID = 'E9' where SONo = @p1", Date.Today.AddMonths(-3), old)
+        Rows("update SalesOrderHdr set Docdate = @p0, EncoderID = 'E9' where SONo = @p1", Date.Today.AddMonths(-3), old)
         Using s As New sqlHelper
             Dim find = Function(encoder As String, sdate As Date, status As Object) s.getdt("spSelectSO", New SqlParameter("@param", "select"),
                             New SqlParameter("@Customer", "Filter " & u), New SqlParameter("@Encoder", encoder), New SqlParameter("@sdate", sdate.ToShortDateString),
@@ -375,15 +363,15 @@ Public Class SalesTests
                    Assert.Equal("955.00", f.lblTotal.Text)
                    f.btnPost.PerformClick()
                End Sub)
-        Dim h = Q("select * from InvoiceHdr where CustomerCode = @p0", cust.Item1).Rows(0)
+        Dim h = Rows("select * from InvoiceHdr where CustomerCode = @p0", cust.Item1).Rows(0)
         Assert.Equal(955D, CDec(h("DocTotal")))
         Assert.Matches("^\d{4}" & cust.Item1 & "\d{4}$", CStr(h("InvoiceNo")))
-        Assert.Equal({855D, 100D}, Q("select LnNetAmt from InvoiceDtl where Docentry = @p0 order by ItemCode", h("Docentry")).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))).ToArray())
+        Assert.Equal({855D, 100D}, Rows("select LnNetAmt from InvoiceDtl where Docentry = @p0 order by ItemCode", h("Docentry")).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))).ToArray())
     End Sub
 
     Private Shared Function MakeInvoice(ByVal custId As Integer, ByVal total As Decimal) As Integer
-        Q("insert into InvoiceHdr(CustomerCode,DocTotal) values(@p0,@p1)", custId, total)
-        Return CInt(Q("select max(Docentry) from InvoiceHdr").Rows(0)(0))
+        Rows("insert into InvoiceHdr(CustomerCode,DocTotal) values(@p0,@p1)", custId, total)
+        Return CInt(Rows("select max(Docentry) from InvoiceHdr").Rows(0)(0))
     End Function
 
     <Fact>
@@ -415,9 +403,9 @@ Public Class SalesTests
                    Assert.Equal("0.00", f.txtBal.Text)
                    f.btnPost.PerformClick()
                End Sub)
-        Dim h = Q("select * from AOP_Hdr where PostedBy = @p0", "Poster " & u).Rows(0)
+        Dim h = Rows("select * from AOP_Hdr where PostedBy = @p0", "Poster " & u).Rows(0)
         Assert.Equal(700.25D, CDec(h("AppAmt")))
-        Dim lines = Q("select BaseEntry,TransType,ChNo,AppAmt from AOP_Dtl where Docentry = @p0 order by Linenum", h("DocEntry"))
+        Dim lines = Rows("select BaseEntry,TransType,ChNo,AppAmt from AOP_Dtl where Docentry = @p0 order by Linenum", h("DocEntry"))
         Assert.Equal({inv1 & "|1|CHK" & u & "|300.00", inv2 & "|1|CHK" & u & "|400.25"},
                      lines.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r("BaseEntry"), r("TransType"), r("ChNo"), CDec(r("AppAmt")).ToString("0.00"))).ToArray())
     End Sub

@@ -1,14 +1,6 @@
 Public Class SignInTests
     Private Shared Sub AddUser(ByVal userName As String, ByVal password As String, ByVal status As String)
-        Using cn As New SqlConnection(cnStrLive)
-            cn.Open()
-            Dim cmd As New SqlCommand("INSERT INTO userMaster (empid, empname, docDate, dept, uType, status, userName, userPassword) VALUES (@u, @n, GETDATE(), 'SALES', 'OIC', @s, @u, @p)", cn)
-            cmd.Parameters.AddWithValue("@u", userName)
-            cmd.Parameters.AddWithValue("@n", "EMP " & userName)
-            cmd.Parameters.AddWithValue("@s", status)
-            cmd.Parameters.AddWithValue("@p", password)
-            cmd.ExecuteNonQuery()
-        End Using
+        Rows("INSERT INTO userMaster (empid, empname, docDate, dept, uType, status, userName, userPassword) VALUES (@p0, @p1, GETDATE(), 'SALES', 'OIC', @p2, @p0, @p3)", userName, "EMP " & userName, status, password)
     End Sub
 
     Private Shared Function SignIn(ByVal userName As String, ByVal password As String, Optional ByVal inMenu As Action(Of Form) = Nothing) As Boolean

@@ -78,4 +78,18 @@ Public Module UI
             Return Nothing
         End Try
     End Function
+
+    ''' <summary>Runs SQL on the program's database with @p0, @p1, ... bound to args; returns its rows.</summary>
+    Public Function Rows(ByVal sql As String, ParamArray args() As Object) As DataTable
+        Using cn As New SqlConnection(cnStrLive)
+            cn.Open()
+            Dim cmd As New SqlCommand(sql, cn)
+            For k = 0 To args.Length - 1
+                cmd.Parameters.AddWithValue("@p" & k, args(k))
+            Next
+            Dim dt As New DataTable
+            dt.Load(cmd.ExecuteReader())
+            Return dt
+        End Using
+    End Function
 End Module
