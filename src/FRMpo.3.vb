@@ -107,6 +107,11 @@ Partial Public Class FRMpo
         txtQty1.Text = ""
     End Sub
 
+    Private Sub AddNewItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewItem.Click
+        ClearFields()
+        txtItemName1.Focus()
+    End Sub
+
     Private Sub txtQty1_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtQty1.TextChanged
 
     End Sub

@@ -141,6 +141,13 @@ Public Class POTests
                    UI.Invoke(f, "txtDiscount_LostFocus", f.txtDiscount, EventArgs.Empty)
                    Assert.Equal("230.95", f.txtNet.Text)
 
+                   UI.OnShow("frmViewItem", Sub(v) Pick(v, "itemname", "Bolt " & brand))
+                   UI.Invoke(f, "txtItemName1_KeyDown", f.txtItemName1, New KeyEventArgs(Keys.F5))
+                   f.txtQty1.Text = "4"
+                   UI.Invoke(f.AddNewItem, "OnClick", EventArgs.Empty)
+                   Assert.Equal({"", "", "", ""}, {f.txtItemCode1.Text, f.txtItemName1.Text, f.txtSkuCode.Text, f.txtQty1.Text})
+                   Assert.Equal({"2", "236.95", "230.95", "Supplier " & brand}, {CStr(f.d1.Rows.Count), f.txtGross.Text, f.txtNet.Text, f.txtVenName.Text})
+
                    f.d1.CurrentCell = f.d1("Ln1", 0)
                    UI.Invoke(f, "d1_KeyDown", f.d1, New KeyEventArgs(Keys.Delete))
                    Assert.Equal(1, f.d1("Ln1", 0).Value)
