@@ -14,7 +14,7 @@ Public Class HistoryTests
         Dim po = CStr(Rows("EXEC spPO @function='updatePONumber', @docentry=@p0", CStr(entry)).Rows(0)(0))
         For Each qty In qtys
             Rows("EXEC spPO @function='insertPOR1', @docentry=@p0, @itemCode=@p1, @itemName=@p1, @openQty=@p2, @u_Qty=@p2, @Quantity=@p2, @U_price=10, @lineTotal=@p3",
-              po, "I" & qty, qty, qty * 10)
+              po, vendor & "-" & qty, qty, qty * 10)
         Next
         Return po
     End Function
@@ -104,6 +104,41 @@ Public Class HistoryTests
                    f.d1("recQty", 0).Value = "1"
                    f.btnPost.PerformClick()
                    Assert.Equal("Only an open PO can be received.", UI.Messages.Last())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ApprovalShowsReceivedLessPickedAsStockOnHand()
+        Dim u = Unique()
+        Dim po = PostPO("Vendor " & u, 12)
+        Dim c = Customer("Store " & u, "Regular")
+        Dim picked = Order(c(1), "Vendor " & u & "-12", 4, 1)
+        Rows("EXEC spSalesOrder @param='update-status', @SONo=@p0, @Status='FOR PICKING'", picked)
+        Dim other = Order(c(1), "Vendor " & u & "-12", 1, 1)
+        UI.Run(Sub()
+                   Dim f = LoadPO(po)
+                   f.d1("recQty", 0).Value = "10"
+                   f.btnPost.PerformClick()
+                   Dim t = My.Forms.frmTransfer
+                   t.Show()
+                   UI.OnShow("frmSalesViewTransaction", Sub(p)
+                                                             Dim l = CType(p, frmSalesViewTransaction)
+                                                             l.d.CurrentCell = l.d(1, Column(l.d, "SONo").IndexOf(CStr(picked)))
+                                                             UI.Invoke(l, "d_CellDoubleClick", l.d, New DataGridViewCellEventArgs(1, l.d.CurrentRow.Index))
+                                                         End Sub)
+                   t.btnFind.PerformClick()
+                   t.btnPost.PerformClick()
+                   Dim onHand = ""
+                   UI.OnShow("frmSalesApproval", Sub(a)
+                                                      onHand = CStr(CType(a, frmSalesApproval).d("StocksOnHand", 0).Value)
+                                                      a.Close()
+                                                  End Sub)
+                   Dim v = My.Forms.frmSalesViewTransaction
+                   v.Show()
+                   v.txtCustomer.Text = "Store " & u
+                   v.btnFind.PerformClick()
+                   UI.Invoke(v, "d_CellDoubleClick", v.d, New DataGridViewCellEventArgs(1, Column(v.d, "SONo").IndexOf(CStr(other))))
+                   Assert.Equal("6", onHand)
                End Sub)
     End Sub
 

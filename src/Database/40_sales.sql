@@ -4,6 +4,8 @@
 -- SalesOrderHdr.CustomerCode is the customer's address (CustMasterDtl.CustomerCode);
 -- InvoiceHdr.CustomerCode is the customer (CustMasterHdr.Docentry). A line of an order is
 -- keyed by its order and its item code.
+-- An item's stock on hand is what was received on PO lines of POs not CANCELLED (ordered less
+-- open) less the approved quantity of the lines of COMPLETED orders.
 
 CREATE TABLE SalesOrderHdr (
     Docentry INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -154,7 +156,11 @@ BEGIN
             ISNULL(v.DivName, ISNULL(c.Division, '')) AS Division, ISNULL(u.empname, ISNULL(c.SalesPerson, '')) AS Agent,
             ISNULL(c.EmailAddress, '') AS EmailAddress, h.Remarks, h.Docdate, h.Status, h.DeliveryInstruction,
             h.PreparedBy, h.NotedBy, h.ApprovedBy AS Approvedby, h.Doctotal, h.Monthofsale, h.Yrofsale,
-            d.Itemcode, ISNULL(i.itemname, '') AS Itemname, d.SKUCode, d.SRP, d.Qty, d.LineTotal, d.AppQty, 0 AS onhand
+            d.Itemcode, ISNULL(i.itemname, '') AS Itemname, d.SKUCode, d.SRP, d.Qty, d.LineTotal, d.AppQty,
+            ISNULL((SELECT SUM(r.u_Qty - r.openQty) FROM POR1 r INNER JOIN OPOR o ON o.po = r.docentry
+                WHERE r.itemCode = d.Itemcode AND o.status <> 'CANCELLED'), 0)
+            - ISNULL((SELECT SUM(x.AppQty) FROM SalesOrderDtl x INNER JOIN SalesOrderHdr y ON y.Docentry = x.Docentry
+                WHERE x.Itemcode = d.Itemcode AND y.Status = 'COMPLETED'), 0) AS onhand
         FROM SalesOrderHdr h
             INNER JOIN SalesOrderDtl d ON d.Docentry = h.Docentry
             LEFT JOIN CustMasterDtl c ON c.CustomerCode = h.CustomerCode
