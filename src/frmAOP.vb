@@ -169,6 +169,7 @@ Public Class frmAOP
     End Sub
 
     Private Sub d_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles d.CellContentClick
+        d.CommitEdit(DataGridViewDataErrorContexts.Commit)
         If cboAppType.Text = "EWT" Then
             If e.ColumnIndex = AppEWT.Index Then   'Apply EWT
                 ApplyEWT()

@@ -411,12 +411,12 @@ Public Class SalesTests
     End Sub
 
     <Fact>
-    Public Sub AOPListsSeveralCustomersAndIgnoresAnEmptyPick()
+    Public Sub AOPListsSeveralCustomersAndAppliesAChequeToTicksClickedInTheList()
         Dim u = Unique()
         Dim c1 = MakeCustomer("Multi1 " & u).Item1, c2 = MakeCustomer("Multi2 " & u).Item1
-        MakeInvoice(c1, 10D)
-        MakeInvoice(c2, 20D)
+        Dim inv1 = MakeInvoice(c1, 10D), inv2 = MakeInvoice(c2, 20D)
         MakeInvoice(c2, 30D)
+        UserAccountModule.UserName = "Multi " & u
         UI.Run(Sub()
                    Dim f = My.Forms.frmAOP
                    f.Show()
@@ -435,6 +435,20 @@ Public Class SalesTests
                    f.btnFindCustomer.PerformClick()
                    Assert.Equal({"Multi1 " & u, "", "Multi2 " & u, "", ""}, f.d.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("CustomerName").Value & "").ToArray())
                    Assert.Equal({"10.00", "10.00", "50.00", "20.00", "30.00"}, f.d.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("TotalAmt").Value)).ToArray())
+                   f.txtCheckNumber.Text = "CHK" & u
+                   f.txtAmount.Text = "25"
+                   UI.Invoke(f, "txtAmount_LostFocus", f.txtAmount, EventArgs.Empty)
+                   For Each r In {1, 3}
+                       Dim cell = f.d.GetCellDisplayRectangle(0, r, False)
+                       Dim click As New MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2, 0)
+                       UI.Invoke(f.d, "OnMouseDown", click)
+                       UI.Invoke(f.d, "OnMouseClick", click)
+                   Next
+                   Assert.Equal({"10.00", "15.00"}, {f.d("Amount", 1).Value, f.d("Amount", 3).Value})
+                   f.btnPost.PerformClick()
                End Sub)
+        Dim h = Rows("select DocEntry from AOP_Hdr where PostedBy = @p0", "Multi " & u).Rows(0)
+        Assert.Equal({inv1 & "|CHK" & u & "|10.00", inv2 & "|CHK" & u & "|15.00"},
+                     Rows("select BaseEntry,ChNo,AppAmt from AOP_Dtl where Docentry = @p0 order by Linenum", h("DocEntry")).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r("BaseEntry"), r("ChNo"), CDec(r("AppAmt")).ToString("0.00"))).ToArray())
     End Sub
 End Class
