@@ -604,7 +604,7 @@ Public Class frmCustomerMaintenance
         If MsgBox("Are you sure to save?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Exit Sub
         End If
-        If String.IsNullOrEmpty(txtCUSTNAME.Text) Then
+        If String.IsNullOrEmpty(txtCUSTID.Text) Then
             MsgBox("Customer is required!", MsgBoxStyle.Exclamation)
             Exit Sub
         End If

@@ -311,6 +311,20 @@ Public Class MastersTests
     End Sub
 
     <Fact>
+    Public Sub AddressOfAnUnsavedCustomerIsRefused()
+        Dim k = Uniq()
+        UI.Run(Sub()
+                   Dim f = My.Forms.frmCustomerMaintenance
+                   f.Show()
+                   f.txtCUSTNAME.Text = "Unsaved " & k
+                   f.txtAddrss.Text = "Street " & k
+                   f.btnAddAdd.PerformClick()
+               End Sub)
+        Assert.Contains("Customer is required!", UI.Messages)
+        Assert.Equal(0, Rows("SELECT 1 FROM CustMasterDtl WHERE Address = @p0", "Street " & k).Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub CustomerListsShowOnlyActiveEntries()
         Dim k = Uniq()
         Rows("INSERT INTO PyrMaint (PayerDesc, Stat) VALUES (@p0, 1), (@p1, 0)", "PyOn" & k, "PyOff" & k)
