@@ -204,7 +204,7 @@ namespace InventorySystem
                         else
                         {
                             updateCmd.Parameters.AddWithValue("@MachineID", 0);
-                            updateCmd.Parameters.AddWithValue("@CompanyName", companyName);
+                            updateCmd.Parameters.AddWithValue("@CompanyName", "DEFAULT");
                         }
                         updateCmd.Parameters.AddWithValue("@Type", type.ToString());
                         int rowsAffected = updateCmd.ExecuteNonQuery();

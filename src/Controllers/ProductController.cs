@@ -154,7 +154,6 @@ namespace InventorySystem.Controllers
                 product.note = collection["notes"];
                 product.is_active = 1;
                 product.updated_at = DateTime.UtcNow;
-                product.created_at = DateTime.UtcNow;
                 product.normal_vat = Convert.ToDecimal(collection["normal_vat"]);
                 product.other_vat = Convert.ToDecimal(collection["other_vat"]);
                 product.premium_vat = Convert.ToDecimal(collection["premium_vat"]);

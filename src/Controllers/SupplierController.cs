@@ -8,6 +8,7 @@ using InventorySystem.Models;
 using InventorySystem.Controllers;
 using InventorySystem.Services;
 using System.Data.Entity;
+using Microsoft.AspNet.Identity;
 namespace InventorySystem.Controllers
 {
     public class SupplierController : Controller
@@ -47,7 +48,7 @@ namespace InventorySystem.Controllers
                 supplier.address = collection["address"];
                 supplier.postcode = collection["postcode"];
                 supplier.login = collection["login"];
-                supplier.password = collection["password"];
+                supplier.password = collection["password"] == null ? null : new PasswordHasher().HashPassword(collection["password"]);
                 supplier.credit_limit = collection["credit_limit"];
                 supplier.credit_period = collection["credit_period"];
                 supplier.is_active = 1;
@@ -118,12 +119,11 @@ namespace InventorySystem.Controllers
                 supplier.address = collection["address"];
                 supplier.postcode = collection["postcode"];
                 supplier.login = collection["login"];
-                supplier.password = collection["password"];
+                supplier.password = collection["password"] == null ? null : new PasswordHasher().HashPassword(collection["password"]);
                 supplier.credit_limit = collection["credit_limit"];
                 supplier.credit_period = collection["credit_period"];
                 supplier.is_active = 1;
                 supplier.updated_at = DateTime.Now;
-                supplier.created_at = DateTime.Now;
                 service.save();
                 return RedirectToAction("List_Suppliers");
             }
