@@ -84,6 +84,8 @@ Public Class FrmLogin
                 ModUser.EmployeeName = dr("empname")
                 ModUser.EmployeeID = dr("empid")
                 ModUser.EmployeeAccessLevel = dr("uType")
+                dr.Close()
+                con.Close()
                 ' The form is hidden rather than closed, and ShowDialog blocks until the main
                 ' screen closes.
                 Me.Hide()

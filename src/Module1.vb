@@ -36,16 +36,16 @@ Module Module1
     ''' Nothing.
     ''' </summary>
     Public Function GetGroupcode(ByVal Slct As String, ByVal Whr As String, ByVal Val As String)
-        Dim _Cn As New SqlClient.SqlConnection(cnStrLive)
-        If _Cn.State = ConnectionState.Closed Then _Cn.Open()
-        Dim _frmname As String = "Select " & Slct & " From GrpCode where " & Whr & " = @Val "
-        Dim _Cmd As New SqlClient.SqlCommand(_frmname, _Cn)
-        _Cmd.Parameters.AddWithValue("@Val", If(Val, ""))
-        _Cmd.CommandTimeout = 0
-        _frmname = _Cmd.ExecuteScalar
-        _Cmd.Dispose()
-        _Cn.Dispose()
-        Return _frmname
+        Using _Cn As New SqlClient.SqlConnection(cnStrLive)
+            If _Cn.State = ConnectionState.Closed Then _Cn.Open()
+            Dim _frmname As String = "Select " & Slct & " From GrpCode where " & Whr & " = @Val "
+            Dim _Cmd As New SqlClient.SqlCommand(_frmname, _Cn)
+            _Cmd.Parameters.AddWithValue("@Val", If(Val, ""))
+            _Cmd.CommandTimeout = 0
+            _frmname = _Cmd.ExecuteScalar
+            _Cmd.Dispose()
+            Return _frmname
+        End Using
     End Function
 
     ''' <summary>
@@ -53,16 +53,16 @@ Module Module1
     ''' which matching row is returned to the server.
     ''' </summary>
     Public Function GetCode(ByVal tbl As String, ByVal Slct As String, ByVal Whr As String, ByVal Val As String)
-        Dim _Cn As New SqlClient.SqlConnection(cnStrLive)
-        If _Cn.State = ConnectionState.Closed Then _Cn.Open()
-        Dim _frmname As String = "Select top 1 " & Slct & " From " & tbl & " where " & Whr & " = @Val "
-        Dim _Cmd As New SqlClient.SqlCommand(_frmname, _Cn)
-        _Cmd.Parameters.AddWithValue("@Val", If(Val, ""))
-        _Cmd.CommandTimeout = 0
-        _frmname = _Cmd.ExecuteScalar
-        _Cmd.Dispose()
-        _Cn.Dispose()
-        Return _frmname
+        Using _Cn As New SqlClient.SqlConnection(cnStrLive)
+            If _Cn.State = ConnectionState.Closed Then _Cn.Open()
+            Dim _frmname As String = "Select top 1 " & Slct & " From " & tbl & " where " & Whr & " = @Val "
+            Dim _Cmd As New SqlClient.SqlCommand(_frmname, _Cn)
+            _Cmd.Parameters.AddWithValue("@Val", If(Val, ""))
+            _Cmd.CommandTimeout = 0
+            _frmname = _Cmd.ExecuteScalar
+            _Cmd.Dispose()
+            Return _frmname
+        End Using
     End Function
     ''' <summary>
     ''' Drops quotes entirely: "O'Neil" becomes "ONeil".

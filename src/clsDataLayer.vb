@@ -157,7 +157,8 @@ Public Class clsDataLayer
     End Sub
     ''' <summary>
     ''' Returns an opened connection that the caller owns and must close. CnBranch and CnHpCommon
-    ''' build the same string from BrSrvr and DbCommon.
+    ''' build the same string from BrSrvr and DbCommon with the login of the InventoryConnection setting,
+    ''' which the other databases use as it is.
     ''' </summary>
     Public Function NewConnection(Optional ByVal dbToConnect As DatabaseToConnect = DatabaseToConnect.CnIMG) As SqlConnection
         Dim _conn As New SqlConnection
@@ -165,12 +166,12 @@ Public Class clsDataLayer
         With _conn
 
             Select Case dbToConnect
-                Case clsDataLayer.DatabaseToConnect.CnInventory
-                    .ConnectionString = "Data Source=203.0.113.10;Initial Catalog=HPCOMMON_test;Integrated Security=False;UID=<db-user>;PWD=<db-password>;" & "Application Name = " & My.Application.Info.AssemblyName
+                Case clsDataLayer.DatabaseToConnect.CnInventory, clsDataLayer.DatabaseToConnect.CnIMG, clsDataLayer.DatabaseToConnect.CnSAP
+                    .ConnectionString = System.Configuration.ConfigurationManager.ConnectionStrings("InventoryConnection").ConnectionString & ";Application Name = " & My.Application.Info.AssemblyName
                 Case clsDataLayer.DatabaseToConnect.CnBranch
-                    .ConnectionString = "Data Source=" & BrSrvr & ";Initial Catalog=" & DbCommon & ";Integrated Security=False;UID=<db-user>;PWD=<db-password>;" & "Application Name = " & My.Application.Info.AssemblyName
+                    .ConnectionString = System.Configuration.ConfigurationManager.ConnectionStrings("InventoryConnection").ConnectionString & ";Data Source=" & BrSrvr & ";Initial Catalog=" & DbCommon & ";Application Name = " & My.Application.Info.AssemblyName
                 Case clsDataLayer.DatabaseToConnect.CnHpCommon
-                    .ConnectionString = "Data Source=" & BrSrvr & ";Initial Catalog=" & DbCommon & ";Integrated Security=False;UID=<db-user>;PWD=<db-password>;" & "Application Name = " & My.Application.Info.AssemblyName
+                    .ConnectionString = System.Configuration.ConfigurationManager.ConnectionStrings("InventoryConnection").ConnectionString & ";Data Source=" & BrSrvr & ";Initial Catalog=" & DbCommon & ";Application Name = " & My.Application.Info.AssemblyName
             End Select
             .Open()
         End With
@@ -207,7 +208,7 @@ Public Class clsDataLayer
     ''' SqlException, so callers must test for Nothing before reading.
     ''' </summary>
     Public Function GetDT(ByVal storedProcedure As String, ByVal ParamArray parameters() As SqlParameter) As DataTable
-
+        Dim reader As SqlDataReader = Nothing
         Try
             Dim tbl As New DataTable
             Dim cmd As New SqlCommand
@@ -237,7 +238,6 @@ Public Class clsDataLayer
                     CmdStr += ", " & p.ParameterName & "='" & p.Value.ToString.Replace("'", "''") & "'"
                 End If
             Next
-            Dim reader As SqlDataReader
             reader = cmd.ExecuteReader()
 
 
@@ -256,6 +256,7 @@ Public Class clsDataLayer
             Return tbl
 
         Catch ex As SqlException
+            If reader IsNot Nothing Then reader.Close()
             ErrorID = ex.Number
             ErrorMessage = ex.Message
             ErrorLogs(_sqlConn.ConnectionString, CmdStr, ErrorMessage, "IMAGING-PROGRAM")
@@ -291,7 +292,8 @@ Public Class clsDataLayer
                 End If
             Next
 
-            objResult = cmd.ExecuteScalar()
+            Dim scalar As Object = cmd.ExecuteScalar()
+            objResult = If(IsDBNull(scalar), False, scalar)
 
             If objResult = 0 Then
                 cmd.Dispose()
@@ -337,7 +339,7 @@ Public Class clsDataLayer
                 End If
             Next
 
-            objResult = cmd.ExecuteScalar.ToString()
+            objResult = Convert.ToString(cmd.ExecuteScalar())
 
             If objResult = "" Then
                 cmd.Dispose()
@@ -384,7 +386,8 @@ Public Class clsDataLayer
                 End If
             Next
 
-            objResult = cmd.ExecuteScalar()
+            Dim scalar As Object = cmd.ExecuteScalar()
+            objResult = If(IsDBNull(scalar), 0, scalar)
 
             If objResult = 0 Then
                 cmd.Dispose()
@@ -434,13 +437,13 @@ Public Class clsDataLayer
         Catch ex As SqlException
             ErrorID = ex.Number
             ErrorMessage = ex.Message
-            ErrorLogs(_sqlConn.ConnectionString, CmdStr, ErrorMessage, "IMAGING-PROGRAM")
+            If storedProcedure <> clsDataLayer.StoredProcedure.sp_ExceptionErrorLogs Then ErrorLogs(_sqlConn.ConnectionString, CmdStr, ErrorMessage, "IMAGING-PROGRAM")
         End Try
     End Sub
 
     ''' <summary>
     ''' Uses its own new CnIMG connection with no transaction, so rolling back the caller's
-    ''' transaction does not undo the log row.
+    ''' transaction does not undo the log row. A failure of the log procedure itself is not logged again.
     ''' </summary>
     Public Sub ErrorLogs(connection As String, descrition As String, Exception As String, CreatedBy As String)
         Using db As New clsDataLayer(clsDataLayer.DatabaseToConnect.CnIMG)
