@@ -119,14 +119,14 @@ Public Class CustomerDAL
             ' header; the first address gets 1.
             str = "Insert into [dbo].[CustMasterDtl](CustomerCode,BaseEntry,Branch, 	" &
                 "Address,TraderName,Owner,PayerCode, 	" &
-                "PayerDescription,Division, 	" &
+                "PayerDescription,Division,Method, 	" &
                 "SalesPerson,SalesPosition,Mobile, 	" &
                 "Telephone,EmailAddress,OrderType, 	" &
                 "Terms,CreditLimit,CheckLimit,ReqSL, 	" &
                 "SL,Remarks,CreateBy,CreateDate,	" &
                 "isActive) values((Select isnull(max(CustomerCode),0)+1 From [CustMasterDtl]),@BaseEntry,@Branch,	" &
                 "@Address,@TraderName,@Owner,@PayerCode,	" &
-                "@PayerDescription,@Division,	" &
+                "@PayerDescription,@Division,@Method,	" &
                     "@SalesPerson,@SalesPosition,@Mobile,	" &
                 "@Telephone,@EmailAddress,@OrderType,	" &
                 "@Terms,@CreditLimit,@CheckLimit,@ReqSL,	" &
@@ -137,7 +137,7 @@ Public Class CustomerDAL
             ' createdate are overwritten on every update.
             str = "update [dbo].[CustMasterDtl] set Branch = @Branch,	" &
                 "Address = @Address, Tradername = @TraderName,Owner= @Owner,Payercode = @PayerCode,	" &
-                "PayerDescription = @PayerDescription,Division  =  @Division,	" &
+                "PayerDescription = @PayerDescription,Division  =  @Division,Method = @Method,	" &
             "SalesPerson  = @SalesPerson,SalesPosition = @SalesPosition,Mobile = @Mobile,	" &
                 "Telephone = @Telephone,EmailAddress = @EmailAddress,OrderType = @OrderType,	" &
                 "Terms = @Terms,CreditLimit = @CreditLimit,CheckLimit = @CheckLimit,ReQSL = @ReqSL,	" &
@@ -156,6 +156,7 @@ Public Class CustomerDAL
                     cmd.Parameters.AddWithValue("@PayerCode", ParamValue(custmasterdtl.PayerCode))
                     cmd.Parameters.AddWithValue("@PayerDescription", ParamValue(custmasterdtl.PayerDescription))
                     cmd.Parameters.AddWithValue("@Division", ParamValue(custmasterdtl.Division))
+                    cmd.Parameters.AddWithValue("@Method", ParamValue(custmasterdtl.Method))
                     cmd.Parameters.AddWithValue("@SalesPerson", ParamValue(custmasterdtl.SalesPerson))
                     cmd.Parameters.AddWithValue("@SalesPosition", ParamValue(custmasterdtl.SalesPosition))
                     cmd.Parameters.AddWithValue("@Mobile", ParamValue(custmasterdtl.Mobile))

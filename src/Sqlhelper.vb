@@ -228,6 +228,7 @@ Public Class sqlHelper
 
     ' IDisposable
     Protected Overridable Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso Connection IsNot Nothing Then Connection.Dispose()
         Me.disposedValue = True
     End Sub
 

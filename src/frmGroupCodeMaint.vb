@@ -81,9 +81,15 @@ Public Class frmGroupCodeMaint
         cmd.Parameters.AddWithValue("@GroupCode", Me.txtGRpCode.Text)
         ' A timeout of 0 lets the command wait without limit.
         cmd.CommandTimeout = 0
-        cmd.ExecuteNonQuery()
-        cmd.Dispose()
-        cn.Dispose()
+        Try
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        Finally
+            cmd.Dispose()
+            cn.Dispose()
+        End Try
         MsgBox("Save")
         loadflds()
         clrflds()

@@ -95,9 +95,15 @@ Public Class frmPayersMaintenance
         cmd.Parameters.AddWithValue("@Stat", CStr(stat))
         ' The insert never references @PayerCode, so this extra parameter is ignored there.
         cmd.Parameters.AddWithValue("@PayerCode", txtPayerscode.Text)
-        cmd.ExecuteNonQuery()
-        cmd.Dispose()
-        cn.Dispose()
+        Try
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        Finally
+            cmd.Dispose()
+            cn.Dispose()
+        End Try
 
         MsgBox("Done")
         Clrflds()

@@ -77,11 +77,11 @@ Public Class frmTerms
         If Me.chkStat.Checked = True Then
             stat = 1
         End If
-        ' An empty code means a new term, so it is inserted and gets its DocEntry there; otherwise
-        ' the row with that DocEntry is updated.
+        ' An empty code means a new term, so it is inserted and its new DocEntry is read back into
+        ' the code box; otherwise the row with that DocEntry is updated.
         If Me.txtTermsCode.Text = "" Then
             str = "insert into Terms (TermsDesc,NumOfDays,stat,CreateBy," & _
-                  "Createdate) values(@TermsDesc,@NumOfDays,@stat,@CreateBy,getdate())"
+                  "Createdate) values(@TermsDesc,@NumOfDays,@stat,@CreateBy,getdate()) select SCOPE_IDENTITY()"
         Else
             str = "update Terms set TermsDesc = @TermsDesc,NumOfDays = @NumOfDays,stat = @stat" & _
                   " where DocEntry = @DocEntry "
@@ -96,9 +96,19 @@ Public Class frmTerms
         cmd.Parameters.AddWithValue("@DocEntry", Me.txtTermsCode.Text)
         ' Zero lets the save wait with no time limit.
         cmd.CommandTimeout = 0
-        cmd.ExecuteNonQuery()
-        cmd.Dispose()
-        cn.Dispose()
+        Try
+            If Me.txtTermsCode.Text = "" Then
+                Me.txtTermsCode.Text = cmd.ExecuteScalar
+            Else
+                cmd.ExecuteNonQuery()
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        Finally
+            cmd.Dispose()
+            cn.Dispose()
+        End Try
         MsgBox("Saved")
         ' Reloading shows the new term with its assigned code.
         Call LoadTbl()

@@ -85,7 +85,7 @@ Public Class frmViewCust
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
 
         If vFind = "frmAOP" Then
-
+            If d.CurrentRow Is Nothing Then Exit Sub
             frmAOP.txtCustID.Text = d.Item("CustomerID", d.CurrentRow.Index).Value
             frmAOP.txtCustName.Text = d.Item("CustomerName", d.CurrentRow.Index).Value
             frmAOP.LoadTbl()

@@ -182,13 +182,15 @@ Public Class MastersTests
                    t.txtTermsName.Text = "T " & k
                    t.txtNumOfDays.Text = "45"
                    t.btnAdd.PerformClick()
+                   t.txtNumOfDays.Text = "50"
+                   t.btnAdd.PerformClick()
                    t.btnClose.PerformClick()
                    t = My.Forms.frmTerms
                    t.Show()
                    Dim row = t.d.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Desc").Value) = "T " & k)
                    t.d.CurrentCell = row.Cells("Desc")
                    UI.Invoke(t, "d_CellContentClick", t.d, New DataGridViewCellEventArgs(1, row.Index))
-                   Assert.Equal("45", t.txtNumOfDays.Text)
+                   Assert.Equal("50", t.txtNumOfDays.Text)
                    t.txtNumOfDays.Text = "60"
                    t.btnAdd.PerformClick()
                End Sub)
@@ -196,6 +198,15 @@ Public Class MastersTests
         Dim terms = Rows("SELECT NumOfDays FROM Terms WHERE TermsDesc = @p0", "T " & k)
         Assert.Equal(60, CInt(terms.Rows(0)(0)))
         Assert.Equal(1, terms.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TermsHelperClosesItsConnectionWhenDisposed()
+        Dim h As New sqlHelper
+        Using h
+            Assert.Equal(ConnectionState.Open, h.Connection.State)
+        End Using
+        Assert.Equal(ConnectionState.Closed, h.Connection.State)
     End Sub
 
     <Fact>
@@ -308,6 +319,18 @@ Public Class MastersTests
         Dim dtl = Rows("SELECT isActive, Remarks FROM CustMasterDtl WHERE BaseEntry = @p0", c.Docentry)
         Assert.Equal(1, dtl.Rows.Count)
         Assert.Equal({"0", "again"}, dtl.Rows(0).ItemArray.Select(Function(v) CStr(v)))
+    End Sub
+
+    <Fact>
+    Public Sub AddressMethodIsSavedAndUpdated()
+        Dim a As New CustMasterDtl With {.BaseEntry = 1, .Address = "Method " & Uniq(), .Method = "COD", .isActive = 1}
+        Dim saved = Function() Rows("SELECT CustomerCode, Method FROM CustMasterDtl WHERE Address = @p0", a.Address).Rows(0)
+        UI.Run(Sub() Assert.True(New CustomerBL(New CustomerDAL).SaveCustomerDetail(a)))
+        Assert.Equal("COD", saved()("Method"))
+        a.CustomerCode = CInt(saved()("CustomerCode"))
+        a.Method = "CHECK"
+        UI.Run(Sub() Assert.True(New CustomerBL(New CustomerDAL).SaveCustomerDetail(a)))
+        Assert.Equal("CHECK", saved()("Method"))
     End Sub
 
     <Fact>
