@@ -111,8 +111,8 @@ Public Class FrmItemMaintenance
     End Sub
 
     Private Sub Panel1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        x = MousePosition.X = Me.Location.X
-        y = MousePosition.Y = Me.Location.Y
+        x = MousePosition.X - Me.Location.X
+        y = MousePosition.Y - Me.Location.Y
 
     End Sub
 
@@ -157,6 +157,7 @@ Public Class FrmItemMaintenance
                 str = cmd.ExecuteScalar
                 If str IsNot Nothing Then
                     MsgBox("You cannot proceed this transaction, SKU CODE or MYOB CODE is alredy existing.", MsgBoxStyle.Information)
+                    cn.Dispose()
                     Exit Sub
                 End If
             End If
@@ -332,6 +333,7 @@ Public Class FrmItemMaintenance
             cmd = New SqlCommand(str, cn)
             cmd.CommandTimeout = 0
             cmd.ExecuteNonQuery()
+            cn.Dispose()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
@@ -378,8 +380,8 @@ Public Class FrmItemMaintenance
         selectBrandCode()
     End Sub
     ''' <summary>
-    ''' Looks up the code for the brand text. No match sets the box to empty. Errors are swallowed,
-    ''' leaving the previous code in place.
+    ''' Looks up the code for the brand text. No match or a null code sets the box to empty. An error
+    ''' empties it too and is shown.
     ''' </summary>
     Private Sub selectBrandCode()
         Using cn As New SqlClient.SqlConnection(cnStrLive)
@@ -389,10 +391,11 @@ Public Class FrmItemMaintenance
                 cmd = New SqlCommand(str, cn)
                 cmd.CommandTimeout = 0
                 cmd.Parameters.AddWithValue("@vBrand", removeSQoute(cboBrand.Text))
-                str = cmd.ExecuteScalar
+                str = Convert.ToString(cmd.ExecuteScalar)
                 txtBrandCode.Text = str
             Catch ex As Exception
-
+                txtBrandCode.Text = ""
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             End Try
         End Using
     End Sub
@@ -586,6 +589,7 @@ Public Class FrmItemMaintenance
             str = cmd.ExecuteScalar
             If str IsNot Nothing Then
                 MsgBox("You cannot proceed this transaction, SKU CODE or MYOB CODE is alredy existing.", MsgBoxStyle.Information)
+                cn.Dispose()
                 Exit Sub
             End If
             ' Same connection-bound transaction pattern as btnSave_Click. Commit and rollback must
@@ -683,6 +687,7 @@ Public Class FrmItemMaintenance
             cmd = New SqlCommand(str, cn)
             cmd.CommandTimeout = 0
             cmd.ExecuteNonQuery()
+            cn.Dispose()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub

@@ -53,12 +53,22 @@ Public Class Tool
             releaseObject(xlApp)
             releaseObject(xlWorkBook)
             releaseObject(xlWorkSheet)
+            xlApp = Nothing
 
             Dim Answer As DialogResult = MessageBox.Show("Successfully Exported!. You can locate the file to " + path & vbCr & vbCr & "Would you like to open the file?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If Answer = vbYes Then
                 System.Diagnostics.Process.Start(path)
             End If
         Catch ex As Exception
+            ' A failed export closes its unsaved workbook and quits Excel, so no hidden Excel stays
+            ' running.
+            If xlApp IsNot Nothing Then
+                If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+                xlApp.Quit()
+                releaseObject(xlApp)
+                releaseObject(xlWorkBook)
+                releaseObject(xlWorkSheet)
+            End If
             MsgBox("An error occured! Maybe the file is open." & vbNewLine & "Original Error: " & ex.Message)
         End Try
 

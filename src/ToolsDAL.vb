@@ -18,8 +18,8 @@ Public Class ToolsDAL
 
 #Region "COMBO"
     ''' <summary>
-    ''' A Nothing input is sent as an empty string. On any error the exception is swallowed and
-    ''' Nothing is returned.
+    ''' A Nothing input is sent as an empty string. On any error the message is shown and the table
+    ''' is returned as far as it was loaded.
     ''' </summary>
     Function getAccessLevel(ByVal input As String) As DataTable
         dt = New DataTable
@@ -35,6 +35,8 @@ Public Class ToolsDAL
                 dt.Load(cmd.ExecuteReader)
                 Return dt
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Return dt
             End Try
         End Using
     End Function
@@ -49,6 +51,8 @@ Public Class ToolsDAL
                 dt.Load(cmd.ExecuteReader)
                 Return dt
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Return dt
             End Try
         End Using
     End Function
@@ -64,6 +68,8 @@ Public Class ToolsDAL
                 dt.Load(cmd.ExecuteReader)
                 Return dt
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Return dt
             End Try
         End Using
     End Function
@@ -80,6 +86,8 @@ Public Class ToolsDAL
                 dt.Load(cmd.ExecuteReader)
                 Return dt
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Return dt
             End Try
         End Using
     End Function
@@ -99,6 +107,7 @@ Public Class ToolsDAL
                 str = cmd.ExecuteScalar
                 Return str
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             End Try
         End Using
     End Function
@@ -118,6 +127,7 @@ Public Class ToolsDAL
                 str = cmd.ExecuteScalar
                 Return str
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             End Try
         End Using
     End Function
@@ -135,6 +145,8 @@ Public Class ToolsDAL
                 dt.Load(cmd.ExecuteReader)
                 Return dt
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Return dt
             End Try
         End Using
     End Function

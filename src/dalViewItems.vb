@@ -11,7 +11,7 @@ Public Class dalViewItems
             End Using
             Return dt
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Function
     Public Function CheckViewItems() As Boolean
@@ -20,7 +20,7 @@ Public Class dalViewItems
                 Return dl.GetBoolean("InitialVendors", {New SqlParameter("@function", "Check")})
             End Using
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Function
 

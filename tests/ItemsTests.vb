@@ -107,6 +107,14 @@ Public Class ItemsTests
     End Sub
 
     <Fact>
+    Public Sub FailedExportQuitsExcel()
+        Dim running = Microsoft.Office.Interop.Excel.Application.Running
+        UI.Run(Sub() Call New Tool().ExportExcel(New DataTable, "missing" & U() & "\export"))
+        Assert.StartsWith("An error occured!", UI.Messages.Single())
+        Assert.Equal(running, Microsoft.Office.Interop.Excel.Application.Running)
+    End Sub
+
+    <Fact>
     Public Sub SaveAndDuplicateRefuseAnExistingSkuOrMyobCode()
         Dim brand = "DUP" & U()
         Dim codes = NewItem(brand, "DP", "Fan " & brand, "SKU" & brand, "10")

@@ -5,9 +5,16 @@ Imports System.Linq
 
 Namespace Microsoft.Office.Interop.Excel
     Public Class Application
+        ''' <summary>How many Excel instances are started and not yet quit.</summary>
+        Public Shared Property Running As Integer
         Public ReadOnly Property Workbooks As New Workbooks
 
+        Public Sub New()
+            Running += 1
+        End Sub
+
         Public Sub Quit()
+            Running -= 1
         End Sub
     End Class
 
@@ -30,7 +37,7 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
-        Public Sub Close()
+        Public Sub Close(Optional ByVal saveChanges As Object = Nothing)
         End Sub
     End Class
 
