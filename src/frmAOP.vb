@@ -205,7 +205,7 @@ Public Class frmAOP
                 d.Item("CheckNumber", d.CurrentRow.Index).Value = txtCheckNumber.Text
                 d.Item("BankCode", d.CurrentRow.Index).Value = cboBank.Text
                 d.Item("Amount", d.CurrentRow.Index).Value = IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value < vTmpCurr, FormatNumber(d.Item("TotalAmt", d.CurrentRow.Index).Value - d.Item("EWTAmt", d.CurrentRow.Index).Value, 2), FormatNumber(vTmpCurr, 2))
-                d.Item("Balance", d.CurrentRow.Index).Value = IIf(vTmpCurr < 0, FormatNumber(0, 2), IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value > FormatNumber(vTmpCurr, 2), FormatNumber(0, 2), d.Item("TotalAmt", d.CurrentRow.Index).Value))
+                d.Item("Balance", d.CurrentRow.Index).Value = IIf(vTmpCurr < 0, FormatNumber(0, 2), IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value > vTmpCurr, FormatNumber(0, 2), FormatNumber(vTmpCurr - d.Item("TotalAmt", d.CurrentRow.Index).Value, 2)))
             End If
 
             ' Clearing CheckNumber drops the row from ComputetotalBal, which only counts rows that
@@ -230,6 +230,15 @@ Public Class frmAOP
             If chkMulCardcode.Checked = False Then  'walay customer filter
                 Dim vTmpCurr As Double
                 vTmpCurr = CDbl(txtBal.Text)
+
+                ' Unticking gives the row's amount and EWT back to the balance and clears the row.
+                If d.Item("Chk", d.CurrentRow.Index).Value = False Then
+                    txtBal.Text = FormatNumber(vTmpCurr + CDbl(d.Item("Amount", d.CurrentRow.Index).Value) + CDbl(d.Item("EWTAmt", d.CurrentRow.Index).Value), 2)
+                    d.Item("CheckNumber", d.CurrentRow.Index).Value = ""
+                    d.Item("Amount", d.CurrentRow.Index).Value = ""
+                    d.Item("Balance", d.CurrentRow.Index).Value = ""
+                    Exit Sub
+                End If
 
                 d.Item("CheckNumber", d.CurrentRow.Index).Value = txtCheckNumber.Text
                 d.Item("BankCode", d.CurrentRow.Index).Value = cboBank.Text
@@ -292,15 +301,17 @@ Public Class frmAOP
             'fist two lines of code will execute when apply is triggered
             'last line executes when apply is un-triggered
             If d.Item("AppEWT", d.CurrentRow.Index).Value = True Then
-                ' vEWTRunBal is only reduced in this branch. It is reseeded only when txtAmount
-                ' loses focus in EWT mode. For example, with 1,000 left, a 400 invoice takes 400
-                ' of EWT and leaves 600.
+                ' vEWTRunBal is reduced by each tick and reseeded only when txtAmount loses focus
+                ' in EWT mode. For example, with 1,000 left, a 400 invoice takes 400 of EWT and
+                ' leaves 600; a later 800 invoice takes the 600 and leaves 0.
                 If vEWTRunBal > d.Item("TotalAmt", d.CurrentRow.Index).Value Then
                     d.Item("EWTAmt", d.CurrentRow.Index).Value = d.Item("TotalAmt", d.CurrentRow.Index).Value
 
                     vEWTRunBal = vEWTRunBal - d.Item("TotalAmt", d.CurrentRow.Index).Value
                 Else
                     d.Item("EWTAmt", d.CurrentRow.Index).Value = FormatNumber(vEWTRunBal, 2)
+
+                    vEWTRunBal = 0
                 End If
             Else
                 d.Item("EWTAmt", d.CurrentRow.Index).Value = FormatNumber(0, 2)
@@ -402,7 +413,7 @@ Public Class frmAOP
     End Sub
 
     Private Sub txtAmount_LostFocus(sender As Object, e As EventArgs) Handles txtAmount.LostFocus
-        If IsNumeric(txtAmount.Text) = False Then
+        If txtAmount.Text <> "" And IsNumeric(txtAmount.Text) = False Then
             MsgBox("Numbers only")
             txtAmount.Text = FormatNumber(0, 2)
         ElseIf txtAmount.Text = "" Then
@@ -512,9 +523,8 @@ Public Class frmAOP
             ocmd.Parameters.AddWithValue("@PostedBy", UserAccountModule.UserName & "")
             ocmd.ExecuteNonQuery()
 
-            ' The new header key is read back inside the same transaction as the largest DocEntry.
-            ' This depends on DocEntry growing with each insert.
-            strpara = "Select Max(DocEntry) From AOP_Hdr(nolock)"
+            ' The new header key is read back as the identity this session's insert made.
+            strpara = "Select @@IDENTITY"
             ocmd.CommandTimeout = 0
             ocmd = New SqlClient.SqlCommand(strpara, icn)
             Dim vDocEntry As String
@@ -564,6 +574,7 @@ Public Class frmAOP
             ocmd.CommandTimeout = 0
             ocmd = New SqlClient.SqlCommand(strpara, icn)
             ocmd.ExecuteNonQuery()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
         ocmd.Dispose()

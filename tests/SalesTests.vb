@@ -394,13 +394,17 @@ Public Class SalesTests
                    f.txtCheckNumber.Text = "CHK" & u
                    f.txtAmount.Text = "700.25"
                    UI.Invoke(f, "txtAmount_LostFocus", f.txtAmount, EventArgs.Empty)
-                   For Each r In {0, 1}
+                   For Each r In {0, 0, 0, 1}
                        f.d.CurrentCell = f.d("Chk", r)
-                       f.d("Chk", r).Value = True
+                       f.d("Chk", r).Value = Not CBool(f.d("Chk", r).Value)
                        UI.Invoke(f, "d_CellContentClick", f.d, New DataGridViewCellEventArgs(0, r))
                    Next
                    Assert.Equal({"300.00", "400.25"}, {f.d("Amount", 0).Value, f.d("Amount", 1).Value})
                    Assert.Equal("0.00", f.txtBal.Text)
+                   f.d("Amount", 1).Value = ""
+                   f.btnPost.PerformClick()
+                   Assert.Equal(2, UI.Messages.Count)
+                   f.d("Amount", 1).Value = "400.25"
                    f.btnPost.PerformClick()
                End Sub)
         Dim h = Rows("select * from AOP_Hdr where PostedBy = @p0", "Poster " & u).Rows(0)
@@ -445,10 +449,39 @@ Public Class SalesTests
                        UI.Invoke(f.d, "OnMouseClick", click)
                    Next
                    Assert.Equal({"10.00", "15.00"}, {f.d("Amount", 1).Value, f.d("Amount", 3).Value})
+                   Assert.Equal({"15.00", "0.00"}, {f.d("Balance", 1).Value, f.d("Balance", 3).Value})
                    f.btnPost.PerformClick()
                End Sub)
         Dim h = Rows("select DocEntry from AOP_Hdr where PostedBy = @p0", "Multi " & u).Rows(0)
         Assert.Equal({inv1 & "|CHK" & u & "|10.00", inv2 & "|CHK" & u & "|15.00"},
                      Rows("select BaseEntry,ChNo,AppAmt from AOP_Dtl where Docentry = @p0 order by Linenum", h("DocEntry")).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r("BaseEntry"), r("ChNo"), CDec(r("AppAmt")).ToString("0.00"))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub AOPSharesTheEWTAmountAmongTheTickedInvoices()
+        Dim u = Unique()
+        Dim cust = MakeCustomer("EWT " & u).Item1
+        MakeInvoice(cust, 300D)
+        MakeInvoice(cust, 500D)
+        UI.Run(Sub()
+                   Dim f = My.Forms.frmAOP
+                   f.Show()
+                   UI.OnShow("frmViewCust", Sub(p)
+                                                 Dim c = DirectCast(p, frmViewCust)
+                                                 c.txtSearch.Text = "EWT " & u
+                                                 c.btnLoad.PerformClick()
+                                                 c.btnSelect.PerformClick()
+                                             End Sub)
+                   f.btnFindCustomer.PerformClick()
+                   f.cboAppType.SelectedIndex = 0
+                   f.txtAmount.Text = "100"
+                   UI.Invoke(f, "txtAmount_LostFocus", f.txtAmount, EventArgs.Empty)
+                   For Each r In {0, 1}
+                       f.d.CurrentCell = f.d("AppEWT", r)
+                       f.d("AppEWT", r).Value = True
+                       UI.Invoke(f, "d_CellContentClick", f.d, New DataGridViewCellEventArgs(f.AppEWT.Index, r))
+                   Next
+                   Assert.Equal({"100.00", "0.00"}, {f.d("EWTAmt", 0).Value, f.d("EWTAmt", 1).Value})
+               End Sub)
     End Sub
 End Class
