@@ -52,7 +52,7 @@ Public Class VendorDAL
     End Function
     Public Function GetVendorDetailsByID(ByVal ID As Integer) As DataTable Implements IVendor.GetVendorDetailsByID
         Using sql As New sqlHelper
-            Return sql.getdt(storedprocedure, New SqlParameter("param", "selectAddrs"))
+            Return sql.getdt(storedprocedure, New SqlParameter("param", "selectAddrs"), New SqlParameter("VendorCode", ID))
         End Using
     End Function
 

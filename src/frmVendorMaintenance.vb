@@ -170,12 +170,12 @@ Public Class frmVendorMaintenance
             Dim _user As New UserBL(New userMaster)
             Dim users As Collections.Generic.List(Of userMaster) = _user.GetUserList()
             Dim list As New Dictionary(Of String, String)
-            ' A second employee with the same name makes Add throw. The loop stops there and the
-            ' message box shows the error.
+            ' A second employee with the same name replaces the first in the list, so every
+            ' employee still reaches the combo.
             list.Add("--Select Contact Person--", "0")
             cboContPerson.Items.Clear()
             For Each emp As userMaster In users
-                list.Add(emp.empname, emp.id)
+                list(emp.empname) = emp.id
                 cboContPerson.Items.Add(emp.empname)
             Next
 

@@ -208,4 +208,13 @@ Public Class ItemsTests
         Assert.False(dal.SaveVendor(New VendorMaint With {.VendorName = "Rolled " & name, .Stat = 1}, New List(Of VendorAdd) From {bad}))
         Assert.Equal(0, Rows("SELECT VendorCode FROM VendorMaint WHERE VendorName = @p0", "Rolled " & name).Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub VendorDetailsAreThoseOfTheGivenVendor()
+        Dim name = "Vendor " & U()
+        NewVendor("Other " & name, "")
+        Dim code = NewVendor(name, "")
+        Dim found = New VendorDAL().GetVendorDetailsByID(code).Rows.Cast(Of DataRow)
+        Assert.Equal({name & " street"}, found.Select(Function(r) CStr(r("Addrss"))))
+    End Sub
 End Class
