@@ -69,6 +69,7 @@ Partial Public Class FRMpo
             cn.Dispose()
 
         Catch ex As Exception
+            cn.Dispose()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -276,6 +277,7 @@ Partial Public Class FRMpo
             cmd = New SqlCommand(str, cn)
             cmd.CommandTimeout = 0
             cmd.ExecuteNonQuery()
+            cn.Dispose()
             MsgBox(ex.Message, vbExclamation)
         End Try
 
@@ -361,56 +363,61 @@ Partial Public Class FRMpo
 
     Private Sub loadData(ByVal PoNo As String)
         Dim cn As New SqlConnection(cnStrLive)
-        If cn.State = ConnectionState.Closed Then
-            cn.Open()
-        End If
-        str = "EXEC spPO @function ='loadPostedPO',@PO = @PO  "
-        cmd = New SqlCommand(str, cn)
-        cmd.CommandTimeout = 0
-        ' A Nothing PO number is sent as an empty string rather than as a null parameter.
-        cmd.Parameters.AddWithValue("@PO", If(PoNo, ""))
+        Try
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            str = "EXEC spPO @function ='loadPostedPO',@PO = @PO  "
+            cmd = New SqlCommand(str, cn)
+            cmd.CommandTimeout = 0
+            ' A Nothing PO number is sent as an empty string rather than as a null parameter.
+            cmd.Parameters.AddWithValue("@PO", If(PoNo, ""))
 
-        Dim dt As New DataTable
-        dt.Load(cmd.ExecuteReader)
-        ' d2 is cleared first, so a lookup that finds nothing leaves the grid empty while the
-        ' header boxes keep their old values.
-        d2.Rows.Clear()
-        If dt.Rows.Count > 0 Then
+            Dim dt As New DataTable
+            dt.Load(cmd.ExecuteReader)
+            ' d2 is cleared first, so a lookup that finds nothing leaves the grid empty while the
+            ' header boxes keep their old values.
+            d2.Rows.Clear()
+            If dt.Rows.Count > 0 Then
 
-            For i = 0 To dt.Rows.Count - 1
-                ' Header boxes are filled from the first row only; each row adds one detail line.
-                If i = 0 Then
-                    txtPoNumber.Text = dt.Rows(i)("po")
-                    txtStatus.Text = dt.Rows(i)("status")
-                    txtVenCode1.Text = dt.Rows(i)("cardcode")
-                    txtVenName1.Text = dt.Rows(i)("cardname")
-                    txtVenAdd1.Text = dt.Rows(i)("_address")
-                    txtConPerson.Text = dt.Rows(i)("person")
-                    txtConNumber.Text = dt.Rows(i)("number")
-                    cboWarehouse.Text = dt.Rows(i)("warehouse")
-                    txtRemarks1.Text = dt.Rows(i)("remarksHdr")
-                    txtPostedby.Text = dt.Rows(i)("encodeBy")
-                    txtEncodedDate.Text = dt.Rows(i)("docdate")
-                    txtGross1.Text = FormatNumber(dt.Rows(i)("gross"), 2)
-                    txtDiscount1.Text = FormatNumber(dt.Rows(i)("discount"), 2)
-                    txtNet1.Text = FormatNumber(dt.Rows(i)("net"), 2)
-                End If
-                d2.Rows.Add()
-                d2.Item("ln2", i).Value = i + 1
-                d2.Item("itemcode2", i).Value = dt.Rows(i)("itemcode")
-                d2.Item("itemname2", i).Value = dt.Rows(i)("itemname")
-                d2.Item("skucode2", i).Value = dt.Rows(i)("skuCode")
-                d2.Item("qty2", i).Value = dt.Rows(i)("u_qty")
-                d2.Item("srp2", i).Value = FormatNumber(dt.Rows(i)("poCost"), 2)
-                d2.Item("linetotal2", i).Value = FormatNumber(dt.Rows(i)("linetotal"), 2)
-                d2.Item("remarks2", i).Value = dt.Rows(i)("remarksdtl")
-            Next
-        Else
-            MsgBox("No data found", vbExclamation)
-        End If
+                For i = 0 To dt.Rows.Count - 1
+                    ' Header boxes are filled from the first row only; each row adds one detail line.
+                    If i = 0 Then
+                        txtPoNumber.Text = dt.Rows(i)("po")
+                        txtStatus.Text = dt.Rows(i)("status")
+                        txtVenCode1.Text = dt.Rows(i)("cardcode")
+                        txtVenName1.Text = dt.Rows(i)("cardname")
+                        txtVenAdd1.Text = dt.Rows(i)("_address")
+                        txtConPerson.Text = dt.Rows(i)("person")
+                        txtConNumber.Text = dt.Rows(i)("number")
+                        cboWarehouse.Text = dt.Rows(i)("warehouse")
+                        txtRemarks1.Text = dt.Rows(i)("remarksHdr")
+                        txtPostedby.Text = dt.Rows(i)("encodeBy")
+                        txtEncodedDate.Text = dt.Rows(i)("docdate")
+                        txtGross1.Text = FormatNumber(dt.Rows(i)("gross"), 2)
+                        txtDiscount1.Text = FormatNumber(dt.Rows(i)("discount"), 2)
+                        txtNet1.Text = FormatNumber(dt.Rows(i)("net"), 2)
+                    End If
+                    d2.Rows.Add()
+                    d2.Item("ln2", i).Value = i + 1
+                    d2.Item("itemcode2", i).Value = dt.Rows(i)("itemcode")
+                    d2.Item("itemname2", i).Value = dt.Rows(i)("itemname")
+                    d2.Item("skucode2", i).Value = dt.Rows(i)("skuCode")
+                    d2.Item("qty2", i).Value = dt.Rows(i)("u_qty")
+                    d2.Item("srp2", i).Value = FormatNumber(dt.Rows(i)("poCost"), 2)
+                    d2.Item("linetotal2", i).Value = FormatNumber(dt.Rows(i)("linetotal"), 2)
+                    d2.Item("remarks2", i).Value = dt.Rows(i)("remarksdtl")
+                Next
+            Else
+                MsgBox("No data found", vbExclamation)
+            End If
 
-        cmd.Dispose()
-        cn.Dispose()
+            cmd.Dispose()
+            cn.Dispose()
+        Catch ex As Exception
+            cn.Dispose()
+            MsgBox(ex.Message, vbExclamation)
+        End Try
     End Sub
 
     ''' <summary>

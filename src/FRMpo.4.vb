@@ -4,6 +4,10 @@ Partial Public Class FRMpo
 
 
     Private Sub btnCancel_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        If txtPoNumber.Text = "" Then
+            MsgBox("Please select PO.", MsgBoxStyle.Information)
+            Exit Sub
+        End If
         If MsgBox("Are you sure you want to cancel this PO?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         Using cn As New SqlClient.SqlConnection(cnStrLive)
             If cn.State = ConnectionState.Closed Then cn.Open()

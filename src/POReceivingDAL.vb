@@ -13,7 +13,7 @@ Public Class POReceivingDAL
 
     ''' <summary>
     ''' Runs the getAccessLevel function of spTools, with a Nothing input sent as an empty string.
-    ''' Any exception is swallowed, and the function then returns Nothing.
+    ''' Any exception reaches the caller.
     ''' </summary>
     Function postInvoice(ByVal input As String) As DataTable
         dt = New DataTable
@@ -28,6 +28,7 @@ Public Class POReceivingDAL
                 dt.Load(cmd.ExecuteReader)
                 Return dt
             Catch ex As Exception
+                Throw
             End Try
         End Using
     End Function

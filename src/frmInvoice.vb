@@ -20,38 +20,43 @@ Public Class frmInvoice
 
     Private Sub loadData(ByVal PoNo As String)
         Dim cn As New SqlConnection(cnStrLive)
-        If cn.State = ConnectionState.Closed Then
-            cn.Open()
-        End If
-        str = "SELECT h.po, h.status, ISNULL(h.cardName, '') cardname, d.lineNum, ISNULL(d.itemCode, '') itemcode, " & _
-              "ISNULL(d.itemName, '') itemname, ISNULL(i.SKUCODE, '') skuCode, d.u_Qty, d.openQty " & _
-              "FROM OPOR h JOIN POR1 d ON d.docentry = h.po LEFT JOIN ItemMaster i ON i.itemcode = d.itemCode " & _
-              "WHERE h.po = @PO ORDER BY d.lineNum"
-        cmd = New SqlCommand(str, cn)
-        cmd.CommandTimeout = 0
-        cmd.Parameters.AddWithValue("@PO", PoNo)
-        Dim dt As New DataTable
-        dt.Load(cmd.ExecuteReader)
-        d1.Rows.Clear()
-        If dt.Rows.Count > 0 Then
-            txtPoNumber.Text = dt.Rows(0)("po")
-            txtVenName.Text = dt.Rows(0)("cardname")
-            txtStatus.Text = dt.Rows(0)("status")
-            For i = 0 To dt.Rows.Count - 1
-                d1.Rows.Add()
-                d1.Item("Ln1", i).Value = i + 1
-                d1.Item("lineNum", i).Value = dt.Rows(i)("lineNum")
-                d1.Item("Itemcode", i).Value = dt.Rows(i)("itemcode")
-                d1.Item("itemname", i).Value = dt.Rows(i)("itemname")
-                d1.Item("skuCode", i).Value = dt.Rows(i)("skuCode")
-                d1.Item("U_qty", i).Value = dt.Rows(i)("u_Qty")
-                d1.Item("openQty", i).Value = dt.Rows(i)("openQty")
-            Next
-        Else
-            MsgBox("No data found", vbExclamation)
-        End If
-        cmd.Dispose()
-        cn.Dispose()
+        Try
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            str = "SELECT h.po, h.status, ISNULL(h.cardName, '') cardname, d.lineNum, ISNULL(d.itemCode, '') itemcode, " & _
+                  "ISNULL(d.itemName, '') itemname, ISNULL(i.SKUCODE, '') skuCode, d.u_Qty, d.openQty " & _
+                  "FROM OPOR h JOIN POR1 d ON d.docentry = h.po LEFT JOIN ItemMaster i ON i.itemcode = d.itemCode " & _
+                  "WHERE h.po = @PO ORDER BY d.lineNum"
+            cmd = New SqlCommand(str, cn)
+            cmd.CommandTimeout = 0
+            cmd.Parameters.AddWithValue("@PO", PoNo)
+            Dim dt As New DataTable
+            dt.Load(cmd.ExecuteReader)
+            d1.Rows.Clear()
+            If dt.Rows.Count > 0 Then
+                txtPoNumber.Text = dt.Rows(0)("po")
+                txtVenName.Text = dt.Rows(0)("cardname")
+                txtStatus.Text = dt.Rows(0)("status")
+                For i = 0 To dt.Rows.Count - 1
+                    d1.Rows.Add()
+                    d1.Item("Ln1", i).Value = i + 1
+                    d1.Item("lineNum", i).Value = dt.Rows(i)("lineNum")
+                    d1.Item("Itemcode", i).Value = dt.Rows(i)("itemcode")
+                    d1.Item("itemname", i).Value = dt.Rows(i)("itemname")
+                    d1.Item("skuCode", i).Value = dt.Rows(i)("skuCode")
+                    d1.Item("U_qty", i).Value = dt.Rows(i)("u_Qty")
+                    d1.Item("openQty", i).Value = dt.Rows(i)("openQty")
+                Next
+            Else
+                MsgBox("No data found", vbExclamation)
+            End If
+            cmd.Dispose()
+            cn.Dispose()
+        Catch ex As Exception
+            cn.Dispose()
+            MsgBox(ex.Message, vbExclamation)
+        End Try
     End Sub
 
     Private Sub btnPost_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPost.Click
