@@ -248,7 +248,7 @@ Public Class frmSalesApproval
         If d.Columns(e.ColumnIndex).Name = "AppQty" Then
             ' An empty AppQty becomes 0 before the numeric check, so a cleared cell counts as
             ' zero.
-            If String.IsNullOrEmpty(d.Item(e.ColumnIndex, e.RowIndex).Value) Then
+            If String.IsNullOrEmpty(Convert.ToString(d.Item(e.ColumnIndex, e.RowIndex).Value)) Then
                 d.Item(e.ColumnIndex, e.RowIndex).Value = 0
             End If
 
@@ -261,9 +261,8 @@ Public Class frmSalesApproval
                 Exit Sub
             End If
 
-            ' The sign check rounds to Int32, while the line total below uses the full double
-            ' value.
-            If (Convert.ToInt32(d.Item(e.ColumnIndex, e.RowIndex).Value) < 0) Then
+            ' The sign check and the line total below both use the full double value.
+            If (Convert.ToDouble(d.Item(e.ColumnIndex, e.RowIndex).Value) < 0) Then
                 d.Item(e.ColumnIndex, e.RowIndex).Value = 0
                 d.Item("LineTotal", e.RowIndex).Value = 0
                 MsgBox("Cannot enter negative value", MsgBoxStyle.Information)

@@ -124,52 +124,55 @@ Public Class frmSalesInvoice
 
         con = New SqlConnection(_ConnectionString)
         con.Open()
+        ' The header and its lines are saved together or not at all.
+        Dim tran As SqlTransaction = con.BeginTransaction
+        Try
+            FindSYS = "Insert into InvoiceHdr(CustomerCode,DocTotal) values(@CustomerCode,@DocTotal); select scope_identity()"
+            cmd = New SqlCommand(FindSYS, con, tran)
+            cmd.Parameters.AddWithValue("@CustomerCode", txtCustomerCode.Text)
+            ' lblTotal must hold a number when posting, so getTotal has to have run first.
+            cmd.Parameters.AddWithValue("@DocTotal", Convert.ToDouble(lblTotal.Text))
+            cmd.CommandTimeout = 0
+            ' This header key is written into every detail line below.
+            code = CInt(cmd.ExecuteScalar())
 
-        FindSYS = "Insert into InvoiceHdr(CustomerCode,DocTotal) values(@CustomerCode,@DocTotal)"
-        cmd = New SqlCommand(FindSYS, con)
-        cmd.Parameters.AddWithValue("@CustomerCode", txtCustomerCode.Text)
-        ' lblTotal must hold a number when posting, so getTotal has to have run first.
-        cmd.Parameters.AddWithValue("@DocTotal", Convert.ToDouble(lblTotal.Text))
-        cmd.CommandTimeout = 0
-        cmd.ExecuteNonQuery()
-
-        FindSYS = "select IDENT_CURRENT('InvoiceHdr')"
-        cmd = New SqlCommand(FindSYS, con)
-        cmd.CommandTimeout = 0
-        ' This header key is written into every detail line below.
-        code = CInt(cmd.ExecuteScalar())
-
-        ' The number is the two-digit year, the two-digit month, the customer code, then the count
-        ' of all header rows padded to four digits. The count includes the row just inserted, so 7
-        ' rows gives "0007".
-        FindSYS = "Update InvoiceHdr set InvoiceNo = right(year(getdate()),2) + right('0' + cast(month(getdate()) as varchar(2)),2) + @CustomerCode + " + _
-        "right('0000' + cast((Select count(1) from InvoiceHdr) as varchar(10)),4) from InvoiceHdr where Docentry = " & code
-        cmd = New SqlCommand(FindSYS, con)
-        cmd.Parameters.AddWithValue("@CustomerCode", txtCustomerCode.Text)
-        cmd.CommandTimeout = 0
-        cmd.ExecuteNonQuery()
-
-        For i = 0 To d.RowCount - 1
-            ' Each line is stored with status 'O'.
-            FindSYS = "insert into InvoiceDtl(Docentry,SORNo,ItemCode,ItemName,SkuCode,Qty,SRP,DealerMargin,AdditionalPercent,LineTotal,LnNetAmt,Stat) " & _
-            "Values(" & (code) & ",@SORNo,@ItemCode,@ItemName,@SkuCode,@Qty,@SRP,@DealerMargin,@AdditionalPercent,@LineTotal,@LnNetAmt,'O')"
-            cmd = New SqlCommand(FindSYS, con)
-            cmd.Parameters.AddWithValue("@SORNo", d.Item("SORNumber", i).Value)
-            cmd.Parameters.AddWithValue("@ItemCode", d.Item("ItemCode", i).Value)
-            cmd.Parameters.AddWithValue("@ItemName", Convert.ToString(d.Item("ItemName", i).Value))
-            cmd.Parameters.AddWithValue("@SkuCode", Convert.ToString(d.Item("SKUCode", i).Value))
-            cmd.Parameters.AddWithValue("@Qty", Convert.ToDouble(d.Item("Qty", i).Value))
-            cmd.Parameters.AddWithValue("@SRP", Convert.ToDouble(d.Item("SRP", i).Value))
-            cmd.Parameters.AddWithValue("@DealerMargin", Convert.ToDouble(d.Item("DealerMargin", i).Value))
-            cmd.Parameters.AddWithValue("@AdditionalPercent", Convert.ToDouble(d.Item("AdditionalPercentage", i).Value))
-            cmd.Parameters.AddWithValue("@LineTotal", Convert.ToDouble(d.Item("LineTotal", i).Value))
-            cmd.Parameters.AddWithValue("@LnNetAmt", Convert.ToDouble(d.Item("NetAmt", i).Value))
+            ' The number is the two-digit year, the two-digit month, the customer code, then the count
+            ' of all header rows padded to four digits. The count includes the row just inserted, so 7
+            ' rows gives "0007".
+            FindSYS = "Update InvoiceHdr set InvoiceNo = right(year(getdate()),2) + right('0' + cast(month(getdate()) as varchar(2)),2) + @CustomerCode + " + _
+            "right('0000' + cast((Select count(1) from InvoiceHdr) as varchar(10)),4) from InvoiceHdr where Docentry = " & code
+            cmd = New SqlCommand(FindSYS, con, tran)
+            cmd.Parameters.AddWithValue("@CustomerCode", txtCustomerCode.Text)
             cmd.CommandTimeout = 0
             cmd.ExecuteNonQuery()
-        Next
 
-        MsgBox("Sales Invoice successfully posted.", MsgBoxStyle.Information)
-        con.Dispose()
+            For i = 0 To d.RowCount - 1
+                ' Each line is stored with status 'O'.
+                FindSYS = "insert into InvoiceDtl(Docentry,SORNo,ItemCode,ItemName,SkuCode,Qty,SRP,DealerMargin,AdditionalPercent,LineTotal,LnNetAmt,Stat) " & _
+                "Values(" & (code) & ",@SORNo,@ItemCode,@ItemName,@SkuCode,@Qty,@SRP,@DealerMargin,@AdditionalPercent,@LineTotal,@LnNetAmt,'O')"
+                cmd = New SqlCommand(FindSYS, con, tran)
+                cmd.Parameters.AddWithValue("@SORNo", d.Item("SORNumber", i).Value)
+                cmd.Parameters.AddWithValue("@ItemCode", d.Item("ItemCode", i).Value)
+                cmd.Parameters.AddWithValue("@ItemName", Convert.ToString(d.Item("ItemName", i).Value))
+                cmd.Parameters.AddWithValue("@SkuCode", Convert.ToString(d.Item("SKUCode", i).Value))
+                cmd.Parameters.AddWithValue("@Qty", Convert.ToDouble(d.Item("Qty", i).Value))
+                cmd.Parameters.AddWithValue("@SRP", Convert.ToDouble(d.Item("SRP", i).Value))
+                cmd.Parameters.AddWithValue("@DealerMargin", Convert.ToDouble(d.Item("DealerMargin", i).Value))
+                cmd.Parameters.AddWithValue("@AdditionalPercent", Convert.ToDouble(d.Item("AdditionalPercentage", i).Value))
+                cmd.Parameters.AddWithValue("@LineTotal", Convert.ToDouble(d.Item("LineTotal", i).Value))
+                cmd.Parameters.AddWithValue("@LnNetAmt", Convert.ToDouble(d.Item("NetAmt", i).Value))
+                cmd.CommandTimeout = 0
+                cmd.ExecuteNonQuery()
+            Next
+            tran.Commit()
+
+            MsgBox("Sales Invoice successfully posted.", MsgBoxStyle.Information)
+        Catch ex As Exception
+            tran.Rollback()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            con.Dispose()
+        End Try
     End Sub
 
 End Class

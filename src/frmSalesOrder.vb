@@ -111,10 +111,11 @@ Public Class frmSalesOrder
             ' Only an order that already has a numeric number is touched in the database. For
             ' "(New)" or a blank number, only the grid row is dropped.
             If IsNumeric(txtSOR.Text) Then
-                Dim _sql As New sqlHelper
-                _sql.ExecNonQry("spsalesorder", New SqlClient.SqlParameter("@param", "delete-line") _
-                                , New SqlClient.SqlParameter("@SONo", txtSOR.Text) _
-                                , New SqlClient.SqlParameter("@Itemcode", d("ItemCode", e.RowIndex).Value))
+                Using _sql As New sqlHelper
+                    _sql.ExecNonQry("spsalesorder", New SqlClient.SqlParameter("@param", "delete-line") _
+                                    , New SqlClient.SqlParameter("@SONo", txtSOR.Text) _
+                                    , New SqlClient.SqlParameter("@Itemcode", d("ItemCode", e.RowIndex).Value))
+                End Using
             End If
 
             ' The row is removed before getTotal so the count and amount no longer include it.
@@ -232,6 +233,8 @@ Public Class frmSalesOrder
             Try
                 s.Transaction.Commit()
             Catch ex As Exception
+                MsgBox(ex.Message, vbExclamation)
+                Exit Sub
             End Try
         End Using
 
@@ -271,7 +274,7 @@ Public Class frmSalesOrder
     Private Sub d_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles d.CellEndEdit
         If d.Columns(e.ColumnIndex).Name = "Qty" Then
             ' An empty quantity is treated as 0 before the numeric and negative checks run.
-            If String.IsNullOrEmpty(d(e.ColumnIndex, e.RowIndex).Value) Then d(e.ColumnIndex, e.RowIndex).Value = 0
+            If String.IsNullOrEmpty(Convert.ToString(d(e.ColumnIndex, e.RowIndex).Value)) Then d(e.ColumnIndex, e.RowIndex).Value = 0
 
             If Not IsNumeric(d(e.ColumnIndex, e.RowIndex).Value) Then
                 d(e.ColumnIndex, e.RowIndex).Value = 0
@@ -280,7 +283,7 @@ Public Class frmSalesOrder
                 Exit Sub
             End If
 
-            If Convert.ToInt32(d(e.ColumnIndex, e.RowIndex).Value) < 0 Then
+            If Convert.ToDouble(d(e.ColumnIndex, e.RowIndex).Value) < 0 Then
                 d(e.ColumnIndex, e.RowIndex).Value = 0
                 d("LineTotal", e.RowIndex).Value = 0
                 MsgBox("Cannot enter negative value", vbInformation)
@@ -323,17 +326,18 @@ Public Class frmSalesOrder
         ' check if exists
 
         Dim dt As New DataTable
-        Dim sql As New sqlHelper
+        Using sql As New sqlHelper
 
-        dt = sql.getdt("spSalesOrder", New SqlClient.SqlParameter("@param", "select") _
-                           , New SqlClient.SqlParameter("@SONO", txtSOR.Text))
+            dt = sql.getdt("spSalesOrder", New SqlClient.SqlParameter("@param", "select") _
+                               , New SqlClient.SqlParameter("@SONO", txtSOR.Text))
 
-        If dt.Rows.Count = 0 Then
-            MsgBox("Sales order number does not exist.Make sure that you select valid transaction.", vbInformation)
-            Exit Sub
-        End If
+            If dt.Rows.Count = 0 Then
+                MsgBox("Sales order number does not exist.Make sure that you select valid transaction.", vbInformation)
+                Exit Sub
+            End If
 
-        sql.ExecNonQry("")
+            sql.ExecNonQry("")
+        End Using
         With frmCancelOrder
             .txtSONo.Text = txtSOR.Text
             .txtCustomer.Text = txtCustomerName.Text

@@ -44,12 +44,12 @@ Public Class frmSearchSalesOrder
         Dim dt As New DataTable
         Dim sh As New sqlHelper
         ' Header fields come from the first row only, while every row becomes an order line.
-        dt = sh.getdt("spSalesOrder", New SqlParameter("@param", "select"), New SqlParameter("@SONo", d("SONo", e.RowIndex).Value))
+        dt = sh.getdt("spSalesOrder", New SqlParameter("@param", "select"), New SqlParameter("@SONo", d("SONO", e.RowIndex).Value))
         If dt.Rows.Count > 0 Then
             With frmSalesOrder
-                .txtCustomerID.Text = dt.Rows(0)("CustomerID")
+                .txtCustomerID.Text = dt.Rows(0)("CustomerCode")
                 .txtCustomerName.Text = dt.Rows(0)("CustomerName")
-                .txtAddress.Text = dt.Rows(0)("Addr")
+                .txtAddress.Text = dt.Rows(0)("Address")
                 ' Pads to six digits, e.g. 42 becomes "000042"; longer numbers keep only their
                 ' last six digits.
                 .txtSOR.Text = Microsoft.VisualBasic.Right("00000" & dt.Rows(0)("SONO"), 6)
@@ -69,11 +69,11 @@ Public Class frmSearchSalesOrder
                     .d.Rows.Add()
                     Dim i As Integer = .d.RowCount - 1
 
-                    .d("itemcode", i).Value = r("itemcode")
-                    .d("itemname", i).Value = r("itemname")
-                    .d("UOM", i).Value = r("UOM")
-                    .d("Conv", i).Value = r("Conv")
-                    .d("UnitPrice", i).Value = r("UnitPrice")
+                    .d("ItemCode", i).Value = r("itemcode")
+                    .d("ItemName", i).Value = r("itemname")
+                    .d("SKUCode", i).Value = r("SKUCode")
+                    .d("No", i).Value = i + 1
+                    .d("SRP", i).Value = r("SRP")
                     .d("LineTotal", i).Value = r("LineTotal")
                     .d("Qty", i).Value = r("Qty")
                     .d("Action", i).Value = "Delete"

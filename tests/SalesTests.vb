@@ -222,15 +222,28 @@ Public Class SalesTests
                    a.btnaddItem.PerformClick()
                    Assert.Contains("unhandled dialog frmSearchItem", UI.Messages)
                    a.AddtoCart(z, "Item", "SKUZ", "", "", 7D, "", 1, 2D)
-                   EndEdit(a, a.d, "AppQty", 0, "0")
+                   Assert.Equal("17.00", a.txtTotalPrice.Text)
+                   EndEdit(a, a.d, "AppQty", 0, DBNull.Value)
+                   EndEdit(a, a.d, "AppQty", 1, "2.5")
                    UI.Answers.Enqueue(DialogResult.Yes)
                    UI.Answers.Enqueue(DialogResult.OK)
                    UI.Answers.Enqueue(DialogResult.No)
                    a.btnPost.PerformClick()
                End Sub)
         Assert.Equal("CONFIRMED", Hdr(sono)("Status"))
-        Assert.Equal(14D, CDec(Hdr(sono)("Doctotal")))
-        Assert.Equal({0D, 2D}, Dtl(sono).Rows.Cast(Of DataRow).Select(Function(r) CDec(r("AppQty"))).ToArray())
+        Assert.Equal(17.5D, CDec(Hdr(sono)("Doctotal")))
+        Assert.Equal({0D, 2.5D}, Dtl(sono).Rows.Cast(Of DataRow).Select(Function(r) CDec(r("AppQty"))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ApprovalOfAnOrderInAnotherStatusListsMonthsFromJanuary()
+        UI.Run(Sub()
+                   Dim a = My.Forms.frmSalesApproval
+                   a.txtStatus.Text = "FOR PICKING"
+                   a.Show()
+                   Assert.Equal(CultureInfo.CurrentCulture.DateTimeFormat.MonthNames(0), a.cboMonth.Items(0))
+                   Assert.Equal(CultureInfo.CurrentCulture.DateTimeFormat.MonthNames(Now.Month - 1), a.cboMonth.Text)
+               End Sub)
     End Sub
 
     <Fact>
@@ -266,7 +279,9 @@ Public Class SalesTests
                    Assert.Equal(1, f.d.RowCount)
                    Assert.Contains("Please enter a valid quantity.", UI.Messages)
                    Assert.Contains("Item is already in the order.", UI.Messages)
-                   EndEdit(f, f.d, "Qty", 0, "0")
+                   EndEdit(f, f.d, "Qty", 0, "2.5")
+                   Assert.Equal("2.50", f.txtTotalPrice.Text)
+                   EndEdit(f, f.d, "Qty", 0, DBNull.Value)
                    f.txtCustomerID.Text = "1"
                    f.btnPost.PerformClick()
                    Assert.Contains("Unable to post due to zero value in total", UI.Messages)
@@ -298,6 +313,22 @@ Public Class SalesTests
                    Assert.NotEqual(first, second)
                    Assert.Equal(12D, CDec(Hdr(second)("Doctotal")))
                    Assert.Equal(1, Dtl(first).Rows.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OrderSearchOpensAnOrderInTheOrderForm()
+        Dim u = Unique()
+        Dim cust = MakeCustomer("Search " & u).Item2
+        Dim sono = MakeOrder(cust, "CREATED", Line(MakeItem("S" & u, 5D), 5D, 2D))
+        UI.Run(Sub()
+                   Dim f = My.Forms.frmSalesOrder
+                   f.Show()
+                   Dim s = My.Forms.frmSearchSalesOrder
+                   s.Show()
+                   s.d.Rows.Add(sono.ToString())
+                   UI.Invoke(s, "d_CellDoubleClick", s.d, New DataGridViewCellEventArgs(0, 0))
+                   Assert.Equal({cust.ToString(), "1 Rizal St", "S" & u, "10.00"}, {f.txtCustomerID.Text, f.txtAddress.Text, CStr(f.d("ItemCode", 0).Value), f.txtTotalPrice.Text})
                End Sub)
     End Sub
 
@@ -361,6 +392,10 @@ Public Class SalesTests
                    EndEdit(f, f.d, "DealerMargin", 0, "10")
                    EndEdit(f, f.d, "AdditionalPercentage", 0, "5")
                    Assert.Equal("955.00", f.lblTotal.Text)
+                   f.d("DealerMargin", 1).Value = "x"
+                   f.btnPost.PerformClick()
+                   Assert.Empty(Rows("select * from InvoiceHdr where CustomerCode = @p0", cust.Item1).Rows)
+                   f.d("DealerMargin", 1).Value = "0"
                    f.btnPost.PerformClick()
                End Sub)
         Dim h = Rows("select * from InvoiceHdr where CustomerCode = @p0", cust.Item1).Rows(0)
