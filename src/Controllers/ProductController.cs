@@ -15,7 +15,7 @@ namespace InventorySystem.Controllers
     public class ProductController : Controller
     {
         ProductBO service = new ProductBO();
-        SupplierBO service1 = new SupplierBO();
+        SupplierBO supplierService = new SupplierBO();
 
         //
         // GET: /Product/
@@ -30,7 +30,7 @@ namespace InventorySystem.Controllers
         public ActionResult Create()
         {
             ViewBag.Categories = service.listOFCategories();  
-            return View(service1.listOfAllSuppliers());
+            return View(supplierService.listOfAllSuppliers());
         }
 
         //
