@@ -119,8 +119,7 @@ namespace InventorySystem.Controllers
 
         public ActionResult List()
         {
-            List<Product> products = new List<Product>();
-            products = service.listOfAllProduct();
+            List<Product> products = service.listOfAllProduct();
             return View(products);
         }
 

@@ -77,8 +77,7 @@ namespace InventorySystem.Controllers
 
         public ActionResult List_Suppliers()
         {
-            List<Supplier> suppliers = new List<Supplier>();
-            suppliers = service.listOfAllSuppliers();
+            List<Supplier> suppliers = service.listOfAllSuppliers();
             return View(suppliers);
         }
 
