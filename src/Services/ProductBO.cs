@@ -17,8 +17,7 @@ namespace InventorySystem.Services
 
         public Product find(int id)
         {
-            var product = db.Products.Find(id);
-            return product;
+            return db.Products.Find(id);
         }
 
         public void save()
@@ -28,14 +27,12 @@ namespace InventorySystem.Services
 
         public List<Product> listOfAllProduct()
         {            
-            List<Product> ListProduct = db.Products.Where(x => x.is_active == 1).ToList();
-            return ListProduct;
+            return db.Products.Where(x => x.is_active == 1).ToList();
         }
 
         public List<Category> listOFCategories()
         {            
-            var listOfCategories = db.Categories.Where(x => x.is_active == 1).ToList();
-            return listOfCategories;
+            return db.Categories.Where(x => x.is_active == 1).ToList();
         }
     }
 }

@@ -22,8 +22,7 @@ namespace InventorySystem.Services
 
         public Supplier find(int id)
         {
-            var supplier = db.Suppliers.Find(id);
-            return supplier;
+            return db.Suppliers.Find(id);
         }
 
 
@@ -42,8 +41,7 @@ namespace InventorySystem.Services
 
         public List<Supplier> listOfAllSuppliers()
         {           
-            List<Supplier> ListSupplier = db.Suppliers.Where(x => x.is_active == 1).ToList();
-            return ListSupplier;
+            return db.Suppliers.Where(x => x.is_active == 1).ToList();
         }
     }
 }
