@@ -225,8 +225,6 @@ Partial Public Class FRMpo
             Dim PoNo As String = cmd.ExecuteScalar
 
             For i = 0 To d1.Rows.Count - 1
-                Dim QTY As Integer = d1.Item("U_qty", i).Value
-
                 str = "EXEC spPO @function='insertPOR1', @docentry = @docentry, " & _
                         "@itemCode = @itemCode, " & _
                         "@itemName = @itemName, " & _
@@ -288,10 +286,10 @@ Partial Public Class FRMpo
         If e.KeyCode = Keys.Delete Then
             If d1.CurrentRow Is Nothing Then Exit Sub
             ' Ln1 values are unique, 1 to n, so the first match is the current row.
-            Dim LN1 As Object = d1.Item("Ln1", d1.CurrentRow.Index).Value
+            Dim selectedLine As Object = d1.Item("Ln1", d1.CurrentRow.Index).Value
             Dim x As Integer
             For x = 0 To d1.Rows.Count - 1
-                If LN1 = d1.Item("Ln1", x).Value Then
+                If selectedLine = d1.Item("Ln1", x).Value Then
                     d1.Rows.Remove(d1.Rows(x))
                     Exit For
                 End If
@@ -322,7 +320,7 @@ Partial Public Class FRMpo
 
     Private Sub txtVenName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtVenName.LostFocus
         Using cn As New SqlConnection(cnStrLive)
-            If cn.State = 0 Then cn.Open()
+            If cn.State = ConnectionState.Closed Then cn.Open()
 
             Try
                 str = "EXEC spPO @function ='select-Brand',@brand = @brand  "
@@ -638,7 +636,7 @@ Partial Public Class FRMpo
     End Sub
 
     Private Sub computeTotal()
-        txtGross.Text = FormatNumber(New Tool().getTotal(d1, 6), 2)
+        txtGross.Text = FormatNumber(New Tool().getTotal(d1, tPrice.Index), 2)
         txtNet.Text = FormatNumber(CDbl(txtGross.Text) - Val(Replace(txtDiscount.Text, ",", "")), 2)
     End Sub
 End Class
