@@ -15,7 +15,7 @@ Public Class POReceivingDAL
     ''' Runs the getAccessLevel function of spTools, with a Nothing input sent as an empty string.
     ''' Any exception reaches the caller.
     ''' </summary>
-    Function postInvoice(ByVal input As String) As DataTable
+    Function getAccessLevel(ByVal input As String) As DataTable
         dt = New DataTable
         Using sqlConn As New SqlConnection(BELLATIXConnection)
             sqlConn.Open()
