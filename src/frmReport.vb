@@ -8,7 +8,7 @@ Public Class frmReport
     Public docEntry As String = ""
     Private Sub frmReport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim param As New ParameterField
-        Dim paramDiv As New ParameterDiscreteValue
+        Dim paramValue As New ParameterDiscreteValue
         Dim params As New ParameterFields
 
         ' For any other FrmName value, no report is loaded and the viewer stays empty.
@@ -19,15 +19,15 @@ Public Class frmReport
             report.Load(filePath)
             report.SetDatabaseLogon("sapdb", "YOUR_DB_PASSWORD")
             param.ParameterFieldName = "@function"
-            paramDiv.Value = "printPO"
-            param.CurrentValues.Add(paramDiv)
+            paramValue.Value = "printPO"
+            param.CurrentValues.Add(paramValue)
             params.Add(param)
 
             param = New ParameterField
-            paramDiv = New ParameterDiscreteValue
+            paramValue = New ParameterDiscreteValue
             param.ParameterFieldName = "@docEntry"
-            paramDiv.Value = docEntry
-            param.CurrentValues.Add(paramDiv)
+            paramValue.Value = docEntry
+            param.CurrentValues.Add(paramValue)
             params.Add(param)
             CrystalReportViewer1.ParameterFieldInfo = params
             CrystalReportViewer1.ReportSource = report
