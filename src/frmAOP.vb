@@ -175,8 +175,8 @@ Public Class frmAOP
                 ApplyEWT()
             End If
         Else
-            ' Column 0 is Chk. In EWT mode only clicks on the AppEWT column act.
-            If e.ColumnIndex = 0 Then   'Apply Cheque
+            ' In EWT mode only clicks on the AppEWT column act.
+            If e.ColumnIndex = Chk.Index Then   'Apply Cheque
                 ApplyTbl()
             End If
         End If
@@ -222,8 +222,6 @@ Public Class frmAOP
             Dim vCust As String
             vCust = d.Item("CustomerCode", d.CurrentRow.Index).Value
 
-            Dim vCurrBal As String
-            vCurrBal = txtBal.Text
             ' The allocation runs down txtBal in click order, with Amount = min(TotalAmt,
             ' balance). With a balance of 10,000, a first 6,000 invoice gets 6,000 and leaves
             ' 4,000. A second 6,000 invoice gets 4,000 and leaves 0.
@@ -516,7 +514,7 @@ Public Class frmAOP
             strpara = "Insert into AOP_Hdr(AppAmt,Curr,PostedBy) values(@AppAmt,@Curr,@PostedBy)"
             ocmd.CommandTimeout = 0
             ocmd = New SqlClient.SqlCommand(strpara, icn)
-            ocmd.Parameters.AddWithValue("@AppAmt", CDbl(TotalAppAmt()))
+            ocmd.Parameters.AddWithValue("@AppAmt", TotalAppAmt())
             ' This stores the position of the selected currency as text, for example "0" for the
             ' first list entry, not the currency code. When nothing is selected it stores "-1".
             ocmd.Parameters.AddWithValue("@Curr", CStr(cboCurr.SelectedIndex))
