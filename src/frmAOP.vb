@@ -193,19 +193,19 @@ Public Class frmAOP
         ' A blank CustomerName means an invoice row from the multi-customer load.
         If d.Item("CustomerName", d.CurrentRow.Index).Value = "" Then
             txtTotalAmt.Text = ComputetotalBal()
-            Dim vTmpCurr As Double
+            Dim vBalLeft As Double
 
             ' This is what remains of the entered amount after the other ticked invoices. If the
             ' entered amount is 10,000 and another invoice already takes 3,000, then 7,000
             ' remains. A 5,000 invoice with no EWT then gets 5,000, and the balance becomes 2,000.
             txtBal.Text = CDbl(txtAmount.Text) - CDbl(txtTotalAmt.Text)
-            vTmpCurr = CDbl(txtBal.Text)
+            vBalLeft = CDbl(txtBal.Text)
 
             If d.Item("Chk", d.CurrentRow.Index).Value = True Then
                 d.Item("CheckNumber", d.CurrentRow.Index).Value = txtCheckNumber.Text
                 d.Item("BankCode", d.CurrentRow.Index).Value = cboBank.Text
-                d.Item("Amount", d.CurrentRow.Index).Value = IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value < vTmpCurr, FormatNumber(d.Item("TotalAmt", d.CurrentRow.Index).Value - d.Item("EWTAmt", d.CurrentRow.Index).Value, 2), FormatNumber(vTmpCurr, 2))
-                d.Item("Balance", d.CurrentRow.Index).Value = IIf(vTmpCurr < 0, FormatNumber(0, 2), IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value > vTmpCurr, FormatNumber(0, 2), FormatNumber(vTmpCurr - d.Item("TotalAmt", d.CurrentRow.Index).Value, 2)))
+                d.Item("Amount", d.CurrentRow.Index).Value = IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value < vBalLeft, FormatNumber(d.Item("TotalAmt", d.CurrentRow.Index).Value - d.Item("EWTAmt", d.CurrentRow.Index).Value, 2), FormatNumber(vBalLeft, 2))
+                d.Item("Balance", d.CurrentRow.Index).Value = IIf(vBalLeft < 0, FormatNumber(0, 2), IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value > vBalLeft, FormatNumber(0, 2), FormatNumber(vBalLeft - d.Item("TotalAmt", d.CurrentRow.Index).Value, 2)))
             End If
 
             ' Clearing CheckNumber drops the row from ComputetotalBal, which only counts rows that
@@ -226,12 +226,12 @@ Public Class frmAOP
             ' balance). With a balance of 10,000, a first 6,000 invoice gets 6,000 and leaves
             ' 4,000. A second 6,000 invoice gets 4,000 and leaves 0.
             If chkMulCardcode.Checked = False Then  'walay customer filter
-                Dim vTmpCurr As Double
-                vTmpCurr = CDbl(txtBal.Text)
+                Dim vBalLeft As Double
+                vBalLeft = CDbl(txtBal.Text)
 
                 ' Unticking gives the row's amount and EWT back to the balance and clears the row.
                 If d.Item("Chk", d.CurrentRow.Index).Value = False Then
-                    txtBal.Text = FormatNumber(vTmpCurr + CDbl(d.Item("Amount", d.CurrentRow.Index).Value) + CDbl(d.Item("EWTAmt", d.CurrentRow.Index).Value), 2)
+                    txtBal.Text = FormatNumber(vBalLeft + CDbl(d.Item("Amount", d.CurrentRow.Index).Value) + CDbl(d.Item("EWTAmt", d.CurrentRow.Index).Value), 2)
                     d.Item("CheckNumber", d.CurrentRow.Index).Value = ""
                     d.Item("Amount", d.CurrentRow.Index).Value = ""
                     d.Item("Balance", d.CurrentRow.Index).Value = ""
@@ -240,8 +240,8 @@ Public Class frmAOP
 
                 d.Item("CheckNumber", d.CurrentRow.Index).Value = txtCheckNumber.Text
                 d.Item("BankCode", d.CurrentRow.Index).Value = cboBank.Text
-                d.Item("Amount", d.CurrentRow.Index).Value = IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value < vTmpCurr, FormatNumber(CDbl(d.Item("TotalAmt", d.CurrentRow.Index).Value), 2), FormatNumber(vTmpCurr, 2))
-                d.Item("Balance", d.CurrentRow.Index).Value = IIf(vTmpCurr < 0, FormatNumber(0, 2), FormatNumber(vTmpCurr - (CDbl(d.Item("Amount", d.CurrentRow.Index).Value) + CDbl(d.Item("EWTAmt", d.CurrentRow.Index).Value)), 2))
+                d.Item("Amount", d.CurrentRow.Index).Value = IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value < vBalLeft, FormatNumber(CDbl(d.Item("TotalAmt", d.CurrentRow.Index).Value), 2), FormatNumber(vBalLeft, 2))
+                d.Item("Balance", d.CurrentRow.Index).Value = IIf(vBalLeft < 0, FormatNumber(0, 2), FormatNumber(vBalLeft - (CDbl(d.Item("Amount", d.CurrentRow.Index).Value) + CDbl(d.Item("EWTAmt", d.CurrentRow.Index).Value)), 2))
 
                 txtBal.Text = FormatNumber(CDbl(d.Item("Balance", d.CurrentRow.Index).Value), 2)
             Else
@@ -256,11 +256,11 @@ Public Class frmAOP
                             d.Item("CheckNumber", x).Value = txtCheckNumber.Text
                             d.Item("BankCode", x).Value = cboBank.Text
 
-                            Dim vTmpCurr As Double
-                            vTmpCurr = CDbl(txtBal.Text)
+                            Dim vBalLeft As Double
+                            vBalLeft = CDbl(txtBal.Text)
 
-                            d.Item("Amount", x).Value = IIf(d.Item("TotalAmt", x).Value < vTmpCurr, FormatNumber(CDbl(d.Item("TotalAmt", x).Value), 2), FormatNumber(vTmpCurr, 2))
-                            d.Item("Balance", x).Value = IIf(vTmpCurr < 0, FormatNumber(0, 2), FormatNumber(vTmpCurr - (CDbl(d.Item("Amount", x).Value) + CDbl(d.Item("EWTAmt", x).Value)), 2))
+                            d.Item("Amount", x).Value = IIf(d.Item("TotalAmt", x).Value < vBalLeft, FormatNumber(CDbl(d.Item("TotalAmt", x).Value), 2), FormatNumber(vBalLeft, 2))
+                            d.Item("Balance", x).Value = IIf(vBalLeft < 0, FormatNumber(0, 2), FormatNumber(vBalLeft - (CDbl(d.Item("Amount", x).Value) + CDbl(d.Item("EWTAmt", x).Value)), 2))
 
                             txtBal.Text = FormatNumber(CDbl(d.Item("Balance", x).Value), 2)
                         ElseIf d.Item("CustomerCode", x).Value = vCust And d.Item("CustomerName", x).Value <> "" Then
