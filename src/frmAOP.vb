@@ -192,7 +192,7 @@ Public Class frmAOP
 
         ' A blank CustomerName means an invoice row from the multi-customer load.
         If d.Item("CustomerName", d.CurrentRow.Index).Value = "" Then
-            txtTotalAmt.Text = ComputetotalBal()
+            txtTotalAmt.Text = ComputeTotalAmt()
             Dim vBalLeft As Double
 
             ' This is what remains of the entered amount after the other ticked invoices. If the
@@ -208,7 +208,7 @@ Public Class frmAOP
                 d.Item("Balance", d.CurrentRow.Index).Value = IIf(vBalLeft < 0, FormatNumber(0, 2), IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value > vBalLeft, FormatNumber(0, 2), FormatNumber(vBalLeft - d.Item("TotalAmt", d.CurrentRow.Index).Value, 2)))
             End If
 
-            ' Clearing CheckNumber drops the row from ComputetotalBal, which only counts rows that
+            ' Clearing CheckNumber drops the row from ComputeTotalAmt, which only counts rows that
             ' have a cheque number.
             If d.Item("Chk", d.CurrentRow.Index).Value = False Then
                 d.Item("CheckNumber", d.CurrentRow.Index).Value = ""
@@ -216,7 +216,7 @@ Public Class frmAOP
                 d.Item("Balance", d.CurrentRow.Index).Value = ""
             End If
 
-            txtTotalAmt.Text = ComputetotalBal()
+            txtTotalAmt.Text = ComputeTotalAmt()
             txtBal.Text = CDbl(txtAmount.Text) - CDbl(txtTotalAmt.Text)
         Else    'customer name
             Dim vCust As String
@@ -285,7 +285,7 @@ Public Class frmAOP
                             d.Item("Amount", x).Value = ""
                             d.Item("Balance", x).Value = ""
 
-                            txtTotalAmt.Text = ComputetotalBal()
+                            txtTotalAmt.Text = ComputeTotalAmt()
                             txtBal.Text = CDbl(txtAmount.Text) - CDbl(txtTotalAmt.Text)
                         End If
                     Next
@@ -331,7 +331,7 @@ Public Class frmAOP
     ''' This returns the entered amount minus the full totals of the ticked invoices. As a side
     ''' effect, it sets blank Balance cells on those rows to 0.
     ''' </summary>
-    Public Function comp()
+    Public Function ComputeRemainingAmt()
         Dim TotalAllocated As Double = 0
         For i = 0 To d.Rows.Count - 1
             If d.Item("Chk", i).Value = True And d.Item("CustomerName", i).Value = "" Then
@@ -346,7 +346,7 @@ Public Class frmAOP
         Return TotalAllocated
     End Function
 
-    Public Function ComputetotalBal()
+    Public Function ComputeTotalAmt()
         Dim TotalAllocated As Double = 0
         For i = 0 To d.Rows.Count - 1
             If d.Item("Chk", i).Value = True Then
