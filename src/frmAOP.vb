@@ -175,8 +175,8 @@ Public Class frmAOP
                 ApplyEWT()
             End If
         Else
-            ' Column 0 is Chk. In EWT mode only clicks on the AppEWT column act.
-            If e.ColumnIndex = 0 Then   'Apply Cheque
+            ' In EWT mode only clicks on the AppEWT column act.
+            If e.ColumnIndex = Chk.Index Then   'Apply Cheque
                 ApplyTbl()
             End If
         End If
@@ -192,23 +192,23 @@ Public Class frmAOP
 
         ' A blank CustomerName means an invoice row from the multi-customer load.
         If d.Item("CustomerName", d.CurrentRow.Index).Value = "" Then
-            txtTotalAmt.Text = ComputetotalBal()
-            Dim vTmpCurr As Double
+            txtTotalAmt.Text = ComputeTotalAmt()
+            Dim vBalLeft As Double
 
             ' This is what remains of the entered amount after the other ticked invoices. If the
             ' entered amount is 10,000 and another invoice already takes 3,000, then 7,000
             ' remains. A 5,000 invoice with no EWT then gets 5,000, and the balance becomes 2,000.
             txtBal.Text = CDbl(txtAmount.Text) - CDbl(txtTotalAmt.Text)
-            vTmpCurr = CDbl(txtBal.Text)
+            vBalLeft = CDbl(txtBal.Text)
 
             If d.Item("Chk", d.CurrentRow.Index).Value = True Then
                 d.Item("CheckNumber", d.CurrentRow.Index).Value = txtCheckNumber.Text
                 d.Item("BankCode", d.CurrentRow.Index).Value = cboBank.Text
-                d.Item("Amount", d.CurrentRow.Index).Value = IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value < vTmpCurr, FormatNumber(d.Item("TotalAmt", d.CurrentRow.Index).Value - d.Item("EWTAmt", d.CurrentRow.Index).Value, 2), FormatNumber(vTmpCurr, 2))
-                d.Item("Balance", d.CurrentRow.Index).Value = IIf(vTmpCurr < 0, FormatNumber(0, 2), IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value > vTmpCurr, FormatNumber(0, 2), FormatNumber(vTmpCurr - d.Item("TotalAmt", d.CurrentRow.Index).Value, 2)))
+                d.Item("Amount", d.CurrentRow.Index).Value = IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value < vBalLeft, FormatNumber(d.Item("TotalAmt", d.CurrentRow.Index).Value - d.Item("EWTAmt", d.CurrentRow.Index).Value, 2), FormatNumber(vBalLeft, 2))
+                d.Item("Balance", d.CurrentRow.Index).Value = IIf(vBalLeft < 0, FormatNumber(0, 2), IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value > vBalLeft, FormatNumber(0, 2), FormatNumber(vBalLeft - d.Item("TotalAmt", d.CurrentRow.Index).Value, 2)))
             End If
 
-            ' Clearing CheckNumber drops the row from ComputetotalBal, which only counts rows that
+            ' Clearing CheckNumber drops the row from ComputeTotalAmt, which only counts rows that
             ' have a cheque number.
             If d.Item("Chk", d.CurrentRow.Index).Value = False Then
                 d.Item("CheckNumber", d.CurrentRow.Index).Value = ""
@@ -216,24 +216,22 @@ Public Class frmAOP
                 d.Item("Balance", d.CurrentRow.Index).Value = ""
             End If
 
-            txtTotalAmt.Text = ComputetotalBal()
+            txtTotalAmt.Text = ComputeTotalAmt()
             txtBal.Text = CDbl(txtAmount.Text) - CDbl(txtTotalAmt.Text)
         Else    'customer name
             Dim vCust As String
             vCust = d.Item("CustomerCode", d.CurrentRow.Index).Value
 
-            Dim vCurrBal As String
-            vCurrBal = txtBal.Text
             ' The allocation runs down txtBal in click order, with Amount = min(TotalAmt,
             ' balance). With a balance of 10,000, a first 6,000 invoice gets 6,000 and leaves
             ' 4,000. A second 6,000 invoice gets 4,000 and leaves 0.
             If chkMulCardcode.Checked = False Then  'walay customer filter
-                Dim vTmpCurr As Double
-                vTmpCurr = CDbl(txtBal.Text)
+                Dim vBalLeft As Double
+                vBalLeft = CDbl(txtBal.Text)
 
                 ' Unticking gives the row's amount and EWT back to the balance and clears the row.
                 If d.Item("Chk", d.CurrentRow.Index).Value = False Then
-                    txtBal.Text = FormatNumber(vTmpCurr + CDbl(d.Item("Amount", d.CurrentRow.Index).Value) + CDbl(d.Item("EWTAmt", d.CurrentRow.Index).Value), 2)
+                    txtBal.Text = FormatNumber(vBalLeft + CDbl(d.Item("Amount", d.CurrentRow.Index).Value) + CDbl(d.Item("EWTAmt", d.CurrentRow.Index).Value), 2)
                     d.Item("CheckNumber", d.CurrentRow.Index).Value = ""
                     d.Item("Amount", d.CurrentRow.Index).Value = ""
                     d.Item("Balance", d.CurrentRow.Index).Value = ""
@@ -242,8 +240,8 @@ Public Class frmAOP
 
                 d.Item("CheckNumber", d.CurrentRow.Index).Value = txtCheckNumber.Text
                 d.Item("BankCode", d.CurrentRow.Index).Value = cboBank.Text
-                d.Item("Amount", d.CurrentRow.Index).Value = IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value < vTmpCurr, FormatNumber(CDbl(d.Item("TotalAmt", d.CurrentRow.Index).Value), 2), FormatNumber(vTmpCurr, 2))
-                d.Item("Balance", d.CurrentRow.Index).Value = IIf(vTmpCurr < 0, FormatNumber(0, 2), FormatNumber(vTmpCurr - (CDbl(d.Item("Amount", d.CurrentRow.Index).Value) + CDbl(d.Item("EWTAmt", d.CurrentRow.Index).Value)), 2))
+                d.Item("Amount", d.CurrentRow.Index).Value = IIf(d.Item("TotalAmt", d.CurrentRow.Index).Value < vBalLeft, FormatNumber(CDbl(d.Item("TotalAmt", d.CurrentRow.Index).Value), 2), FormatNumber(vBalLeft, 2))
+                d.Item("Balance", d.CurrentRow.Index).Value = IIf(vBalLeft < 0, FormatNumber(0, 2), FormatNumber(vBalLeft - (CDbl(d.Item("Amount", d.CurrentRow.Index).Value) + CDbl(d.Item("EWTAmt", d.CurrentRow.Index).Value)), 2))
 
                 txtBal.Text = FormatNumber(CDbl(d.Item("Balance", d.CurrentRow.Index).Value), 2)
             Else
@@ -258,11 +256,11 @@ Public Class frmAOP
                             d.Item("CheckNumber", x).Value = txtCheckNumber.Text
                             d.Item("BankCode", x).Value = cboBank.Text
 
-                            Dim vTmpCurr As Double
-                            vTmpCurr = CDbl(txtBal.Text)
+                            Dim vBalLeft As Double
+                            vBalLeft = CDbl(txtBal.Text)
 
-                            d.Item("Amount", x).Value = IIf(d.Item("TotalAmt", x).Value < vTmpCurr, FormatNumber(CDbl(d.Item("TotalAmt", x).Value), 2), FormatNumber(vTmpCurr, 2))
-                            d.Item("Balance", x).Value = IIf(vTmpCurr < 0, FormatNumber(0, 2), FormatNumber(vTmpCurr - (CDbl(d.Item("Amount", x).Value) + CDbl(d.Item("EWTAmt", x).Value)), 2))
+                            d.Item("Amount", x).Value = IIf(d.Item("TotalAmt", x).Value < vBalLeft, FormatNumber(CDbl(d.Item("TotalAmt", x).Value), 2), FormatNumber(vBalLeft, 2))
+                            d.Item("Balance", x).Value = IIf(vBalLeft < 0, FormatNumber(0, 2), FormatNumber(vBalLeft - (CDbl(d.Item("Amount", x).Value) + CDbl(d.Item("EWTAmt", x).Value)), 2))
 
                             txtBal.Text = FormatNumber(CDbl(d.Item("Balance", x).Value), 2)
                         ElseIf d.Item("CustomerCode", x).Value = vCust And d.Item("CustomerName", x).Value <> "" Then
@@ -287,7 +285,7 @@ Public Class frmAOP
                             d.Item("Amount", x).Value = ""
                             d.Item("Balance", x).Value = ""
 
-                            txtTotalAmt.Text = ComputetotalBal()
+                            txtTotalAmt.Text = ComputeTotalAmt()
                             txtBal.Text = CDbl(txtAmount.Text) - CDbl(txtTotalAmt.Text)
                         End If
                     Next
@@ -333,7 +331,7 @@ Public Class frmAOP
     ''' This returns the entered amount minus the full totals of the ticked invoices. As a side
     ''' effect, it sets blank Balance cells on those rows to 0.
     ''' </summary>
-    Public Function comp()
+    Public Function ComputeRemainingAmt()
         Dim TotalAllocated As Double = 0
         For i = 0 To d.Rows.Count - 1
             If d.Item("Chk", i).Value = True And d.Item("CustomerName", i).Value = "" Then
@@ -348,7 +346,7 @@ Public Class frmAOP
         Return TotalAllocated
     End Function
 
-    Public Function ComputetotalBal()
+    Public Function ComputeTotalAmt()
         Dim TotalAllocated As Double = 0
         For i = 0 To d.Rows.Count - 1
             If d.Item("Chk", i).Value = True Then
@@ -516,7 +514,7 @@ Public Class frmAOP
             strpara = "Insert into AOP_Hdr(AppAmt,Curr,PostedBy) values(@AppAmt,@Curr,@PostedBy)"
             ocmd.CommandTimeout = 0
             ocmd = New SqlClient.SqlCommand(strpara, icn)
-            ocmd.Parameters.AddWithValue("@AppAmt", CDbl(TotalAppAmt()))
+            ocmd.Parameters.AddWithValue("@AppAmt", TotalAppAmt())
             ' This stores the position of the selected currency as text, for example "0" for the
             ' first list entry, not the currency code. When nothing is selected it stores "-1".
             ocmd.Parameters.AddWithValue("@Curr", CStr(cboCurr.SelectedIndex))
