@@ -66,7 +66,7 @@ Public Class SalesTests
         Return -1
     End Function
 
-    ' ---- Issue 7: sales orders ----
+    ' ---- Sales orders ----
 
     <Fact>
     Public Sub SalesOrderPostsCustomerAndTwoLines()
@@ -352,7 +352,7 @@ Public Class SalesTests
         End Using
     End Sub
 
-    ' ---- Issue 8: picking, sales invoices, applications of payment ----
+    ' ---- Picking, sales invoices, applications of payment ----
 
     <Fact>
     Public Sub PickOrderCompletesTheOrder()
