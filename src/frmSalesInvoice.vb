@@ -28,7 +28,7 @@ Public Class frmSalesInvoice
         End With
     End Sub
 
-    Private Sub txtCustomerID_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCustomerCode.TextChanged
+    Private Sub txtCustomerCode_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCustomerCode.TextChanged
 
     End Sub
 
@@ -80,20 +80,18 @@ Public Class frmSalesInvoice
     ''' Returns the net of a line total after both percentage discounts, as text rounded to two
     ''' decimals.
     ''' </summary>
-    Public Function ComputeDiscount(ByVal total As Double, ByVal dm As Double, ByVal addtl As Double)
-        Dim cAmt, a As Double
-        cAmt = 0
-        a = 0
+    Public Function ComputeDiscount(ByVal total As Double, ByVal dealerMargin As Double, ByVal additionalPercent As Double)
+        Dim netAmt, afterMargin As Double
 
-        If String.IsNullOrEmpty(dm) = True Then dm = 0
-        If String.IsNullOrEmpty(addtl) = True Then addtl = 0
+        If String.IsNullOrEmpty(dealerMargin) = True Then dealerMargin = 0
+        If String.IsNullOrEmpty(additionalPercent) = True Then additionalPercent = 0
 
         ' Discounts compound, with the additional percentage taken from what is left after the
         ' dealer margin: 1,000 at 10% and 5% gives 900, then 855, not 850.
-        a = total - (total * (dm * 0.01))
-        cAmt = a - (a * (addtl * 0.01))
+        afterMargin = total - (total * (dealerMargin * 0.01))
+        netAmt = afterMargin - (afterMargin * (additionalPercent * 0.01))
 
-        Return FormatNumber(cAmt, 2)
+        Return FormatNumber(netAmt, 2)
     End Function
 
     ''' <summary>
@@ -119,38 +117,38 @@ Public Class frmSalesInvoice
         End If
 
         Dim cmd As SqlCommand
-        Dim FindSYS As String = ""
-        Dim code As Integer
+        Dim query As String = ""
+        Dim docEntry As Integer
 
         con = New SqlConnection(_ConnectionString)
         con.Open()
         ' The header and its lines are saved together or not at all.
         Dim tran As SqlTransaction = con.BeginTransaction
         Try
-            FindSYS = "Insert into InvoiceHdr(CustomerCode,DocTotal) values(@CustomerCode,@DocTotal); select scope_identity()"
-            cmd = New SqlCommand(FindSYS, con, tran)
+            query = "Insert into InvoiceHdr(CustomerCode,DocTotal) values(@CustomerCode,@DocTotal); select scope_identity()"
+            cmd = New SqlCommand(query, con, tran)
             cmd.Parameters.AddWithValue("@CustomerCode", txtCustomerCode.Text)
             ' lblTotal must hold a number when posting, so getTotal has to have run first.
             cmd.Parameters.AddWithValue("@DocTotal", Convert.ToDouble(lblTotal.Text))
             cmd.CommandTimeout = 0
             ' This header key is written into every detail line below.
-            code = CInt(cmd.ExecuteScalar())
+            docEntry = CInt(cmd.ExecuteScalar())
 
             ' The number is the two-digit year, the two-digit month, the customer code, then the count
             ' of all header rows padded to four digits. The count includes the row just inserted, so 7
             ' rows gives "0007".
-            FindSYS = "Update InvoiceHdr set InvoiceNo = right(year(getdate()),2) + right('0' + cast(month(getdate()) as varchar(2)),2) + @CustomerCode + " + _
-            "right('0000' + cast((Select count(1) from InvoiceHdr) as varchar(10)),4) from InvoiceHdr where Docentry = " & code
-            cmd = New SqlCommand(FindSYS, con, tran)
+            query = "Update InvoiceHdr set InvoiceNo = right(year(getdate()),2) + right('0' + cast(month(getdate()) as varchar(2)),2) + @CustomerCode + " + _
+            "right('0000' + cast((Select count(1) from InvoiceHdr) as varchar(10)),4) from InvoiceHdr where Docentry = " & docEntry
+            cmd = New SqlCommand(query, con, tran)
             cmd.Parameters.AddWithValue("@CustomerCode", txtCustomerCode.Text)
             cmd.CommandTimeout = 0
             cmd.ExecuteNonQuery()
 
             For i = 0 To d.RowCount - 1
                 ' Each line is stored with status 'O'.
-                FindSYS = "insert into InvoiceDtl(Docentry,SORNo,ItemCode,ItemName,SkuCode,Qty,SRP,DealerMargin,AdditionalPercent,LineTotal,LnNetAmt,Stat) " & _
-                "Values(" & (code) & ",@SORNo,@ItemCode,@ItemName,@SkuCode,@Qty,@SRP,@DealerMargin,@AdditionalPercent,@LineTotal,@LnNetAmt,'O')"
-                cmd = New SqlCommand(FindSYS, con, tran)
+                query = "insert into InvoiceDtl(Docentry,SORNo,ItemCode,ItemName,SkuCode,Qty,SRP,DealerMargin,AdditionalPercent,LineTotal,LnNetAmt,Stat) " & _
+                "Values(" & docEntry & ",@SORNo,@ItemCode,@ItemName,@SkuCode,@Qty,@SRP,@DealerMargin,@AdditionalPercent,@LineTotal,@LnNetAmt,'O')"
+                cmd = New SqlCommand(query, con, tran)
                 cmd.Parameters.AddWithValue("@SORNo", d.Item("SORNumber", i).Value)
                 cmd.Parameters.AddWithValue("@ItemCode", d.Item("ItemCode", i).Value)
                 cmd.Parameters.AddWithValue("@ItemName", Convert.ToString(d.Item("ItemName", i).Value))
