@@ -14,7 +14,7 @@ Public Class frmSalesViewTransaction
     ''' row whose status is not CREATED, CONFIRMED or COMPLETED then hands it to frmTransfer.
     ''' </summary>
     Public transaction As String = ""
-    Private Sub btnLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
+    Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
         Dim sh As New sqlHelper
         Dim dt As New DataTable
         Dim row As DataRow
@@ -47,7 +47,7 @@ Public Class frmSalesViewTransaction
 
     End Sub
 
-    Private Sub frmSalesApprovalList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSalesViewTransaction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The range starts one month before today. Opened on 15 March it starts on 15 February;
         ' the end date keeps the picker's default.
         sdate.Value = Date.Now.AddMonths(-1).ToShortDateString
@@ -300,7 +300,7 @@ Public Class frmSalesViewTransaction
     ''' In transfer mode it can therefore differ from the rows shown, which came from LoadHdr.
     ''' </summary>
     Private Sub btnGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGenerate.Click
-        Dim x As New Tool
+        Dim exportTool As New Tool
         Dim sh As New sqlHelper
         Dim dt As New DataTable
         dt = sh.getdt("spSelectSO", New SqlParameter("@param", "select"), _
@@ -312,7 +312,7 @@ Public Class frmSalesViewTransaction
                                      New SqlParameter("@Branch", txtBranch.Text), _
                                      New SqlParameter("@SalesPerson", txtSalesAgent.Text))
 
-        x.ExportExcel(dt, "")
+        exportTool.ExportExcel(dt, "")
     End Sub
 
     Private Sub d_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles d.MouseDoubleClick
