@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Namespace InventorySystem
 Public Class frmSalesApproval
     Public Const DEFAULT_NUM_VALUE As String = "0.00"
-    Private Sub frmSalesOrder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSalesApproval_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Button states follow the status text. CREATED allows post and cancel, CONFIRMED allows
         ' only picking, and any other status disables all three.
@@ -35,9 +35,9 @@ Public Class frmSalesApproval
         cboYr.Items.Clear()
         ' The year list covers the current year and the three before it. In 2030, for example, it
         ' lists 2027 to 2030.
-        Dim FromDate = Now.AddYears(-3).Year
-        Dim ToDate = Now.Year
-        For i As Integer = FromDate To ToDate
+        Dim fromYear = Now.AddYears(-3).Year
+        Dim toYear = Now.Year
+        For i As Integer = fromYear To toYear
             cboYr.Items.Add(i)
         Next
         cboYr.Text = Now.Year
