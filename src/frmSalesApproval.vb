@@ -161,7 +161,6 @@ Public Class frmSalesApproval
             Exit Sub
         End If
         Dim obj As New sqlHelper
-        Dim dt As New DataTable
         ' The header is written first because its returned SONo is the key for every detail row
         ' below. CDbl parses the formatted total using the current culture.
         Dim SONo As String = obj.ExecScalar("spSalesOrder", New SqlParameter("@param", "upsert-hdr"), New SqlParameter("@SONo", 0), New SqlParameter("@CustomerID", txtCustomerCode.Text), New SqlParameter("@Doctotal", CDbl(lblTotal.Text)),

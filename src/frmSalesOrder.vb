@@ -14,7 +14,6 @@ Public Class frmSalesOrder
         bindMonth()
         bindYr()
 
-        dt = New DataTable
         dt = Tools.getStockClassification
         cboClassification.Items.Clear()
 
@@ -192,7 +191,6 @@ Public Class frmSalesOrder
         End If
 
 
-        Dim dt As New DataTable
         Dim sono As String, resultline As String
         ' A new order is sent as 0, and any other value is sent as the existing order number.
         sono = If(txtSOR.Text = "(New)", "0", txtSOR.Text)
