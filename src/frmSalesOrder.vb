@@ -191,7 +191,7 @@ Public Class frmSalesOrder
         End If
 
 
-        Dim sono As String, resultline As String
+        Dim sono As String, resultline As String = Nothing
         ' A new order is sent as 0, and any other value is sent as the existing order number.
         sono = If(txtSOR.Text = "(New)", "0", txtSOR.Text)
 
