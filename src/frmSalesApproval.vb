@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Namespace InventorySystem
 Public Class frmSalesApproval
     Public Const DEFAULT_NUM_VALUE As String = "0.00"
-    Private Sub frmSalesOrder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSalesApproval_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Button states follow the status text. CREATED allows post and cancel, CONFIRMED allows
         ' only picking, and any other status disables all three.
@@ -35,9 +35,9 @@ Public Class frmSalesApproval
         cboYr.Items.Clear()
         ' The year list covers the current year and the three before it. In 2030, for example, it
         ' lists 2027 to 2030.
-        Dim FromDate = Now.AddYears(-3).Year
-        Dim ToDate = Now.Year
-        For i As Integer = FromDate To ToDate
+        Dim fromYear = Now.AddYears(-3).Year
+        Dim toYear = Now.Year
+        For i As Integer = fromYear To toYear
             cboYr.Items.Add(i)
         Next
         cboYr.Text = Now.Year
@@ -161,7 +161,6 @@ Public Class frmSalesApproval
             Exit Sub
         End If
         Dim obj As New sqlHelper
-        Dim dt As New DataTable
         ' The header is written first because its returned SONo is the key for every detail row
         ' below. CDbl parses the formatted total using the current culture.
         Dim SONo As String = obj.ExecScalar("spSalesOrder", New SqlParameter("@param", "upsert-hdr"), New SqlParameter("@SONo", 0), New SqlParameter("@CustomerID", txtCustomerCode.Text), New SqlParameter("@Doctotal", CDbl(lblTotal.Text)),
