@@ -1,17 +1,17 @@
 Namespace InventorySystem
 Public Class BrandBL
 
-    Private ReadOnly _brand As IBrand
+    Private ReadOnly _brandDal As IBrand
 
-    Public Sub New(ByVal brand As IBrand)
-        _brand = brand
+    Public Sub New(ByVal brandDal As IBrand)
+        _brandDal = brandDal
     End Sub
 
     Public Function GetBrandList() As System.Data.DataTable
-        GetBrandList = _brand.GetBrandList()
+        GetBrandList = _brandDal.GetBrandList()
     End Function
     Public Function GetBrandByID(ByVal ID As Integer) As brand
-        GetBrandByID = _brand.GetBrandByID(ID)
+        GetBrandByID = _brandDal.GetBrandByID(ID)
     End Function
 
     ''' <summary>
@@ -24,7 +24,7 @@ Public Class BrandBL
             SaveBrand = False
         Else
 
-            SaveBrand = _brand.SaveBrand(brand)
+            SaveBrand = _brandDal.SaveBrand(brand)
         End If
 
 

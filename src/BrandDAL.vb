@@ -22,7 +22,7 @@ Public Class BrandDAL
             If dt.Rows.Count > 0 Then
                 Dim dr As DataRow = dt.Rows(0)
                 _brand.cardcode = dr.Item("Cardcode")
-                _brand.a = dr.Item("brand")
+                _brand.brandName = dr.Item("brand")
             End If
             Return _brand
         End Using
@@ -34,7 +34,7 @@ Public Class BrandDAL
         Using sql As New sqlHelper
             ' Single quotes are doubled so values with an apostrophe stay inside their SQL
             ' literals. With no column list, values bind in table order: cardcode, then brand.
-            sql.ExecNonQry("Insert into Brand values(" & "'" & Replace(_brand.cardcode, "'", "''") & "'" & "," & "'" & Replace(_brand.a, "'", "''") & "'" & ")")
+            sql.ExecNonQry("Insert into Brand values(" & "'" & Replace(_brand.cardcode, "'", "''") & "'" & "," & "'" & Replace(_brand.brandName, "'", "''") & "'" & ")")
 
             ' On failure the user sees the message and False is returned.
             If sql.hasError = True Then
