@@ -1,6 +1,5 @@
 Namespace InventorySystem
 Public Class frmVendorMaintenance
-    Private ReadOnly _IVedor As IVendor
     Private Sub frmVendorMaintenance_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call LoadVendor()
         ' Resets the editor to a blank vendor with Status checked.
@@ -23,7 +22,7 @@ Public Class frmVendorMaintenance
             Exit Sub
         End If
 
-        Dim IVendor As New VendorBL(New VendorDAL)
+        Dim vendorLogic As New VendorBL(New VendorDAL)
         Dim ListAddress As New List(Of VendorAdd)
         Dim vMaint As VendorMaint = New VendorMaint
         ' txtVenCode is read-only and filled only by LoadAddress, so an empty box is sent as code
@@ -32,7 +31,6 @@ Public Class frmVendorMaintenance
         vMaint.VendorName = txtVenName.Text
         vMaint.Stat = If(chkStat.Checked, 1, 0)
         vMaint.EnBy = empName
-        Dim res As Boolean
         For i = 0 To dDet.Rows.Count - 1
             ' Rows whose address is empty are not saved. Under VB's loose comparison a Nothing
             ' value counts as empty too.
@@ -55,8 +53,7 @@ Public Class frmVendorMaintenance
             End If
 
         Next
-        res = IVendor.SaveVendor(vMaint, ListAddress)
-        If res Then
+        If vendorLogic.SaveVendor(vMaint, ListAddress) Then
             Call setDefault()
             Call LoadVendor()
         End If
@@ -114,8 +111,8 @@ Public Class frmVendorMaintenance
         ' This reads the current row, not the clicked row index.
         Me.txtVenCode.Text = d2("VendorCode", d2.CurrentRow.Index).Value
         Me.txtVenName.Text = d2("VendorName", d2.CurrentRow.Index).Value
-        Dim _Vendor As New VendorBL(New VendorDAL)
-        Dim dt As DataTable = _Vendor.GetVendorAddressList(Convert.ToInt32(txtVenCode.Text))
+        Dim vendorLogic As New VendorBL(New VendorDAL)
+        Dim dt As DataTable = vendorLogic.GetVendorAddressList(Convert.ToInt32(txtVenCode.Text))
         dDet.Rows.Clear()
         Dim row As DataRow
         Dim i As Integer
@@ -150,10 +147,10 @@ Public Class frmVendorMaintenance
             If dialogResult = Windows.Forms.DialogResult.No Then
                 Exit Sub
             End If
-            Dim vDAL As New VendorBL(New VendorDAL)
+            Dim vendorLogic As New VendorBL(New VendorDAL)
             ' A saved row leaves the grid only when the removal reports success. An unsaved row
             ' (Docentry 0) has nothing to delete and leaves at once.
-            Dim res As Boolean = Convert.ToInt32(dDet("Docentry", e.RowIndex).Value) = 0 OrElse vDAL.RemoveVendorAddressByDocentry(Convert.ToInt32(dDet("Docentry", e.RowIndex).Value))
+            Dim res As Boolean = Convert.ToInt32(dDet("Docentry", e.RowIndex).Value) = 0 OrElse vendorLogic.RemoveVendorAddressByDocentry(Convert.ToInt32(dDet("Docentry", e.RowIndex).Value))
             If res Then
                 dDet.Rows.RemoveAt(e.RowIndex)
             End If
@@ -167,8 +164,8 @@ Public Class frmVendorMaintenance
     End Sub
     Public Sub LoadContactPerson()
         Try
-            Dim _user As New UserBL(New userMaster)
-            Dim users As Collections.Generic.List(Of userMaster) = _user.GetUserList()
+            Dim userLogic As New UserBL(New userMaster)
+            Dim users As Collections.Generic.List(Of userMaster) = userLogic.GetUserList()
             Dim list As New Dictionary(Of String, String)
             ' A second employee with the same name replaces the first in the list, so every
             ' employee still reaches the combo.
