@@ -2,7 +2,6 @@ Imports System.Data.SqlClient
 Namespace InventorySystem
 Public Class frmViewVendor
 
-    Private dal As New dalViewItems
     Private str As String = ""
     Private cmd As New SqlCommand
     Private i As Integer
@@ -10,7 +9,7 @@ Public Class frmViewVendor
     ''' <summary>
     ''' Fills the grid on open with the same query LOAD runs, using the name box's current text.
     ''' </summary>
-    Private Sub frmViewItems_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmViewVendor_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         txtVenName.Focus()
         Dim cn As New SqlConnection(cnStrLive)
@@ -89,7 +88,7 @@ Public Class frmViewVendor
     ''' <summary>
     ''' Enter runs the same search as LOAD.
     ''' </summary>
-    Private Sub txtItemName_KeyDown(sender As Object, e As KeyEventArgs) Handles txtVenName.KeyDown
+    Private Sub txtVenName_KeyDown(sender As Object, e As KeyEventArgs) Handles txtVenName.KeyDown
         If e.KeyCode = Keys.Enter Then btnLoad.PerformClick()
     End Sub
 
