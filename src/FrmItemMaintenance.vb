@@ -56,7 +56,6 @@ Public Class FrmItemMaintenance
     ''' </summary>
     Dim str As String = ""
     Dim id As String = ""
-    Dim int As Integer = 0
     Dim i As Integer = 0
     Dim cmd As New SqlCommand
     ''' <summary>

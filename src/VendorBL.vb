@@ -4,7 +4,6 @@ Namespace InventorySystem
 ''' </summary>
 Public Class VendorBL
 
-    Private ReadOnly storedprocedure As String = "SP_VendorMaint"
     Private ReadOnly _IVendor As IVendor
 
     Public Sub New(ByVal vendor As IVendor)

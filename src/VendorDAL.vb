@@ -106,7 +106,7 @@ Public Class VendorDAL
                 ' written so far and keeps the message for the caller.
                 sql.Transaction.Rollback()
                 _hasError = True
-                _ErrorMessage = ex.Message.ToString
+                _ErrorMessage = ex.Message
                 Return False
             End Try
         End Using
