@@ -7,7 +7,7 @@ Public Class dalViewItems
             Dim dt As New DataTable
             ' The data layer is disposed when the Using block ends, before the table is returned.
             Using dl As New clsDataLayer(clsDataLayer.DatabaseToConnect.CnInventory)
-                dt = dl.GetDT("InitialVendors", {New SqlParameter("@function", "Get")})
+                dt = dl.GetDT(clsDataLayer.StoredProcedure.InitialVendors, {New SqlParameter("@function", "Get")})
             End Using
             Return dt
         Catch ex As Exception
@@ -17,7 +17,7 @@ Public Class dalViewItems
     Public Function CheckViewItems() As Boolean
         Try
             Using dl As New clsDataLayer(clsDataLayer.DatabaseToConnect.CnInventory)
-                Return dl.GetBoolean("InitialVendors", {New SqlParameter("@function", "Check")})
+                Return dl.GetBoolean(clsDataLayer.StoredProcedure.InitialVendors, {New SqlParameter("@function", "Check")})
             End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
