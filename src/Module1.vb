@@ -38,13 +38,13 @@ Module Module1
     Public Function GetGroupcode(ByVal Slct As String, ByVal Whr As String, ByVal Val As String)
         Using _Cn As New SqlClient.SqlConnection(cnStrLive)
             If _Cn.State = ConnectionState.Closed Then _Cn.Open()
-            Dim _frmname As String = "Select " & Slct & " From GrpCode where " & Whr & " = @Val "
-            Dim _Cmd As New SqlClient.SqlCommand(_frmname, _Cn)
+            Dim _sql As String = "Select " & Slct & " From GrpCode where " & Whr & " = @Val "
+            Dim _Cmd As New SqlClient.SqlCommand(_sql, _Cn)
             _Cmd.Parameters.AddWithValue("@Val", If(Val, ""))
             _Cmd.CommandTimeout = 0
-            _frmname = _Cmd.ExecuteScalar
+            Dim _result As String = _Cmd.ExecuteScalar
             _Cmd.Dispose()
-            Return _frmname
+            Return _result
         End Using
     End Function
 
@@ -55,13 +55,13 @@ Module Module1
     Public Function GetCode(ByVal tbl As String, ByVal Slct As String, ByVal Whr As String, ByVal Val As String)
         Using _Cn As New SqlClient.SqlConnection(cnStrLive)
             If _Cn.State = ConnectionState.Closed Then _Cn.Open()
-            Dim _frmname As String = "Select top 1 " & Slct & " From " & tbl & " where " & Whr & " = @Val "
-            Dim _Cmd As New SqlClient.SqlCommand(_frmname, _Cn)
+            Dim _sql As String = "Select top 1 " & Slct & " From " & tbl & " where " & Whr & " = @Val "
+            Dim _Cmd As New SqlClient.SqlCommand(_sql, _Cn)
             _Cmd.Parameters.AddWithValue("@Val", If(Val, ""))
             _Cmd.CommandTimeout = 0
-            _frmname = _Cmd.ExecuteScalar
+            Dim _result As String = _Cmd.ExecuteScalar
             _Cmd.Dispose()
-            Return _frmname
+            Return _result
         End Using
     End Function
     ''' <summary>
