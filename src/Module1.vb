@@ -68,16 +68,14 @@ Module Module1
     ''' Drops quotes entirely: "O'Neil" becomes "ONeil".
     ''' </summary>
     Public Function removeSQoute(ByVal input As String)
-        Dim out As String = Replace(input, "'", "")
-        Return out
+        Return Replace(input, "'", "")
     End Function
 
     ''' <summary>
     ''' Doubles quotes for use inside a quoted SQL literal: "O'Neil" becomes "O''Neil".
     ''' </summary>
     Public Function addSQoute(ByVal input As String)
-        Dim out As String = Replace(input, "'", "''")
-        Return out
+        Return Replace(input, "'", "''")
     End Function
 
 

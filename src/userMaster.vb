@@ -204,8 +204,7 @@ Public Class userMaster
     Public Function GetUserList() As List(Of userMaster) Implements IUser.GetUserList
         Using db As New sqlHelper
             Dim dtUser As DataTable = db.getdt("Select ID,empid,empname from UserMaster Where Status = 'ACTIVE'")
-            Dim user As List(Of userMaster) = Tool.ConvertDtToList(Of userMaster)(dtUser)
-            Return user
+            Return Tool.ConvertDtToList(Of userMaster)(dtUser)
         End Using
     End Function
 
@@ -216,8 +215,7 @@ Public Class userMaster
     Public Function GetUserByID(ByVal ID As String) As userMaster Implements IUser.GetUserByID
         Using db As New sqlHelper
             Dim dtUser As DataTable = db.getdt("Select ID,empid,empname from UserMaster Where Status = 'ACTIVE' AND ID = " & Val(ID))
-            Dim user As userMaster = Tool.ConvertToModel(Of userMaster)(dtUser)
-            Return user
+            Return Tool.ConvertToModel(Of userMaster)(dtUser)
         End Using
     End Function
 
@@ -228,8 +226,7 @@ Public Class userMaster
     Public Function GetUserByName(ByVal name As String) As userMaster Implements IUser.GetUserByName
         Using db As New sqlHelper
             Dim dtUser As DataTable = db.getdt("Select id,empid,empname from UserMaster Where Status = 'ACTIVE' AND empname = '" & Replace(name, "'", "''") & "'")
-            Dim user As userMaster = Tool.ConvertToModel(Of userMaster)(dtUser)
-            Return user
+            Return Tool.ConvertToModel(Of userMaster)(dtUser)
         End Using
     End Function
 
