@@ -104,7 +104,7 @@ Public Class sqlHelper
         Catch ex As Exception
             _RETURN = 0
             hasError = True
-            ERROR_MESSAGE = ex.Message.ToString
+            ERROR_MESSAGE = ex.Message
 
         End Try
 
@@ -129,7 +129,7 @@ Public Class sqlHelper
         Catch ex As Exception
             _RETURN = 0
             hasError = True
-            ERROR_MESSAGE = ex.Message.ToString
+            ERROR_MESSAGE = ex.Message
             Throw ex
         End Try
 
@@ -154,7 +154,7 @@ Public Class sqlHelper
         Catch ex As Exception
             _RETURN = ""
             hasError = True
-            ERROR_MESSAGE = ex.Message.ToString
+            ERROR_MESSAGE = ex.Message
             Throw ex
         End Try
 
@@ -176,7 +176,7 @@ Public Class sqlHelper
         Catch ex As Exception
             _RETURN = ""
             hasError = True
-            ERROR_MESSAGE = ex.Message.ToString
+            ERROR_MESSAGE = ex.Message
             Throw ex
         End Try
 
