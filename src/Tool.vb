@@ -166,8 +166,7 @@ Public Class Tool
     Public Function ConvertToDictionary(Of T)() As Dictionary(Of String, String)
         Dim List As New Dictionary(Of String, String)
         Dim temp As Type = GetType(T)
-        Dim v As PropertyInfo() = temp.GetProperties()
-        For Each pro As PropertyInfo In v
+        For Each pro As PropertyInfo In temp.GetProperties()
         Next
         Return List
     End Function
