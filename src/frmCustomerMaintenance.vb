@@ -149,14 +149,14 @@ Public Class frmCustomerMaintenance
         cn.Dispose()
         cn = Nothing
 
-        LoadFlds2()
+        LoadAddressList()
     End Sub
 
     ''' <summary>
     ''' Lists the addresses of the current customer whose branch contains the address search text.
     ''' An empty search lists them all.
     ''' </summary>
-    Sub LoadFlds2()
+    Sub LoadAddressList()
         Dim cn As New SqlClient.SqlConnection(cnStrLive)
         If cn.State = ConnectionState.Closed Then
             cn.Open()
@@ -610,38 +610,38 @@ Public Class frmCustomerMaintenance
         End If
         Dim cb As CustomerBL = CustomerInstance()
 
-        Dim cmd As New CustMasterDtl
-        cmd.CustomerCode = If(String.IsNullOrEmpty(txtAddcode.Text), 0, CInt(txtAddcode.Text))
-        cmd.BaseEntry = txtCUSTID.Text
-        cmd.Branch = txtAddrss.Text
-        cmd.Address = txtAddrss.Text
-        cmd.TraderName = txtTradename.Text
-        cmd.Owner = txtOwner.Text
-        cmd.PayerCode = cboPayerName.SelectedValue
-        cmd.PayerDescription = cboPayerName.Text
-        cmd.Division = cboDivision.SelectedValue
-        cmd.SalesPerson = cboSalesPerson.SelectedValue
-        cmd.SalesPosition = txtPosName.Text
-        cmd.Mobile = txtMobile.Text
-        cmd.Telephone = txttelNo.Text
-        cmd.EmailAddress = txtEmail.Text
-        cmd.OrderType = cboOrdType.SelectedValue
-        cmd.Terms = cboTerms.SelectedValue
-        cmd.CreditLimit = txtCredLimit.Text
-        cmd.CheckLimit = txtCheckLim.Text
-        cmd.ReqSL = txtReqSL.Text
-        cmd.SL = txtSL.Text
-        cmd.Remarks = txtRemarks.Text
-        cmd.CreateBy = EmployeeName
+        Dim detail As New CustMasterDtl
+        detail.CustomerCode = If(String.IsNullOrEmpty(txtAddcode.Text), 0, CInt(txtAddcode.Text))
+        detail.BaseEntry = txtCUSTID.Text
+        detail.Branch = txtAddrss.Text
+        detail.Address = txtAddrss.Text
+        detail.TraderName = txtTradename.Text
+        detail.Owner = txtOwner.Text
+        detail.PayerCode = cboPayerName.SelectedValue
+        detail.PayerDescription = cboPayerName.Text
+        detail.Division = cboDivision.SelectedValue
+        detail.SalesPerson = cboSalesPerson.SelectedValue
+        detail.SalesPosition = txtPosName.Text
+        detail.Mobile = txtMobile.Text
+        detail.Telephone = txttelNo.Text
+        detail.EmailAddress = txtEmail.Text
+        detail.OrderType = cboOrdType.SelectedValue
+        detail.Terms = cboTerms.SelectedValue
+        detail.CreditLimit = txtCredLimit.Text
+        detail.CheckLimit = txtCheckLim.Text
+        detail.ReqSL = txtReqSL.Text
+        detail.SL = txtSL.Text
+        detail.Remarks = txtRemarks.Text
+        detail.CreateBy = EmployeeName
         ' This status is per address and is separate from chkStat, which holds the customer's
         ' status.
-        cmd.isActive = If(chkAddStat.Checked = True, 1, 0)
-        Dim bln As Boolean = cb.SaveCustomerDetail(cmd)
+        detail.isActive = If(chkAddStat.Checked = True, 1, 0)
+        Dim bln As Boolean = cb.SaveCustomerDetail(detail)
 
         If bln = True Then
             ' After a successful save the address grid is refreshed and the form is cleared for
             ' the next entry.
-            LoadFlds2()
+            LoadAddressList()
             clrfldsAdd()
             MsgBox("Successfully saved.")
         End If
@@ -723,16 +723,16 @@ Public Class frmCustomerMaintenance
         Dim tb As TermBL = New TermBL(New TermsDAL)
         Dim dt As DataTable = tb.GetTerms
 
-        Dim d As New Dictionary(Of String, String)
+        Dim termList As New Dictionary(Of String, String)
 
-        d.Add("--Select Term--", "0")
+        termList.Add("--Select Term--", "0")
         For Each dr As DataRow In dt.Rows
-            d.Add(dr("TermsDesc"), dr("Docentry"))
+            termList.Add(dr("TermsDesc"), dr("Docentry"))
         Next
 
-        d.Add("Add New Terms", "999")
+        termList.Add("Add New Terms", "999")
 
-        cboTerms.DataSource = New BindingSource(d, Nothing)
+        cboTerms.DataSource = New BindingSource(termList, Nothing)
         cboTerms.DisplayMember = "key"
         cboTerms.ValueMember = "value"
     End Sub
@@ -768,25 +768,25 @@ Public Class frmCustomerMaintenance
         Dim cm As New SqlCommand(qstr, cn)
         Dim id As Integer = 0
         Dim dr As SqlDataReader = cm.ExecuteReader
-        Dim d As New Dictionary(Of String, String)
+        Dim groups As New Dictionary(Of String, String)
 
 
-        d.Add("--Select Grand Father--", "0")
+        groups.Add("--Select Grand Father--", "0")
 
         If dr.HasRows Then
             While dr.Read
-                d.Add(dr.Item("groupname"), dr.Item("groupcode"))
+                groups.Add(dr.Item("groupname"), dr.Item("groupcode"))
             End While
         End If
 
         ' Setting SelectedIndex to 0 afterwards keeps this entry from being picked on load.
-        d.Add("Add Grand Father..", 999)
+        groups.Add("Add Grand Father..", 999)
         cm.Dispose()
         cm = Nothing
         cn.Dispose()
         cn = Nothing
 
-        cboGroupCode.DataSource = New BindingSource(d, Nothing)
+        cboGroupCode.DataSource = New BindingSource(groups, Nothing)
         cboGroupCode.DisplayMember = "key"
         cboGroupCode.ValueMember = "value"
         If cboGroupCode.Items.Count > 0 Then
@@ -795,7 +795,7 @@ Public Class frmCustomerMaintenance
     End Sub
 
     Private Sub btnSearchAddress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchAddress.Click
-        LoadFlds2()
+        LoadAddressList()
     End Sub
 
     ''' <summary>
