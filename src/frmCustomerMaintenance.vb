@@ -121,7 +121,6 @@ Public Class frmCustomerMaintenance
 
         Dim cmdBin As New SqlClient.SqlCommand(sqlbin, cn)
         cmdBin.Parameters.AddWithValue("@Docentry", txtCUSTID.Text)
-        Dim id As Integer = 0
         Dim drBin As SqlClient.SqlDataReader
 
         drBin = cmdBin.ExecuteReader
@@ -213,7 +212,6 @@ Public Class frmCustomerMaintenance
 
         Dim cmdBin As New SqlClient.SqlCommand(sqlbin, cn)
         cmdBin.Parameters.AddWithValue("@CustomerCode", txtAddcode.Text)
-        Dim id As Integer = 0
         Dim drBin As SqlClient.SqlDataReader
 
         drBin = cmdBin.ExecuteReader
@@ -263,9 +261,7 @@ Public Class frmCustomerMaintenance
         c.GroupCode = cboGroupCode.SelectedValue
         c.isActive = If(chkStat.Checked = True, 1, 0)
 
-        Dim bln As Boolean = cb.SaveCustomerHeader(c)
-
-        If bln = True Then
+        If cb.SaveCustomerHeader(c) Then
             MsgBox("Successfully Saved!")
             txtCUSTID.Text = c.Docentry
             LoadFlds()
@@ -500,7 +496,6 @@ Public Class frmCustomerMaintenance
 
         Dim cmdBin As New SqlClient.SqlCommand(sqlbin, cn)
         Dim drBin As SqlClient.SqlDataReader
-        Dim id As Integer = 0
 
         Dim dbin As New Dictionary(Of String, String)
 
@@ -562,9 +557,7 @@ Public Class frmCustomerMaintenance
         txtCUSTID.Text = d.Item("Code", d.CurrentRow.Index).Value
         LoadGroup()
         Dim cb As New CustomerBL(New CustomerDAL)
-        Dim ch As New CustMasterHdr
-
-        ch = cb.GetCustomerHeaderByCode(txtCUSTID.Text)
+        Dim ch As CustMasterHdr = cb.GetCustomerHeaderByCode(txtCUSTID.Text)
 
         txtCUSTNAME.Text = ch.CustomerName
 
@@ -636,9 +629,8 @@ Public Class frmCustomerMaintenance
         ' This status is per address and is separate from chkStat, which holds the customer's
         ' status.
         detail.isActive = If(chkAddStat.Checked = True, 1, 0)
-        Dim bln As Boolean = cb.SaveCustomerDetail(detail)
 
-        If bln = True Then
+        If cb.SaveCustomerDetail(detail) Then
             ' After a successful save the address grid is refreshed and the form is cleared for
             ' the next entry.
             LoadAddressList()
@@ -712,8 +704,7 @@ Public Class frmCustomerMaintenance
     ''' Each call returns a new CustomerBL with its own CustomerDAL.
     ''' </summary>
     Function CustomerInstance() As CustomerBL
-        Dim cb As New CustomerBL(New CustomerDAL)
-        Return cb
+        Return New CustomerBL(New CustomerDAL)
     End Function
     ''' <summary>
     ''' The terms come from TermBL, with TermsDesc as the text and Docentry as the value. Duplicate
@@ -766,7 +757,6 @@ Public Class frmCustomerMaintenance
 
         Dim qstr As String = "Select GroupCode,Groupname From [dbo].[GrpCode] where stat = 1  "
         Dim cm As New SqlCommand(qstr, cn)
-        Dim id As Integer = 0
         Dim dr As SqlDataReader = cm.ExecuteReader
         Dim groups As New Dictionary(Of String, String)
 
