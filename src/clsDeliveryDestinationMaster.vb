@@ -39,26 +39,23 @@ Public Class clsDeliveryDestinationMaster
 
 
     Public Function GetDestination(Optional ByVal SearchString As String = "", Optional ByVal isActiveOnly As Boolean = True) As DataTable
-        Dim sql As New sqlHelper
+        Dim helper As New sqlHelper
 
-        Dim dt As DataTable = _
-            sql.getdt(StoredProcedureName, _
+        Return helper.getdt(StoredProcedureName, _
             New SqlParameter("@param", "Select"), _
             New SqlParameter("@DestinationDesc", SearchString), _
             New SqlParameter("@IsActive", If(isActiveOnly, 1, DBNull.Value)))
-
-        Return dt
     End Function
 
     Public Function Save() As Boolean
-        Dim sql As New sqlHelper
+        Dim helper As New sqlHelper
         Dim param As String
         ' A DestinationId of 0 marks a new record and selects Insert, and any other value updates
         ' that record.
         param = If(DestinationId = 0, "Insert", "Update")
 
         Dim result As Integer = _
-            sql.ExecNonQry(StoredProcedureName, _
+            helper.ExecNonQry(StoredProcedureName, _
             New SqlParameter("@param", param), _
             New SqlParameter("@DestinationId", DestinationId), _
             New SqlParameter("@DestinationDesc", DestinationDesc), _
@@ -79,8 +76,8 @@ Public Class clsDeliveryDestinationMaster
 
     Public Function isValid() As Boolean
         Dim result As Object
-        Using sql As New sqlHelper
-            result = sql.ExecScalar(StoredProcedureName, _
+        Using helper As New sqlHelper
+            result = helper.ExecScalar(StoredProcedureName, _
                              New SqlParameter("@param", "check-if-exists"), _
                              New SqlParameter("@DestinationDesc", DestinationDesc), _
                              New SqlParameter("@DestinationId", DestinationId))
