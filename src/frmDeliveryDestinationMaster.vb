@@ -15,9 +15,9 @@ Public Class frmDeliveryDestinationMaster
         LoadDestination(txtSearch.Text)
     End Sub
     Public Sub LoadDestination(Optional SearchString = "")
-        Dim o As New clsDeliveryDestinationMaster
+        Dim destinationMaster As New clsDeliveryDestinationMaster
         Dim dt As DataTable
-        dt = o.GetDestination(SearchString, chkFilterActiveOnly.Checked)
+        dt = destinationMaster.GetDestination(SearchString, chkFilterActiveOnly.Checked)
         ' Clearing first keeps the No column counting from 1, since it is taken from the grid's
         ' row count.
         d.Rows.Clear()
@@ -40,15 +40,15 @@ Public Class frmDeliveryDestinationMaster
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        Dim ans As DialogResult = MessageBox.Show("Are you sure you want to save?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        Dim ans As DialogResult = MessageBox.Show(clsConstant.SAVE_DATA_QUESTION, Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If ans = Windows.Forms.DialogResult.No Then Exit Sub
-        Dim o As New clsDeliveryDestinationMaster
-        o.DestinationId = id
-        o.DestinationDesc = txtDestination.Text
-        o.Status = IIf(rbActive.Checked = True, 1, 0)
+        Dim destinationMaster As New clsDeliveryDestinationMaster
+        destinationMaster.DestinationId = id
+        destinationMaster.DestinationDesc = txtDestination.Text
+        destinationMaster.Status = IIf(rbActive.Checked = True, 1, 0)
         ' Checked after the confirmation, so a failed check leaves the edit box as it was.
-        If Not o.isValid() Then Exit Sub
-        If o.Save() Then
+        If Not destinationMaster.isValid() Then Exit Sub
+        If destinationMaster.Save() Then
             ' Reloads the grid with no search text, though the search box keeps its text.
             Call setDefault()
         End If
@@ -92,7 +92,7 @@ Public Class frmDeliveryDestinationMaster
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Dim ans As DialogResult = MessageBox.Show("Are you sure you want to cancel?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        Dim ans As DialogResult = MessageBox.Show(clsConstant.CANCEL_DATA_QUESTION, Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If ans = Windows.Forms.DialogResult.No Then Exit Sub
 
         setDefault()
