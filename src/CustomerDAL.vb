@@ -24,7 +24,7 @@ Public Class CustomerDAL
         Using helper As New sqlHelper
             ' Doubling single quotes keeps the name inside the string literal. % and _ typed by
             ' the user still act as LIKE wildcards.
-            Return helper.getdt("Select Docentry,CustomerName,isActive,GroupCode From [dbo].[CustMasterHdr] with(nolock) where CustomerName like '%" & name.Replace("'", "''").ToString & "%'")
+            Return helper.getdt("Select Docentry,CustomerName,isActive,GroupCode From [dbo].[CustMasterHdr] with(nolock) where CustomerName like '%" & name.Replace("'", "''") & "%'")
         End Using
     End Function
     ''' <summary>
@@ -68,16 +68,16 @@ Public Class CustomerDAL
         Using sqlConn As New SqlConnection(BELLATIXConnection)
             Try
                 sqlConn.Open()
-                Dim id As String
+                Dim found As String
                 ' Insert or update is decided by Docentry: 0 or an unknown entry inserts.
                 Using cmd As New SqlCommand("Select top 1 1 from CustMasterHdr where Docentry = @Docentry", sqlConn)
                     cmd.Parameters.AddWithValue("@Docentry", ParamValue(custmasterhdr.Docentry))
                     ' With no matching row ExecuteScalar returns Nothing, which Convert.ToString
                     ' turns into an empty string, so the insert path is taken.
-                    id = Convert.ToString(cmd.ExecuteScalar())
+                    found = Convert.ToString(cmd.ExecuteScalar())
                 End Using
                 Dim query As String
-                If String.IsNullOrEmpty(id) Then
+                If String.IsNullOrEmpty(found) Then
                     ' The new Docentry is one above the current highest. For example, if the
                     ' highest is 41 the new row gets 42; the first customer gets 1. The new entry
                     ' is read back onto the object.
@@ -91,7 +91,7 @@ Public Class CustomerDAL
                     cmd.Parameters.AddWithValue("@GroupCode", ParamValue(custmasterhdr.GroupCode))
                     ' Both statements receive every parameter. The insert does not use @Docentry.
                     cmd.Parameters.AddWithValue("@Docentry", ParamValue(custmasterhdr.Docentry))
-                    If String.IsNullOrEmpty(id) Then
+                    If String.IsNullOrEmpty(found) Then
                         custmasterhdr.Docentry = cmd.ExecuteScalar()
                     Else
                         cmd.ExecuteNonQuery()
