@@ -121,7 +121,6 @@ Public Class frmCustomerMaintenance
 
         Dim cmdBin As New SqlClient.SqlCommand(sqlbin, cn)
         cmdBin.Parameters.AddWithValue("@Docentry", txtCUSTID.Text)
-        Dim id As Integer = 0
         Dim drBin As SqlClient.SqlDataReader
 
         drBin = cmdBin.ExecuteReader
@@ -149,14 +148,14 @@ Public Class frmCustomerMaintenance
         cn.Dispose()
         cn = Nothing
 
-        LoadFlds2()
+        LoadAddressList()
     End Sub
 
     ''' <summary>
     ''' Lists the addresses of the current customer whose branch contains the address search text.
     ''' An empty search lists them all.
     ''' </summary>
-    Sub LoadFlds2()
+    Sub LoadAddressList()
         Dim cn As New SqlClient.SqlConnection(cnStrLive)
         If cn.State = ConnectionState.Closed Then
             cn.Open()
@@ -213,7 +212,6 @@ Public Class frmCustomerMaintenance
 
         Dim cmdBin As New SqlClient.SqlCommand(sqlbin, cn)
         cmdBin.Parameters.AddWithValue("@CustomerCode", txtAddcode.Text)
-        Dim id As Integer = 0
         Dim drBin As SqlClient.SqlDataReader
 
         drBin = cmdBin.ExecuteReader
@@ -263,9 +261,7 @@ Public Class frmCustomerMaintenance
         c.GroupCode = cboGroupCode.SelectedValue
         c.isActive = If(chkStat.Checked = True, 1, 0)
 
-        Dim bln As Boolean = cb.SaveCustomerHeader(c)
-
-        If bln = True Then
+        If cb.SaveCustomerHeader(c) Then
             MsgBox("Successfully Saved!")
             txtCUSTID.Text = c.Docentry
             LoadFlds()
@@ -500,7 +496,6 @@ Public Class frmCustomerMaintenance
 
         Dim cmdBin As New SqlClient.SqlCommand(sqlbin, cn)
         Dim drBin As SqlClient.SqlDataReader
-        Dim id As Integer = 0
 
         Dim dbin As New Dictionary(Of String, String)
 
@@ -562,9 +557,7 @@ Public Class frmCustomerMaintenance
         txtCUSTID.Text = d.Item("Code", d.CurrentRow.Index).Value
         LoadGroup()
         Dim cb As New CustomerBL(New CustomerDAL)
-        Dim ch As New CustMasterHdr
-
-        ch = cb.GetCustomerHeaderByCode(txtCUSTID.Text)
+        Dim ch As CustMasterHdr = cb.GetCustomerHeaderByCode(txtCUSTID.Text)
 
         txtCUSTNAME.Text = ch.CustomerName
 
@@ -610,38 +603,37 @@ Public Class frmCustomerMaintenance
         End If
         Dim cb As CustomerBL = CustomerInstance()
 
-        Dim cmd As New CustMasterDtl
-        cmd.CustomerCode = If(String.IsNullOrEmpty(txtAddcode.Text), 0, CInt(txtAddcode.Text))
-        cmd.BaseEntry = txtCUSTID.Text
-        cmd.Branch = txtAddrss.Text
-        cmd.Address = txtAddrss.Text
-        cmd.TraderName = txtTradename.Text
-        cmd.Owner = txtOwner.Text
-        cmd.PayerCode = cboPayerName.SelectedValue
-        cmd.PayerDescription = cboPayerName.Text
-        cmd.Division = cboDivision.SelectedValue
-        cmd.SalesPerson = cboSalesPerson.SelectedValue
-        cmd.SalesPosition = txtPosName.Text
-        cmd.Mobile = txtMobile.Text
-        cmd.Telephone = txttelNo.Text
-        cmd.EmailAddress = txtEmail.Text
-        cmd.OrderType = cboOrdType.SelectedValue
-        cmd.Terms = cboTerms.SelectedValue
-        cmd.CreditLimit = txtCredLimit.Text
-        cmd.CheckLimit = txtCheckLim.Text
-        cmd.ReqSL = txtReqSL.Text
-        cmd.SL = txtSL.Text
-        cmd.Remarks = txtRemarks.Text
-        cmd.CreateBy = EmployeeName
+        Dim detail As New CustMasterDtl
+        detail.CustomerCode = If(String.IsNullOrEmpty(txtAddcode.Text), 0, CInt(txtAddcode.Text))
+        detail.BaseEntry = txtCUSTID.Text
+        detail.Branch = txtAddrss.Text
+        detail.Address = txtAddrss.Text
+        detail.TraderName = txtTradename.Text
+        detail.Owner = txtOwner.Text
+        detail.PayerCode = cboPayerName.SelectedValue
+        detail.PayerDescription = cboPayerName.Text
+        detail.Division = cboDivision.SelectedValue
+        detail.SalesPerson = cboSalesPerson.SelectedValue
+        detail.SalesPosition = txtPosName.Text
+        detail.Mobile = txtMobile.Text
+        detail.Telephone = txttelNo.Text
+        detail.EmailAddress = txtEmail.Text
+        detail.OrderType = cboOrdType.SelectedValue
+        detail.Terms = cboTerms.SelectedValue
+        detail.CreditLimit = txtCredLimit.Text
+        detail.CheckLimit = txtCheckLim.Text
+        detail.ReqSL = txtReqSL.Text
+        detail.SL = txtSL.Text
+        detail.Remarks = txtRemarks.Text
+        detail.CreateBy = EmployeeName
         ' This status is per address and is separate from chkStat, which holds the customer's
         ' status.
-        cmd.isActive = If(chkAddStat.Checked = True, 1, 0)
-        Dim bln As Boolean = cb.SaveCustomerDetail(cmd)
+        detail.isActive = If(chkAddStat.Checked = True, 1, 0)
 
-        If bln = True Then
+        If cb.SaveCustomerDetail(detail) Then
             ' After a successful save the address grid is refreshed and the form is cleared for
             ' the next entry.
-            LoadFlds2()
+            LoadAddressList()
             clrfldsAdd()
             MsgBox("Successfully saved.")
         End If
@@ -712,8 +704,7 @@ Public Class frmCustomerMaintenance
     ''' Each call returns a new CustomerBL with its own CustomerDAL.
     ''' </summary>
     Function CustomerInstance() As CustomerBL
-        Dim cb As New CustomerBL(New CustomerDAL)
-        Return cb
+        Return New CustomerBL(New CustomerDAL)
     End Function
     ''' <summary>
     ''' The terms come from TermBL, with TermsDesc as the text and Docentry as the value. Duplicate
@@ -723,16 +714,16 @@ Public Class frmCustomerMaintenance
         Dim tb As TermBL = New TermBL(New TermsDAL)
         Dim dt As DataTable = tb.GetTerms
 
-        Dim d As New Dictionary(Of String, String)
+        Dim termList As New Dictionary(Of String, String)
 
-        d.Add("--Select Term--", "0")
+        termList.Add("--Select Term--", "0")
         For Each dr As DataRow In dt.Rows
-            d.Add(dr("TermsDesc"), dr("Docentry"))
+            termList.Add(dr("TermsDesc"), dr("Docentry"))
         Next
 
-        d.Add("Add New Terms", "999")
+        termList.Add("Add New Terms", "999")
 
-        cboTerms.DataSource = New BindingSource(d, Nothing)
+        cboTerms.DataSource = New BindingSource(termList, Nothing)
         cboTerms.DisplayMember = "key"
         cboTerms.ValueMember = "value"
     End Sub
@@ -766,27 +757,26 @@ Public Class frmCustomerMaintenance
 
         Dim qstr As String = "Select GroupCode,Groupname From [dbo].[GrpCode] where stat = 1  "
         Dim cm As New SqlCommand(qstr, cn)
-        Dim id As Integer = 0
         Dim dr As SqlDataReader = cm.ExecuteReader
-        Dim d As New Dictionary(Of String, String)
+        Dim groups As New Dictionary(Of String, String)
 
 
-        d.Add("--Select Grand Father--", "0")
+        groups.Add("--Select Grand Father--", "0")
 
         If dr.HasRows Then
             While dr.Read
-                d.Add(dr.Item("groupname"), dr.Item("groupcode"))
+                groups.Add(dr.Item("groupname"), dr.Item("groupcode"))
             End While
         End If
 
         ' Setting SelectedIndex to 0 afterwards keeps this entry from being picked on load.
-        d.Add("Add Grand Father..", 999)
+        groups.Add("Add Grand Father..", 999)
         cm.Dispose()
         cm = Nothing
         cn.Dispose()
         cn = Nothing
 
-        cboGroupCode.DataSource = New BindingSource(d, Nothing)
+        cboGroupCode.DataSource = New BindingSource(groups, Nothing)
         cboGroupCode.DisplayMember = "key"
         cboGroupCode.ValueMember = "value"
         If cboGroupCode.Items.Count > 0 Then
@@ -795,7 +785,7 @@ Public Class frmCustomerMaintenance
     End Sub
 
     Private Sub btnSearchAddress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchAddress.Click
-        LoadFlds2()
+        LoadAddressList()
     End Sub
 
     ''' <summary>
